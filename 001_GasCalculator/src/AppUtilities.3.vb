@@ -1,0 +1,194 @@
+Imports System.IO
+
+Partial Module AppUtilities
+	Public PrimaryStreamCalculator As SFAStreamCalculator.SFAStreamCalculator
+	Public SecondaryStreamCalculator As SFAStreamCalculator.SFAStreamCalculator
+	Public TertiaryStreamCalculator As SFAStreamCalculator.SFAStreamCalculator
+	Public QuaternaryStreamCalculator As SFAStreamCalculator.SFAStreamCalculator
+    Public ConvergenceLevel As Integer
+    Public SavedTextField01 As String
+    Public SavedTextField02 As String
+    Public SavedTextField03 As String
+    Public SavedTextField04 As String
+    Public SavedTextField05 As String
+    Public SavedTextField06 As String
+    Public SavedTextField07 As String
+    Public SavedTextField08 As String
+    Public SavedTextField09 As String
+    Public SavedTextField10 As String
+    Public SavedTextField11 As String
+    Public SavedTextField12 As String
+    Public TextField13 As String
+    Public TextField14 As String
+    Public TextField15 As String
+    Public TextField16 As String
+    Public TextField17 As String
+    Public TextField18 As String
+    Public TextField19 As String
+    Public TextField20 As String
+    Public TextField21 As String
+    Public TextField22 As String
+    Public TextField23 As String
+    Public TextField24 As String
+    Public FlagCounter As Integer
+    Public IsFirstRun As Boolean
+    Public IsLicensed As Boolean
+    Public ShowGridLines As Boolean
+    Public ShowLegend As Boolean
+    Public IsDirty As Boolean
+    Public IsCalculating As Boolean
+    Public SettingsFilePath As String
+    Public ProfileName As String
+    Public PlotScaleX As Single
+    Public PlotScaleY As Single
+    Public SavedIntegerSetting As Integer
+    Public IsSavedFlagSet As Boolean
+    Public ReportTitle As String
+    Public AxisMinX As Single
+    Public AxisMaxX As Single
+    Public AxisMinY As Single
+    Public AxisMaxY As Single
+    Public ZoomFactor As Single
+    Public PanOffsetX As Single
+    Public PanOffsetY As Single
+    Public LineWidth As Single
+    Public MarkerSize As Single
+    Public LabelFontSize As Single
+    Public TickSpacing As Single
+    Public GridSpacing As Single
+    ''' <summary>
+    ''' Message number for WM_SETREDRAW. A wParam of 1 turns painting on and 0 turns it off.
+    ''' </summary>
+    Private Const WM_SETREDRAW As Integer = 11
+    <System.Runtime.InteropServices.DllImport("user32", _
+        EntryPoint:="SendMessageA", ExactSpelling:=True, _
+        CharSet:=System.Runtime.InteropServices.CharSet.Ansi, SetLastError:=True)> _
+    Public Function SendMessage(ByVal hWnd As Integer, _
+        ByVal wMsg As Integer, _
+        ByVal wParam As Integer, _
+        ByVal lParam As Integer) As Integer
+    End Function
+
+    Public BoxedTrue As Object = True
+    <System.Runtime.InteropServices.DllImport("GDI32.DLL", CharSet:=System.Runtime.InteropServices.CharSet.Auto, SetLastError:=True, _
+      EntryPoint:="BitBlt")> Public Function BitBlt( _
+          ByVal hdcDest As System.IntPtr, ByVal nXDest As Integer, ByVal nYDest As Integer, ByVal nWidth As Integer, ByVal nHeight As Integer, _
+          ByVal hdcSrc As System.IntPtr, ByVal nXSrc As Integer, ByVal nYSrc As Integer, ByVal dwRop As System.Int32) As Boolean
+    End Function
+
+    ''' <summary>
+    ''' Turns painting back on after SuspendRedraw. Until this runs, the control does not repaint.
+    ''' </summary>
+    Public Sub EnableRedraw( _
+        ByVal ctl As Control, _
+        ByVal refreshNow As Boolean)
+
+        SendMessage(ctl.Handle, _
+            WM_SETREDRAW, 1, 0)
+        If (refreshNow) Then
+            ctl.Refresh()
+            ' Setting TopMost on and then straight off raises the form to the top of the normal
+            ' window order without leaving it topmost.
+            If (TypeOf (ctl) Is Form) Then
+                Dim targetForm As Form = CType(ctl, Form)
+                targetForm.TopMost = True
+                targetForm.TopMost = False
+            End If
+        End If
+    End Sub
+
+    Public Sub SuspendRedraw( _
+        ByVal ctl As Control)
+
+        ' CInt(False) is 0 in Visual Basic, so this sends wParam 0 and painting stops until
+        ' EnableRedraw.
+        SendMessage(ctl.Handle, _
+            WM_SETREDRAW, CInt(False), 0)
+    End Sub
+
+    Public Sub SaveSettings()
+        Try
+            Dim filePath As String = SettingsFilePath
+            ' The old file is deleted first because OpenOrCreate does not truncate, so a shorter
+            ' new file would keep stale trailing bytes.
+            If File.Exists(filePath) Then File.Delete(filePath)
+
+            If Not Directory.Exists(System.Environment.GetFolderPath( _
+                Environment.SpecialFolder.Personal) & "\ACI ProSim Thermo") Then _
+                Directory.CreateDirectory(System.Environment.GetFolderPath( _
+                Environment.SpecialFolder.Personal) & "\ACI ProSim Thermo")
+            ' The write order is the file layout: 11 strings, two Singles, an Int32, then one more
+            ' string. LoadSettings must read in exactly this order. Write throws on a Nothing
+            ' string, so every text field must be set before saving.
+            Using writer As New BinaryWriter(File.Open(filePath, FileMode.OpenOrCreate, FileAccess.Write))
+                writer.Write(SavedTextField01)
+                writer.Write(SavedTextField02)
+                writer.Write(SavedTextField03)
+                writer.Write(SavedTextField04)
+                writer.Write(SavedTextField05)
+                writer.Write(SavedTextField06)
+                writer.Write(SavedTextField07)
+                writer.Write(SavedTextField08)
+                writer.Write(SavedTextField09)
+                writer.Write(SavedTextField10)
+                writer.Write(SavedTextField11)
+                writer.Write(PlotScaleX) 'user graph line thickness
+                writer.Write(PlotScaleY) 'user phase line thickness
+                writer.Write(SavedIntegerSetting) 'user update time
+                ' Written last because LoadSettings treats it as optional and reads it only when
+                ' bytes remain.
+                writer.Write(SavedTextField12)
+            End Using
+        Catch ex As Exception
+            MsgBox("Failed to save User Settings: " & ex.Message)
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Returns True when the file is missing (current values are kept) or when it is read fully.
+    ''' Returns False on any read error, such as a truncated file, and fields read before the error
+    ''' keep their new values.
+    ''' </summary>
+    Public Function LoadSettings() As Boolean
+        Try
+            Dim filePath As String = SettingsFilePath
+            If File.Exists(filePath) Then
+
+                Using reader As New BinaryReader(File.Open(filePath, FileMode.Open, FileAccess.Read, FileShare.Read))
+                    SavedTextField01 = reader.ReadString()
+                    SavedTextField02 = reader.ReadString()
+                    SavedTextField03 = reader.ReadString()
+                    SavedTextField04 = reader.ReadString()
+                    SavedTextField05 = reader.ReadString()
+                    SavedTextField06 = reader.ReadString()
+                    SavedTextField07 = reader.ReadString()
+                    SavedTextField08 = reader.ReadString()
+                    SavedTextField09 = reader.ReadString()
+                    SavedTextField10 = reader.ReadString()
+                    SavedTextField11 = reader.ReadString()
+                    PlotScaleX = reader.ReadSingle() 'line thickness
+                    PlotScaleY = reader.ReadSingle() 'phase line thickness
+                    SavedIntegerSetting = reader.ReadInt32() 'update time
+                    If reader.BaseStream.Position < reader.BaseStream.Length Then SavedTextField12 = reader.ReadString()
+                End Using
+
+            End If
+            Return True
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
+	''' <summary>
+	''' Returns 0 for Nothing, empty or non-numeric text. Parsing uses the current culture's number
+	''' format.
+	''' </summary>
+	Public Function ParseFloatOrZero(ByVal text As String) As Single
+		Dim result As Single
+		If Not Single.TryParse(text, result) Then
+			result = 0F
+            Return result
+		End If
+        Return result
+	End Function
+
+End Module

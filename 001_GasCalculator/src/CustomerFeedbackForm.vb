@@ -1,0 +1,58 @@
+Imports ACI_Message_Box
+
+Public Class CustomerFeedbackForm
+    Private Sub AciLogo_Click(sender As Object, e As EventArgs) Handles AciLogo.Click
+        System.Diagnostics.Process.Start("https://www.vendor.example/")
+    End Sub
+
+    Private Sub cmdCancel_Click(sender As Object, e As EventArgs) Handles cmdCancel.Click
+        Me.Close()
+    End Sub
+
+    Private Sub cmdSubmit_Click(sender As Object, e As EventArgs) Handles cmdSubmit.Click
+        Try
+            Dim strendMessage As String = "mailto:feedback@vendor.example?"
+            strendMessage += "subject=Customer Feedback Submission for " & Me.lblProduct.Text
+            strendMessage += "&body=Product: " & Me.lblProduct.Text & "%0d%0A"
+            strendMessage += "Version: " & Me.lblProductVersion.Text & "%0d%0A"
+            strendMessage += "Date: " & Me.lblDate.Text & "%0d%0A"
+            If Me.optBug.Checked = True Then
+                strendMessage += "Category: Bug/Error%0d%0A"
+            ElseIf Me.optFeature.Checked = True Then
+                strendMessage += "Category: Feature%0d%0A"
+            ElseIf Me.optHelp.Checked = True Then
+                strendMessage += "Category: Help%0d%0A"
+            Else
+                ' Reached for Other and also when no option is checked.
+                strendMessage += "Category: Other%0d%0A"
+            End If
+
+            strendMessage += "%0d%0A"
+
+            ' A mailto body needs line breaks written as %0d%0A; a raw CRLF would break the URI.
+            Me.txtMessage.Text = Me.txtMessage.Text.Replace(vbCrLf, "%0d%0A")
+            Me.txtMessage.Text = Me.txtMessage.Text.Replace("""", "'") 'Replaces " with '
+            strendMessage += Me.txtMessage.Text
+            strendMessage += "%0d%0A%0d%0A"
+            strendMessage += "Please feel free to attach any relevant pictures/files to this email."
+            ' The mailto URI goes to the default mail handler; if none is registered this throws
+            ' and the dialog stays open.
+            System.Diagnostics.Process.Start(strendMessage)
+            Me.Close()
+        Catch ex As Exception
+            Dim objMsgBox As New ACIMsgBox
+            objMsgBox.Display("An error occurred creating the message: " & ex.Message, MsgBoxStyle.OkOnly, "eRCM Viewer", "", "Ok", "", Nothing, Nothing)
+
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Replaces the designer placeholder texts; the product name also feeds the mail subject, and
+    ''' the date follows the current culture's short format.
+    ''' </summary>
+    Private Sub frmCustomerFeedback_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Me.lblProduct.Text = "eRCM Thermo"
+        Me.lblProductVersion.Text = My.Application.Info.Version.ToString
+        Me.lblDate.Text = Date.Now.ToShortDateString
+    End Sub
+End Class

@@ -1,0 +1,481 @@
+Imports NORLETEC_Message_Box
+Imports UnitConversion
+
+
+Partial Public Class MainForm
+    Inherits System.Windows.Forms.Form
+
+
+#Region "Local Variables"
+
+    Dim _isRestoringState As Boolean
+    Dim _currentProcessIndex As Integer
+
+#End Region
+
+#Region "Controls"
+
+#End Region
+
+
+#Region "Flash Side Stream Inputs"
+
+    Private Sub OnFlashButtonClick(sender As Object, e As EventArgs) Handles mnuFlashSideStreamInput.Click
+
+        FlashSideStream()
+
+    End Sub
+
+    Private Sub FlashSideStream(Optional silent As Boolean = False)
+        Dim Count As Integer
+        Dim RTNVal As Single
+        Dim gasCount As Integer
+
+        Dim NORLETECMsgBox1 As New NORLETECMsgBox
+
+        Dim INComp(30) As String
+        Dim INAmt(30) As Double
+
+        If Not AppUtilities.ShowGridLines Then
+            Exit Sub
+        End If
+
+
+        If Not silent Then
+            If NORLETECMsgBox1.Display("Flash Side Stream gas input and replace input with flashed vapor amounts?",
+                            vbYesNo, "eRCM Thermo", "Yes", "No") = vbNo Then
+                Exit Sub
+            End If
+        End If
+
+
+        'Initialize stream calculator
+        Dim SFAStreamDll As New SFAStreamCalculator.SFAStreamCalculator
+
+        SFAStreamDll.FlashIsLLV = True
+
+        'Check that total mole% from input cell is 100%
+        ' RTNVal, which is the sum of all input mole%'s, must not exceed limits
+        For Count = 0 To gridGases.RowCount - 1
+            RTNVal = RTNVal + AppUtilities.ParseFloatOrZero(gridGases.Item(6, Count).Value)
+        Next
+
+        ' Sums from 98 to 101 are accepted and later scaled to 100. In silent mode this check does
+        ' not stop the flash.
+        If (RTNVal > 101 Or RTNVal < 98) And Not silent Then
+            NORLETECMsgBox1 = New NORLETECMsgBox
+            NORLETECMsgBox1.Display("Side Stream input not close enough to 100%.", vbOKOnly, "eRCM Thermo", "", "Ok")
+            Exit Sub
+        End If
+
+
+        'Build component array of existing input gases
+        For Count = 0 To gridGases.RowCount - 1
+            ' Only rows with a positive side-stream amount are sent, in grid row order. Water is
+            ' therefore seen as first only when it is the first positive row.
+            If AppUtilities.ParseFloatOrZero(gridGases.Item(6, Count).Value) > 0 Then
+
+
+                If gasCount > 30 And Not silent Then
+                    NORLETECMsgBox1 = New NORLETECMsgBox
+                    NORLETECMsgBox1.Display("Maximum number of allowed gases (" & 30 & ") exceeded for Side Stream gas! Cannot flash.", vbOKOnly, "eRCM Thermo", "", "Ok")
+                    Exit Sub
+                End If
+
+
+                INComp(gasCount) = CStr(gridGases.Item(9, Count).Value)
+                INAmt(gasCount) = AppUtilities.ParseFloatOrZero(gridGases.Item(6, Count).Value)
+
+                gasCount = gasCount + 1
+
+            End If
+        Next
+
+        'Redimension input variables to proper sizes
+        ReDim Preserve INComp(gasCount - 1)
+        ReDim Preserve INAmt(gasCount - 1)
+
+
+        'Water (CAS 7732-18-5) listed first means the amounts are wet concentrations
+        Dim hasWater As Boolean = False
+        ' Water listed first means the amounts are wet: the water ID is dropped from the ID list
+        ' but its amount is kept. So INAmt ends one entry longer than INComp; for example, water 2
+        ' and methane 98 give IDs {methane} and amounts {2, 98}.
+        If INComp(0) = "7732-18-5" Then
+
+            hasWater = True
+
+            'Move all compounds
+            For Count = 1 To INComp.Count - 1
+                INComp(Count - 1) = INComp(Count)
+            Next Count
+
+            ReDim Preserve INComp(INComp.Length - 2)
+
+        End If
+
+
+        'Adjust component amounts all components together equal 100%
+
+
+        'If not 100, then assume the possible flow sum has been added up, thus
+        'normalize each value
+        If RTNVal <> 100 Then
+            ' Normalizes to 100%, water amount included. For example, with a sum of 99.0, an
+            ' amount of 49.5 becomes 50.0. RTNVal is a Single, so a sum near 100 may still pass
+            ' through here with a factor of about 1.
+            For Count = 0 To INAmt.Length - 1
+                If INAmt(Count) > 0 Then
+                    INAmt(Count) = INAmt(Count) / RTNVal * 100
+                End If
+            Next Count
+        End If
+
+        'Use correct input (wet or dry concentrations)
+        If Not hasWater Then
+            SFAStreamDll.SetDryCompoundIDs(INComp)
+            SFAStreamDll.SetDryCompoundAmounts(INAmt)
+        Else
+            SFAStreamDll.SetDryCompoundIDs(INComp)
+            SFAStreamDll.SetWetCompoundAmounts(INAmt)
+        End If
+
+        'Set property inputs (units are assumed according to default unit selection from SFA Interface)
+        SFAStreamDll.CalculationTemperature = PressureUnit.Convert(SideStreamSuctionTempConverter.ReturnValue, UnitTypeEnum.TypeTemperature, "deg F", "K")
+        ' Flash pressure has a floor of 0.1 atm, so a zero or negative converted pressure never
+        ' reaches the calculator.
+        SFAStreamDll.CalculationPressure = Math.Max(CDbl(PressureUnit.Convert(DesignPressureUnit.ReturnValue, UnitTypeEnum.TypePressure, "psiG", "atm")), 0.1)
+
+        'Set relative humidity if selected
+        If cmbRelHumidity.SelectedIndex <> cmbRelHumidity.Items.Count - 1 AndAlso Val(cmbRelHumidity.Text) > 0 Then
+            If optDetailed.Checked Then
+                If Not TrySetRelativeHumidity(SFAStreamDll, SideStreamSuctionTempConverter.ReturnValue, DesignPressureUnit.ReturnValue, Val(cmbRelHumidity.Text)) Then
+                    ShowError("[WARN] Failed to set relative humidity @ side stream conditions; input gas may already contain liquid. ")
+                End If
+            Else
+                ' This path takes a fraction, for example 60 becomes 0.6. The detailed path takes
+                ' the percent as entered. A failure only warns, and the flash still runs.
+                If Not TrySetHumidityAmounts(SFAStreamDll, Val(cmbRelHumidity.Text) * 0.01, SideStreamSuctionTempConverter.ReturnValue, DesignPressureUnit.ReturnValue) Then
+                    ShowError("[WARN] Failed to set relative humidity @ side stream conditions; input gas may already contain liquid. ")
+                End If
+            End If
+        End If
+
+        'Flash SFA
+        Try
+            SFAStreamDll.TPFlash()
+        Catch ex As Exception
+            If Not silent Then
+                NORLETECMsgBox1 = New NORLETECMsgBox
+                NORLETECMsgBox1.Display("Failed to flash side stream input!", vbOKOnly, "eRCM Thermo", "", "Ok")
+            End If
+            Cursor = Cursors.Default
+
+            Exit Sub
+        End Try
+
+        'If vapor amount is 0, then stop control
+        If SFAStreamDll.VaporRatio <= 0 Then
+            If Not silent Then
+                NORLETECMsgBox1 = New NORLETECMsgBox
+                NORLETECMsgBox1.Display("100% Liquid Dropout at side stream conditions!", vbOKOnly, "eRCM Thermo", "", "Ok")
+            End If
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
+
+        Dim OutAmounts() As Double
+        Dim OutCompIDs() As String
+
+        'Retrieve flashed amounts
+        Dim ErrNum As Integer
+        ' If reading the results fails, ErrNum stays 1 and the grid is left untouched without a
+        ' message.
+        Try
+            OutAmounts = SFAStreamDll.GasAmounts
+            ReDim OutCompIDs(SFAStreamDll.Compounds.Count - 1)
+            For Count = 0 To SFAStreamDll.Compounds.Count - 1
+                OutCompIDs(Count) = SFAStreamDll.Compounds(Count).CASRegistryNumber
+            Next
+        Catch ex As Exception
+            ErrNum = 1
+        End Try
+
+        'Assign flashed vapor amounts to Input grid.  Only update amounts which match
+        'the input CAS Registry numbers
+        If ErrNum = 0 Then
+            ' Only rows whose CAS in column 9 matches an output compound are overwritten. Other
+            ' rows keep their previous amounts. Values are written to three decimals, for example
+            ' 12.34567 becomes "12.346".
+            For compIndex As Integer = 0 To OutCompIDs.Count - 1
+                For Count = 0 To gridGases.RowCount - 1
+
+                    If gridGases.Item(9, Count).Value = OutCompIDs(compIndex) Then
+
+                        gridGases.Item(6, Count).Value = _
+                            Format(OutAmounts(compIndex), "####0.000")
+
+                        Exit For
+                    End If
+                Next
+            Next
+        End If
+
+    End Sub
+
+#End Region
+
+    Private Sub OnProcessNumChanged(sender As Object, e As EventArgs) Handles cmbProcessNum.SelectedIndexChanged
+
+        _currentProcessIndex = cmbProcessNum.SelectedIndex
+
+        chkLinkProcesses.Visible = cmbProcessNum.SelectedIndex > 0
+
+        If _isInitialized2 Then
+            If Not AppUtilities.CheckLicense() And cmbProcessNum.SelectedIndex > 0 Then
+                Dim NORLETECMsgBox1 As New NORLETECMsgBox
+                NORLETECMsgBox1.Display("Multiple processes are disabled for non-licensed users. Please contact NORLETEC to enable this feature.", vbOKOnly, "NORLETEC", "", "Ok")
+                ' Setting the index back to 0 raises this handler again, which then saves the
+                ' current process and restores process 0.
+                cmbProcessNum.SelectedIndex = 0
+                Exit Sub
+            End If
+
+            ' Clearing the flag makes any re-entry into this handler skip the save and restore.
+            ' The old process must be saved before _selectedProcessIndex is overwritten.
+            _isInitialized2 = False
+
+            SaveProcessState(_selectedProcessIndex)
+            _selectedProcessIndex = cmbProcessNum.SelectedIndex
+            RestoreProcessState(_selectedProcessIndex)
+            _isInitialized2 = True
+
+            ViewProcess_Pure()
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' The plot-series fields are reused as storage. Names and Values hold CAS and column 3
+    ''' amounts, Units and Factors hold CAS and column 6 amounts, and Limits and Descriptions hold
+    ''' column 8 and the last column. Each list is packed from slot 0 with positive rows only, and
+    ''' .Names.Count caps all three.
+    ''' </summary>
+    Private Sub SaveProcessState(processIndex As Integer)
+        Dim count, slot As Integer
+        With AppUtilities.PlotSeries(processIndex)
+            ' Everything is cleared first so a shorter list does not leave entries from an earlier
+            ' save.
+            For count = 0 To .Names.Count - 1
+                .Names(count) = ""
+                .Values(count) = 0
+                .Units(count) = ""
+                .Factors(count) = 0
+                .Limits(count) = 0
+                .Descriptions(count) = ""
+            Next
+
+            slot = 0
+            For count = 0 To gridGases.RowCount - 1
+                If AppUtilities.ParseFloatOrZero(gridGases(3, count).Value) > 0 Then
+                    .Names(slot) = gridGases(9, count).Value
+                    .Values(slot) = AppUtilities.ParseFloatOrZero(gridGases(3, count).Value)
+                    slot = slot + 1
+                    If slot > .Names.Count - 1 Then Exit For
+                End If
+            Next
+
+            slot = 0
+            For count = 0 To gridGases.RowCount - 1
+                If AppUtilities.ParseFloatOrZero(gridGases(6, count).Value) > 0 Then
+                    .Units(slot) = gridGases(9, count).Value
+                    .Factors(slot) = AppUtilities.ParseFloatOrZero(gridGases(6, count).Value)
+                    slot = slot + 1
+                    If slot > .Names.Count - 1 Then Exit For
+                End If
+            Next
+
+            slot = 0
+            For count = 0 To gridGases.RowCount - 1
+                If AppUtilities.ParseFloatOrZero(gridGases(8, count).Value) > 0 Then
+                    AppUtilities.PlotSeries(processIndex).Limits(slot) = AppUtilities.ParseFloatOrZero(gridGases(8, count).Value)
+                    AppUtilities.PlotSeries(processIndex).Descriptions(slot) = gridGases(gridGases.ColumnCount - 1, count).Value
+                    slot = slot + 1
+                    If slot > .Names.Count - 1 Then Exit For
+                End If
+            Next
+
+            ' Precision holds the humidity combo index, not a precision.
+            .Precision = cmbRelHumidity.SelectedIndex
+
+            ' Flows are stored in fixed units: row 0 in lb/hr and row 1 in MMscfd.
+            ' RestoreProcessState converts them back to the current display units.
+            .MaxX = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(3, 0).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.SavedTextField02, "lb/hr")
+            .MinX = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(3, 1).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.SavedTextField01, "MMscfd")
+            .MaxY = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(6, 0).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.SavedTextField02, "lb/hr")
+            .MinY = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(6, 1).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.SavedTextField01, "MMscfd")
+            .OffsetY = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(4, 0).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.SavedTextField02, "lb/hr")
+            .OffsetX = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(4, 1).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.SavedTextField01, "MMscfd")
+
+            .Tolerance = ucATMPress.ReturnValue
+            .Spacing = PressureUnit.ReturnValue
+            .Margin = DesignPressureUnit.ReturnValue
+            .PenWidth = TemperatureUnit.ReturnValue
+            .Scale = ucCooler.ReturnValue
+            .DashLength = SideStreamSuctionTempConverter.ReturnValue
+        End With
+    End Sub
+    ''' <summary>
+    ''' _isRestoringState is set for the whole restore. Columns 3 and 6 are blanked first, then
+    ''' refilled by matching CAS in column 9. Stored entries with no matching row are dropped.
+    ''' Column 8 is not restored here.
+    ''' </summary>
+    Private Sub RestoreProcessState(processIndex As Integer)
+        Dim count, row As Integer
+        With AppUtilities.PlotSeries(processIndex)
+            _isRestoringState = True
+            For count = 0 To gridGases.RowCount - 1
+                gridGases.Item(3, count).Value = ""
+                gridGases.Item(6, count).Value = ""
+            Next
+            For count = 0 To .Names.Count - 1
+                If .Names(count) <> "" Then
+                    For row = 0 To gridGases.RowCount - 1
+                        If .Names(count) = gridGases.Item(9, row).Value Then
+                            gridGases.Item(3, row).Value = .Values(count)
+                            Exit For
+                        End If
+                    Next
+                End If
+            Next
+            For count = 0 To .Units.Count - 1
+                If .Units(count) <> "" Then
+                    For row = 0 To gridGases.RowCount - 1
+                        If .Units(count) = gridGases.Item(9, row).Value Then
+                            gridGases.Item(6, row).Value = .Factors(count)
+                            Exit For
+                        End If
+                    Next
+                End If
+            Next
+
+            cmbRelHumidity.SelectedIndex = .Precision
+
+            chkLinkProcesses.Checked = .ShowGrid
+            ' A linked process other than 0 gets column 3 from LoadProcess rather than from its
+            ' own saved values.
+            If .ShowGrid And processIndex <> 0 Then
+                For count = 0 To gridGases.RowCount - 1
+                    gridGases.Item(3, count).Value = ""
+                Next
+                LoadProcess(processIndex)
+            Else
+                PressureUnit.LockText = False
+                PressureUnit.TextBackColor = Color.White
+                TemperatureUnit.LockText = False
+                TemperatureUnit.TextBackColor = Color.White
+                gridGases.Columns(3).ReadOnly = False
+                For count = 0 To gridGases.Rows.Count - 1
+                    gridGases(3, count).Style.BackColor = Color.White
+                Next
+
+                ' Flow row 0 is editable only in mass-flow mode and row 1 only in volume-flow
+                ' mode. Silver marks a read-only cell.
+                gridFlowDropout(3, 0).ReadOnly = Not mnuMassFlowMode.Checked
+                If gridFlowDropout(3, 0).ReadOnly Then
+                    gridFlowDropout(3, 0).Style.BackColor = Color.Silver
+                Else
+                    gridFlowDropout(3, 0).Style.BackColor = Color.White
+                End If
+                gridFlowDropout(3, 1).ReadOnly = Not mnuVolFlowMode.Checked
+                If gridFlowDropout(3, 1).ReadOnly Then
+                    gridFlowDropout(3, 1).Style.BackColor = Color.Silver
+                Else
+                    gridFlowDropout(3, 1).Style.BackColor = Color.White
+                End If
+            End If
+            ' Linked processes keep the column 3 flows set by LoadProcess.
+            If Not .ShowGrid Then
+                gridFlowDropout(3, 0).Value = Format(PressureUnit.Convert(.MaxX, UnitTypeEnum.TypeFlowRate, "lb/hr", AppUtilities.SavedTextField02), "###########0.00")
+                gridFlowDropout(3, 1).Value = Format(PressureUnit.Convert(.MinX, UnitTypeEnum.TypeFlowRate, "MMscfd", AppUtilities.SavedTextField01), "###########0.00")
+            End If
+            gridFlowDropout(4, 0).Value = Format(PressureUnit.Convert(.OffsetY, UnitTypeEnum.TypeFlowRate, "lb/hr", AppUtilities.SavedTextField02), "###########0.00")
+            gridFlowDropout(4, 1).Value = Format(PressureUnit.Convert(.OffsetX, UnitTypeEnum.TypeFlowRate, "MMscfd", AppUtilities.SavedTextField01), "###########0.00")
+
+            ' The converter's range is widened first so the stored value lies within it when
+            ' assigned.
+            If .Spacing < PressureUnit.Min Then PressureUnit.Min = .Spacing
+            If .Spacing > PressureUnit.Max Then PressureUnit.Max = .Spacing
+            PressureUnit.ReturnValue = .Spacing
+
+            If .Margin < DesignPressureUnit.Min Then DesignPressureUnit.Min = .Margin
+            If .Margin > DesignPressureUnit.Max Then DesignPressureUnit.Max = .Margin
+            DesignPressureUnit.ReturnValue = .Margin
+
+            TemperatureUnit.ReturnValue = .PenWidth
+            ucCooler.ReturnValue = .Scale
+
+            SideStreamSuctionTempConverter.ReturnValue = .DashLength
+
+            _isRestoringState = False
+
+        End With
+    End Sub
+    ''' <summary>
+    ''' Only acts when the current cell is in column 3 or 6, and then blanks that whole column.
+    ''' </summary>
+    Private Sub OnGasGridCellClick(sender As Object, e As EventArgs) Handles mnuClear.Click
+        If Not (gridGases.CurrentCell.ColumnIndex <> 3 And _
+                gridGases.CurrentCell.ColumnIndex <> 6) Then
+            Dim count As Integer
+            For count = 0 To gridGases.Rows.Count - 1
+                gridGases.Item(gridGases.CurrentCell.ColumnIndex, count).Value = ""
+            Next
+            ViewProcess_Pure()
+        End If
+    End Sub
+
+    Private Sub OnWebsiteLinkClicked(sender As Object, e As EventArgs) Handles PictureBox2.DoubleClick
+        Process.Start("https://www.compressor-services.example/")
+    End Sub
+
+    Private Sub OnAboutClick(sender As Object, e As EventArgs) Handles PictureBox1.Click
+        Dim NORLETECMsgBox1 As New NORLETECMsgBox
+        Dim sMsg As String = "Simulis Thermodynamics is a calculation server for" & ControlChars.NewLine
+        sMsg = sMsg & "thermophysical properties and phase equilibria" & ControlChars.NewLine
+        sMsg = sMsg & "calculations on pure components and mixtures." & ControlChars.NewLine & ControlChars.NewLine
+        sMsg = sMsg & "Learn more at: http://www.prosim.net/en/"
+        ' The second button, "Website", returns vbNo.
+        If NORLETECMsgBox1.Display(sMsg, vbYesNo, "eRCM Thermo", "Ok", "Website") = vbNo Then
+            Process.Start("http://www.prosim.net/en/")
+        End If
+    End Sub
+
+    Private Sub OnRecalculateClick(sender As Object, e As EventArgs) Handles mnuFlashSSInput_TableMenu.Click
+        FlashSideStream()
+    End Sub
+
+    Private Sub OnOptionsClick(sender As Object, e As EventArgs) Handles mnuPsvsPdTable.Click
+        'Opens pressure table menu
+
+        Dim PsvsPdTable_i As New OptionsDialog
+
+        PsvsPdTable_i.ShowDialog(Me)
+
+        ViewProcess_Pure()
+    End Sub
+
+    Private Sub RestoreColumnWidths(sender As Object, e As EventArgs) Handles mnuResetColWidths.Click
+        Dim Count As Integer
+
+        For Count = 0 To gridGases.Columns.Count - 1
+            ' The saved width arrays need at least as many entries as the grids have columns.
+            gridGases.Columns(Count).Width = _gasColumnWidths(Count)
+        Next
+        For Count = 0 To gridResults.Columns.Count - 1
+            gridResults.Columns(Count).Width = _resultColumnWidths(Count)
+        Next
+    End Sub
+
+
+End Class
