@@ -63,7 +63,7 @@ Partial Class AboutForm
         '
         'pbProSim
         '
-        Me.pbProSim.BackgroundImage = Global.GasCalculator.ThermoResources.ProSim
+        Me.pbProSim.BackgroundImage = Global.GasCalculator.ThermoResources.GalbeRia
         Me.pbProSim.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
         Me.pbProSim.Cursor = System.Windows.Forms.Cursors.Hand
         Me.pbProSim.Location = New System.Drawing.Point(408, 493)

@@ -99,7 +99,7 @@ Partial Public Class ConversionSettingsForm
         UpdateEstimatedFileSize()
     End Sub
 
-    Private Sub CancelOnEscape(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub CancelOnEscape(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         ' Escape only sets the flag; nothing here closes the form.
         If e.KeyCode = Keys.Escape Then _cancelRequested = True

@@ -20,7 +20,7 @@ Partial Public Class ConversionSettingsForm
     Private _stageData As AppUtilities.ProfileConfig
     Private _cancelRequested As Boolean
 
-    Private Sub OnFormLoad(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub OnFormLoad(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         If AppUtilities.SavedTextField03.ToUpper() = "PSIG" Then
             lblStg1IdealDeltaPress.Text = "(Ideally from 1 to 20 psi)"
         Else
@@ -30,15 +30,15 @@ Partial Public Class ConversionSettingsForm
         lblStg3IdealDeltaPress.Text = lblStg1IdealDeltaPress.Text
         ' Each pressure control gets the main form's atmospheric pressure, which the psiG-to-atm
         ' conversions below need.
-        ucStg1PsMin.AtmPressure = MyRoot.Forms2.MainForms.ucATMPress.ReturnValue
-        ucStg1PsMax.AtmPressure = MyRoot.Forms2.MainForms.ucATMPress.ReturnValue
-        ucStg1PdMax.AtmPressure = MyRoot.Forms2.MainForms.ucATMPress.ReturnValue
-        ucStg2PsMin.AtmPressure = MyRoot.Forms2.MainForms.ucATMPress.ReturnValue
-        ucStg2PsMax.AtmPressure = MyRoot.Forms2.MainForms.ucATMPress.ReturnValue
-        ucStg2PdMax.AtmPressure = MyRoot.Forms2.MainForms.ucATMPress.ReturnValue
-        ucStg3PsMin.AtmPressure = MyRoot.Forms2.MainForms.ucATMPress.ReturnValue
-        ucStg3PsMax.AtmPressure = MyRoot.Forms2.MainForms.ucATMPress.ReturnValue
-        ucStg3PdMax.AtmPressure = MyRoot.Forms2.MainForms.ucATMPress.ReturnValue
+        ucStg1PsMin.AtmPressure = My.Forms.MainForm.ucATMPress.ReturnValue
+        ucStg1PsMax.AtmPressure = My.Forms.MainForm.ucATMPress.ReturnValue
+        ucStg1PdMax.AtmPressure = My.Forms.MainForm.ucATMPress.ReturnValue
+        ucStg2PsMin.AtmPressure = My.Forms.MainForm.ucATMPress.ReturnValue
+        ucStg2PsMax.AtmPressure = My.Forms.MainForm.ucATMPress.ReturnValue
+        ucStg2PdMax.AtmPressure = My.Forms.MainForm.ucATMPress.ReturnValue
+        ucStg3PsMin.AtmPressure = My.Forms.MainForm.ucATMPress.ReturnValue
+        ucStg3PsMax.AtmPressure = My.Forms.MainForm.ucATMPress.ReturnValue
+        ucStg3PdMax.AtmPressure = My.Forms.MainForm.ucATMPress.ReturnValue
         ' Tables are numbered 1 to 9, and slot 0 is allocated but never filled.
         ReDim _stageData.Grids(9)
         cmbNumStages.SelectedIndex = 0

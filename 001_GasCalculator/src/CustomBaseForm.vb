@@ -21,7 +21,7 @@ Public Class CustomBaseForm
 
     Private Sub frmCustomBase_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
-        ucBasePressure.AtmPressure = MainForms.ucATMPress.ReturnValue
+        ucBasePressure.AtmPressure = My.Forms.MainForm.ucATMPress.ReturnValue
 
         'set bases
         ucBaseTemp.DisplayUnit = SavedTextField05

@@ -26,7 +26,7 @@ Public Class LicenseForm
 
         'User accepted terms
         'Save key to registry
-        Dim rkSoftware As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\NORLETEC ProSim Thermo\", True)
+        Dim rkSoftware As RegistryKey = Registry.CurrentUser.OpenSubKey(AppUtilities.RegistryKeyPath, True)
         rkSoftware.SetValue("LicenseAccept", "1")
         rkSoftware.Close()
 

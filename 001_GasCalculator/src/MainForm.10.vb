@@ -123,7 +123,7 @@ Partial Public Class MainForm
         gridGases(j, 14).Value = 0.7
         gridGases(j, 17).Value = 0.02
         gridGases(j, 18).Value = 1.6
-        Call UpdateComposition()
+        Call Recalculate()
         AppUtilities.BoxedTrue = True
     End Sub
 
@@ -144,7 +144,7 @@ Partial Public Class MainForm
         gridGases(j, 16).Value = 1
         gridGases(j, 17).Value = 1
         gridGases(j, 18).Value = 1
-        Call UpdateComposition()
+        Call Recalculate()
         AppUtilities.BoxedTrue = True
     End Sub
 
@@ -172,7 +172,7 @@ Partial Public Class MainForm
         gridGases(j, 16).Value = 0
         gridGases(j, 17).Value = 0
         gridGases(j, 18).Value = 0.11
-        Call UpdateComposition()
+        Call Recalculate()
         AppUtilities.BoxedTrue = True
     End Sub
 
@@ -189,7 +189,7 @@ Partial Public Class MainForm
         gridGases(j, 14).Value = 100
         ' The same humidity index that save writes as 20.
         cmbRelHumidity.SelectedIndex = 20
-        Call UpdateComposition()
+        Call Recalculate()
         AppUtilities.BoxedTrue = True
     End Sub
 
@@ -205,7 +205,7 @@ Partial Public Class MainForm
         Next
         gridGases(j, 16).Value = 100
         cmbRelHumidity.SelectedIndex = 20
-        Call UpdateComposition()
+        Call Recalculate()
         AppUtilities.BoxedTrue = True
     End Sub
 
@@ -221,7 +221,7 @@ Partial Public Class MainForm
         Next
         ' Row 28 is used, so the grid needs at least 29 rows.
         gridGases(j, 28).Value = 100
-        Call UpdateComposition()
+        Call Recalculate()
         AppUtilities.BoxedTrue = True
     End Sub
 
@@ -271,7 +271,7 @@ Partial Public Class MainForm
                 cmbRelHumidity.SelectedIndex = reader.ReadInt32
             End Using
 
-            Call UpdateComposition()
+            Call Recalculate()
         Catch ex As Exception
             Dim aciBox As New ACIMsgBox
             aciBox.Display("Failed to import file: " & ex.Message, MsgBoxStyle.OkOnly, "eRCM Thermo", "", "Ok", "", Nothing, Nothing)
@@ -300,7 +300,7 @@ Partial Public Class MainForm
         AppUtilities.ApplyConvergenceCriterion(AppUtilities.TertiaryStreamCalculator)
         AppUtilities.ApplyConvergenceCriterion(AppUtilities.QuaternaryStreamCalculator)
         ' Recalculates so the results reflect the new criterion.
-        Call UpdateComposition()
+        Call Recalculate()
     End Sub
 
     Private Sub SetMedAccuracy(ByVal sender As Object, ByVal e As EventArgs) Handles mnuMedAccuracy.Click
@@ -313,7 +313,7 @@ Partial Public Class MainForm
         AppUtilities.ApplyConvergenceCriterion(AppUtilities.SecondaryStreamCalculator)
         AppUtilities.ApplyConvergenceCriterion(AppUtilities.TertiaryStreamCalculator)
         AppUtilities.ApplyConvergenceCriterion(AppUtilities.QuaternaryStreamCalculator)
-        Call UpdateComposition()
+        Call Recalculate()
     End Sub
 
     Private Sub SetLowAccuracy(ByVal sender As Object, ByVal e As EventArgs) Handles mnuLowAccuracy.Click
@@ -326,7 +326,7 @@ Partial Public Class MainForm
         AppUtilities.ApplyConvergenceCriterion(AppUtilities.SecondaryStreamCalculator)
         AppUtilities.ApplyConvergenceCriterion(AppUtilities.TertiaryStreamCalculator)
         AppUtilities.ApplyConvergenceCriterion(AppUtilities.QuaternaryStreamCalculator)
-        Call UpdateComposition()
+        Call Recalculate()
     End Sub
 
     Private Sub RecalculateGases(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick

@@ -82,6 +82,52 @@ Partial Public Class MainForm
 
     End Sub
 
+    Private Sub c93893c25efb009e2d63354ecbb95634d()
+        Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(AppUtilities.RegistryKeyPath)
+            For i = 0 To 8
+                key.SetValue("RecentFile" & (i + 1), mnuRecentFiles.DropDownItems.Item(i).Text)
+            Next
+        End Using
+    End Sub
+
+    Private Sub SetLastFolder(folder As String)
+        'Reorder list of 9 most recent places the same way as the recent files, and keep it in the registry
+        Dim items As ToolStripItemCollection = mnuRecentPlaces.DropDownItems
+        Dim i As Integer
+        For i = 0 To 8
+            If items.Item(i).Text = folder Then Exit For
+        Next
+        ' A folder already listed keeps its place; a new one goes on top.
+        If i > 8 Then
+            For i = 8 To 1 Step -1
+                items.Item(i).Text = items.Item(i - 1).Text
+            Next
+            items.Item(0).Text = folder
+        End If
+        Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(AppUtilities.RegistryKeyPath)
+            For i = 0 To 8
+                items.Item(i).Visible = items.Item(i).Text.Length >= 1
+                key.SetValue("RecentPlace" & (i + 1), items.Item(i).Text)
+            Next
+        End Using
+    End Sub
+
+    Private Sub OpenRecentFile(sender As Object, e As EventArgs) Handles mnuRecentFile1.Click, mnuRecentFile2.Click, mnuRecentFile3.Click, mnuRecentFile4.Click, mnuRecentFile5.Click, mnuRecentFile6.Click, mnuRecentFile7.Click, mnuRecentFile8.Click, mnuRecentFile9.Click
+        If AppUtilities.BoxedTrue Then
+            Dim aciBox As New ACI_Message_Box.ACIMsgBox
+            If aciBox.Display("Unsaved progress will be lost. Continue?", MsgBoxStyle.YesNo, "eRCM Thermo", "Yes", "No", "", Nothing, Nothing) = MsgBoxResult.No Then Exit Sub
+        End If
+        AppUtilities.BoxedTrue = False
+        AppUtilities.ReportTitle = CType(sender, ToolStripMenuItem).Text
+        LoadDataFile()
+    End Sub
+
+    Private Sub OpenRecentPlace(sender As Object, e As EventArgs) Handles mnuRecentPlace1.Click, mnuRecentPlace2.Click, mnuRecentPlace3.Click, mnuRecentPlace4.Click, mnuRecentPlace5.Click, mnuRecentPlace6.Click, mnuRecentPlace7.Click, mnuRecentPlace8.Click, mnuRecentPlace9.Click
+        ' The open dialog starts in the chosen folder.
+        OpenFileDialog1.InitialDirectory = CType(sender, ToolStripMenuItem).Text
+        mnuOpen.PerformClick()
+    End Sub
+
     Private Function TryOpenCommandLineFile(extension As String, fileTypeName As String) As Boolean
         'Windows is supposed to pass the name of the file it is trying to open as an argument to the program when a file is opened while
         'the program was closed from a windows context menu. This code checks for that argument, and if an appropriate file is passed,
@@ -400,12 +446,12 @@ Partial Public Class MainForm
         Try
             ' An exception here is shown but does not undo the load. The recent-file update below
             ' still runs.
-            caa505677224a6e17def1659dc2d8b57a()
+            Recalculate()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
 
-        c342a2fa767cd22c6eb9936b49653e3f4(System.IO.Path.GetDirectoryName(AppUtilities.ReportTitle))
+        SetLastFolder(System.IO.Path.GetDirectoryName(AppUtilities.ReportTitle))
         AddRecentFile(AppUtilities.ReportTitle)
 
         ' The re-save offer comes only after the file is fully loaded and added to the recent

@@ -74,11 +74,12 @@ Partial Public Class MainForm
             End If
         End With
 
+        AppUtilities.TextField14 = AppUtilities.SavedTextField02
         _isInitialized2 = bWasInitialized
 
         ' Recalculation errors are shown in a message box and not passed on to the caller.
         Try
-            Me.CalcBelterioSeparator()
+            Me.Recalculate()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -214,7 +215,7 @@ Partial Public Class MainForm
         ' Settings are saved before the recalculation, so a calculation error does not lose the
         ' new base.
         AppUtilities.SaveSettings()
-        CalcBelterioSeparator()
+        Recalculate()
     End Sub
     ''' <summary>
     ''' Clears only computed cells and the error box. In gridGases, columns 4-5 and 7-8 are blanked

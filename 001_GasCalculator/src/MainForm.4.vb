@@ -101,7 +101,7 @@ Partial Public Class MainForm
             ' gives kgmol/hr. Example: 10000 lb/hr at MW 20 gives 500 lbmol/hr, or about 226.8
             ' kgmol/hr.
             flowRate = flowRate / PressureUnit.MoleWeight / 2.20462 'kgmol/hr
-            Dim liquidDropOut() As Double = AppUtilities.PrimaryStreamCalculator.LiquidDropOut
+            Dim liquidDropOut As Double = AppUtilities.PrimaryStreamCalculator.LiquidDropOut
             AppUtilities.PrimaryStreamCalculator.CalculationFlowrate = flowRate
 
             Dim kv As Double

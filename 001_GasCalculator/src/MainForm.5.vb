@@ -92,7 +92,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub HandleEnterKeyPress(ByVal sender As Object) Handles ucCooler.EnterKeyPressed, ucSSTs.EnterKeyPressed, ucTs.EnterKeyPressed, DesignPressureUnit.EnterKeyPressed, PressureUnit.EnterKeyPressed, ucATMPress.EnterKeyPressed
+    Private Sub HandleEnterKeyPress(ByVal sender As Object) Handles ucCooler.EnterKeyPressed, SideStreamSuctionTempConverter.EnterKeyPressed, TemperatureUnit.EnterKeyPressed, DesignPressureUnit.EnterKeyPressed, PressureUnit.EnterKeyPressed, ucATMPress.EnterKeyPressed
         ' Enter moves focus forward through tab stops, into nested controls, and wraps back to the
         ' first control after the last.
         Me.SelectNextControl(sender, True, True, True, True)
@@ -126,7 +126,7 @@ Partial Public Class MainForm
     ''' Clamping runs every time one of these controls loses focus, but recalculation runs only when
     ''' _dataChanged is set, and that flag is then cleared.
     ''' </summary>
-    Private Sub HandleUnitConvertChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ucCooler.Leave, ucSSTs.Leave, ucTs.Leave, DesignPressureUnit.Leave, PressureUnit.Leave, ucATMPress.Leave
+    Private Sub HandleUnitConvertChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ucCooler.Leave, SideStreamSuctionTempConverter.Leave, TemperatureUnit.Leave, DesignPressureUnit.Leave, PressureUnit.Leave, ucATMPress.Leave
         Dim unitControl As UnitConversion.UnitConvert
         unitControl = CType(sender, UnitConversion.UnitConvert)
         ClampPressureLimits()
@@ -390,7 +390,7 @@ Partial Public Class MainForm
             PromptSaveFilePath()
             Exit Sub
         End If
-        SaveDataFile()
+        Save()
     End Sub
 
     Private Sub HandleSaveAsClick(ByVal sender As Object, ByVal e As EventArgs) Handles mnuSaveAs.Click
@@ -403,7 +403,7 @@ Partial Public Class MainForm
         SaveFileDialog1.FileName = Path.GetFileName(AppUtilities.ReportTitle)
         If SaveFileDialog1.ShowDialog <> DialogResult.Cancel Then
             AppUtilities.ReportTitle = SaveFileDialog1.FileName
-            SaveDataFile()
+            Save()
         End If
     End Sub
 

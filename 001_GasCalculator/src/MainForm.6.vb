@@ -11,10 +11,6 @@ Partial Public Class MainForm
     Private PrintReportString As String
     Private _saveAborted As Boolean
 
-    Friend WithEvents ucSSTs As UnitConversion.UnitConvert
-    Friend WithEvents ucTs As UnitConversion.UnitConvert
-    Friend WithEvents ucPd As UnitConversion.UnitConvert
-    Friend WithEvents ucPs As UnitConversion.UnitConvert
     Friend WithEvents SaveFileDialog2 As System.Windows.Forms.SaveFileDialog
 
     '''''''''''''''''''''''''''''''''''''
@@ -108,10 +104,10 @@ Partial Public Class MainForm
                 writer.Write(cmbRelHumidity.SelectedIndex)
 
                 writer.Write(ucATMPress.ReturnValue)
-                writer.Write(ucPs.ReturnValue)
-                writer.Write(ucPd.ReturnValue)
-                writer.Write(ucTs.ReturnValue)
-                writer.Write(ucSSTs.ReturnValue)
+                writer.Write(PressureUnit.ReturnValue)
+                writer.Write(DesignPressureUnit.ReturnValue)
+                writer.Write(TemperatureUnit.ReturnValue)
+                writer.Write(SideStreamSuctionTempConverter.ReturnValue)
                 writer.Write(ucCooler.ReturnValue)
                 writer.Write(AppUtilities.PlotScaleX)
                 writer.Write(AppUtilities.PlotScaleY)

@@ -1,4 +1,4 @@
-Imports NORLETEC_Message_Box
+Imports ACI_Message_Box
 Imports UnitConversion
 Imports Outlook = Microsoft.Office.Interop.Outlook
 
@@ -218,7 +218,7 @@ Partial Public Class MainForm
     End Function
 
     Private Sub OnCopyReportClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReportToClipboard.Click
-        Dim objMessageBox As New NORLETECMsgBox
+        Dim objMessageBox As New ACIMsgBox
         ' A tab delimiter lets the report split into columns when pasted into a spreadsheet.
         Clipboard.SetText(BuildReport(vbTab))
         objMessageBox.Display("Report copied to Windows Clipboard.", MsgBoxStyle.OkOnly, "eRCM Thermo", "", "Ok", "", Nothing, Nothing)
@@ -264,7 +264,7 @@ Partial Public Class MainForm
     ''' </summary>
     Private Sub OnGasGridCellValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNormalize.Click
         NormalizeGasPercentages()
-        PopulateResultsTable()
+        Recalculate()
     End Sub
 
     Private Sub NormalizeGasPercentages()
@@ -295,7 +295,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub OnShowColorLegendClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuGasColorLegend.Click
-        Dim objMessage As New NORLETECMsgBox
+        Dim objMessage As New ACIMsgBox
         Dim msg As String = ""
         msg = "GRAY: Commonly used gases in the Gas Compression industry." & vbNewLine & vbNewLine
         msg = msg & "BLUE: Gases sometimes encountered in the Gas Compression industry but less common than the previous list." & vbNewLine & vbNewLine
@@ -378,7 +378,7 @@ Partial Public Class MainForm
                 ' without that row. A paste into column 3 is not normalized.
                 If gridGases.CurrentCell.ColumnIndex = 6 Then NormalizeGasPercentages() 'normalizes gas composition
             End If
-            PopulateResultsTable()
+            Recalculate()
         End With
     End Sub
 

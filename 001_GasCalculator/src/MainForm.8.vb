@@ -1,4 +1,4 @@
-Imports NORLETEC_Message_Box
+Imports ACI_Message_Box
 Imports UnitConversion
 
 
@@ -31,7 +31,7 @@ Partial Public Class MainForm
         Dim RTNVal As Single
         Dim gasCount As Integer
 
-        Dim NORLETECMsgBox1 As New NORLETECMsgBox
+        Dim NORLETECMsgBox1 As New ACIMsgBox
 
         Dim INComp(30) As String
         Dim INAmt(30) As Double
@@ -63,7 +63,7 @@ Partial Public Class MainForm
         ' Sums from 98 to 101 are accepted and later scaled to 100. In silent mode this check does
         ' not stop the flash.
         If (RTNVal > 101 Or RTNVal < 98) And Not silent Then
-            NORLETECMsgBox1 = New NORLETECMsgBox
+            NORLETECMsgBox1 = New ACIMsgBox
             NORLETECMsgBox1.Display("Side Stream input not close enough to 100%.", vbOKOnly, "eRCM Thermo", "", "Ok")
             Exit Sub
         End If
@@ -77,7 +77,7 @@ Partial Public Class MainForm
 
 
                 If gasCount > 30 And Not silent Then
-                    NORLETECMsgBox1 = New NORLETECMsgBox
+                    NORLETECMsgBox1 = New ACIMsgBox
                     NORLETECMsgBox1.Display("Maximum number of allowed gases (" & 30 & ") exceeded for Side Stream gas! Cannot flash.", vbOKOnly, "eRCM Thermo", "", "Ok")
                     Exit Sub
                 End If
@@ -166,7 +166,7 @@ Partial Public Class MainForm
             SFAStreamDll.TPFlash()
         Catch ex As Exception
             If Not silent Then
-                NORLETECMsgBox1 = New NORLETECMsgBox
+                NORLETECMsgBox1 = New ACIMsgBox
                 NORLETECMsgBox1.Display("Failed to flash side stream input!", vbOKOnly, "eRCM Thermo", "", "Ok")
             End If
             Cursor = Cursors.Default
@@ -177,7 +177,7 @@ Partial Public Class MainForm
         'If vapor amount is 0, then stop control
         If SFAStreamDll.VaporRatio <= 0 Then
             If Not silent Then
-                NORLETECMsgBox1 = New NORLETECMsgBox
+                NORLETECMsgBox1 = New ACIMsgBox
                 NORLETECMsgBox1.Display("100% Liquid Dropout at side stream conditions!", vbOKOnly, "eRCM Thermo", "", "Ok")
             End If
             Cursor = Cursors.Default
@@ -233,7 +233,7 @@ Partial Public Class MainForm
 
         If _isInitialized2 Then
             If Not AppUtilities.CheckLicense() And cmbProcessNum.SelectedIndex > 0 Then
-                Dim NORLETECMsgBox1 As New NORLETECMsgBox
+                Dim NORLETECMsgBox1 As New ACIMsgBox
                 NORLETECMsgBox1.Display("Multiple processes are disabled for non-licensed users. Please contact NORLETEC to enable this feature.", vbOKOnly, "NORLETEC", "", "Ok")
                 ' Setting the index back to 0 raises this handler again, which then saves the
                 ' current process and restores process 0.
@@ -250,7 +250,7 @@ Partial Public Class MainForm
             RestoreProcessState(_selectedProcessIndex)
             _isInitialized2 = True
 
-            ViewProcess_Pure()
+            Recalculate()
         End If
 
     End Sub
@@ -431,7 +431,7 @@ Partial Public Class MainForm
             For count = 0 To gridGases.Rows.Count - 1
                 gridGases.Item(gridGases.CurrentCell.ColumnIndex, count).Value = ""
             Next
-            ViewProcess_Pure()
+            Recalculate()
         End If
     End Sub
 
@@ -440,7 +440,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub OnAboutClick(sender As Object, e As EventArgs) Handles PictureBox1.Click
-        Dim NORLETECMsgBox1 As New NORLETECMsgBox
+        Dim NORLETECMsgBox1 As New ACIMsgBox
         Dim sMsg As String = "Simulis Thermodynamics is a calculation server for" & ControlChars.NewLine
         sMsg = sMsg & "thermophysical properties and phase equilibria" & ControlChars.NewLine
         sMsg = sMsg & "calculations on pure components and mixtures." & ControlChars.NewLine & ControlChars.NewLine
@@ -458,11 +458,11 @@ Partial Public Class MainForm
     Private Sub OnOptionsClick(sender As Object, e As EventArgs) Handles mnuPsvsPdTable.Click
         'Opens pressure table menu
 
-        Dim PsvsPdTable_i As New OptionsDialog
+        Dim PsvsPdTable_i As New ConversionSettingsForm
 
         PsvsPdTable_i.ShowDialog(Me)
 
-        ViewProcess_Pure()
+        Recalculate()
     End Sub
 
     Private Sub RestoreColumnWidths(sender As Object, e As EventArgs) Handles mnuResetColWidths.Click

@@ -68,7 +68,7 @@ Partial Public Class MainForm
 
     Private Sub OpenCalculationDialog(sender As Object, e As EventArgs) Handles mnuThermoPropTable.Click
         Dim msg As New ACI_Message_Box.ACIMsgBox
-        Dim frm As New CalculationDialog
+        Dim frm As New ThermoTableForm
         If Not AppUtilities.IsFirstRun Then
             msg.Display("A valid gas stream input is required to use this feature.", MsgBoxStyle.OkOnly, "eRCM Thermo", "", "Ok", "")
             Exit Sub
@@ -115,7 +115,7 @@ Partial Public Class MainForm
     End Sub
 
     ' Link grids together so that both have the same column widths
-    Private Sub SyncColumnWidths(sender As Object, e As DataGridViewColumnEventArgs)
+    Private Sub SyncColumnWidths(sender As Object, e As DataGridViewColumnEventArgs) Handles gridGases.ColumnWidthChanged, gridFlowDropout.ColumnWidthChanged
         ' This is the same re-entry guard, since resizing a column in the other grid raises
         ' this handler again.
         Static _columnSyncing As Boolean = False
@@ -190,7 +190,7 @@ Partial Public Class MainForm
                     If AppUtilities.ReportTitle = "" Then
                         PromptSaveFilePath()
                     Else
-                        SaveFile()
+                        Save()
                     End If
                     ' An empty ReportTitle after the save prompt, or _saveAborted set during
                     ' saving, keeps the form open.
@@ -214,13 +214,13 @@ Partial Public Class MainForm
 
 #Region "................... Call to Recalculate Procedure .................."
 
-    Private Sub OnGridEdited(sender As Object) Handles ucCooler.TextAltered, ucSSTs.TextAltered, TemperatureUnit.TextAltered, DesignPressureUnit.TextAltered, PressureUnit.TextAltered, ucATMPress.TextAltered
+    Private Sub OnGridEdited(sender As Object) Handles ucCooler.TextAltered, SideStreamSuctionTempConverter.TextAltered, TemperatureUnit.TextAltered, DesignPressureUnit.TextAltered, PressureUnit.TextAltered, ucATMPress.TextAltered
         ' Text edits only set _dataChanged. Slider moves recalculate at once through
         ' RefreshAll.
         _dataChanged = True
     End Sub
 
-    Private Sub RefreshAll(sender As Object) Handles ucEstTd.SliderbarAdjusted, ucCooler.SliderbarAdjusted, ucSSTs.SliderbarAdjusted, TemperatureUnit.SliderbarAdjusted, DesignPressureUnit.SliderbarAdjusted, PressureUnit.SliderbarAdjusted, ucATMPress.SliderbarAdjusted
+    Private Sub RefreshAll(sender As Object) Handles ucEstTd.SliderbarAdjusted, ucCooler.SliderbarAdjusted, SideStreamSuctionTempConverter.SliderbarAdjusted, TemperatureUnit.SliderbarAdjusted, DesignPressureUnit.SliderbarAdjusted, PressureUnit.SliderbarAdjusted, ucATMPress.SliderbarAdjusted
         Recalculate()
     End Sub
 

@@ -80,29 +80,29 @@ Partial Public Class MainForm
             Case 1
                 Select Case AdID
                     Case 1
-                        System.Diagnostics.Process.Start(ThermoResources.DNV_Ad1_Link)
+                        System.Diagnostics.Process.Start(ThermoResources.MELVENIX_Ad1_Link)
                     Case 2
-                        System.Diagnostics.Process.Start(ThermoResources.DNV_Ad2_Link)
+                        System.Diagnostics.Process.Start(ThermoResources.MELVENIX_Ad2_Link)
                     Case 3
-                        System.Diagnostics.Process.Start(ThermoResources.DNV_Ad3_Link)
+                        System.Diagnostics.Process.Start(ThermoResources.MELVENIX_Ad3_Link)
                 End Select
             Case 2
                 Select Case AdID
                     Case 1
-                        System.Diagnostics.Process.Start(ThermoResources.MMS_Ad1_Link)
+                        System.Diagnostics.Process.Start(ThermoResources.RENVATEC_Ad1_Link)
                     Case 2
-                        System.Diagnostics.Process.Start(ThermoResources.MMS_Ad2_Link)
+                        System.Diagnostics.Process.Start(ThermoResources.RENVATEC_Ad2_Link)
                     Case 3
-                        System.Diagnostics.Process.Start(ThermoResources.MMS_Ad3_Link)
+                        System.Diagnostics.Process.Start(ThermoResources.RENVATEC_Ad3_Link)
                 End Select
             Case 3
                 Select Case AdID
                     Case 1
-                        System.Diagnostics.Process.Start(ThermoResources.Monico_Ad1_Link)
+                        System.Diagnostics.Process.Start(ThermoResources.Norsavik_Ad1_Link)
                     Case 2
-                        System.Diagnostics.Process.Start(ThermoResources.Monico_Ad2_Link)
+                        System.Diagnostics.Process.Start(ThermoResources.Norsavik_Ad2_Link)
                     Case 3
-                        System.Diagnostics.Process.Start(ThermoResources.Monico_Ad3_Link)
+                        System.Diagnostics.Process.Start(ThermoResources.Norsavik_Ad3_Link)
                 End Select
             Case 4
                 Select Case AdID
@@ -259,29 +259,29 @@ Partial Public Class MainForm
             Case 1
                 Select Case AdNumber
                     Case 1
-                        pb.BackgroundImage = ThermoResources.DNV_Ad1
+                        pb.BackgroundImage = ThermoResources.MELVENIX_Ad1
                     Case 2
-                        pb.BackgroundImage = ThermoResources.DNV_Ad2
+                        pb.BackgroundImage = ThermoResources.MELVENIX_Ad2
                     Case 3
-                        pb.BackgroundImage = ThermoResources.DNV_Ad3
+                        pb.BackgroundImage = ThermoResources.MELVENIX_Ad3
                 End Select
             Case 2
                 Select Case AdNumber
                     Case 1
-                        pb.BackgroundImage = ThermoResources.MMS_Ad1
+                        pb.BackgroundImage = ThermoResources.RENVATEC_Ad1
                     Case 2
-                        pb.BackgroundImage = ThermoResources.MMS_Ad2
+                        pb.BackgroundImage = ThermoResources.RENVATEC_Ad2
                     Case 3
-                        pb.BackgroundImage = ThermoResources.MMS_Ad3
+                        pb.BackgroundImage = ThermoResources.RENVATEC_Ad3
                 End Select
             Case 3
                 Select Case AdNumber
                     Case 1
-                        pb.BackgroundImage = ThermoResources.Monico_Ad1
+                        pb.BackgroundImage = ThermoResources.Norsavik_Ad1
                     Case 2
-                        pb.BackgroundImage = ThermoResources.Monico_Ad2
+                        pb.BackgroundImage = ThermoResources.Norsavik_Ad2
                     Case 3
-                        pb.BackgroundImage = ThermoResources.Monico_Ad3
+                        pb.BackgroundImage = ThermoResources.Norsavik_Ad3
                 End Select
             Case 4
                 Select Case AdNumber

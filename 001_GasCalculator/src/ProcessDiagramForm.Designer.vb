@@ -39,7 +39,7 @@ Partial Class ProcessDiagramForm
         '
         'PictureBox1
         '
-        Me.PictureBox1.BackgroundImage = ThermoResources.Thermo_Modeling_diagram_NORLETEC
+        Me.PictureBox1.BackgroundImage = ThermoResources.Thermo_Modeling_diagram_ACI
         Me.PictureBox1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
         Me.PictureBox1.Location = New System.Drawing.Point(4, 6)
         Me.PictureBox1.Name = "PictureBox1"

@@ -117,7 +117,7 @@ Partial Class RegisterSoftwareForm
         '
         'PictureBox2
         '
-        Me.PictureBox2.BackgroundImage = ThermoResources.NORLETEC_logo_average_size
+        Me.PictureBox2.BackgroundImage = ThermoResources.ACI_logo_average_size
         Me.PictureBox2.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
         Me.PictureBox2.Cursor = System.Windows.Forms.Cursors.Hand
         Me.PictureBox2.Location = New System.Drawing.Point(453, 122)

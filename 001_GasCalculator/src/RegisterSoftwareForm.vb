@@ -58,14 +58,14 @@ Public Class RegisterSoftwareForm
 
     Private Sub cmdActivate_Click(sender As Object, e As EventArgs) Handles cmdActivate.Click
         Dim FLK As String
-        Dim Msg = New NORLETEC_Message_Box.NORLETECMsgBox()
+        Dim Msg = New ACI_Message_Box.ACIMsgBox()
         Dim fKey As Microsoft.Win32.RegistryKey
 
         FLK = TextBox1.Text
 
         ' Stored before CheckLicense runs, so the entered key stays saved even when the check
         ' fails.
-        fKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\NORLETEC ProSim Thermo\", True)
+        fKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(AppUtilities.RegistryKeyPath, True)
         fKey.SetValue("LicenseKey", FLK)
         fKey.Close()
 

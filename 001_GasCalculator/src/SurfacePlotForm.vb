@@ -57,6 +57,9 @@ Public Class SurfacePlotForm
         AddHandler scrollZoom.Scroll, AddressOf scrollZoom_Scroll
     End Sub
 
+    Private Sub InitializeSurfaceChart()
+    End Sub
+
     Private Sub chkSmoothPalette_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' Toggle Smooth Palette
         Dim surface As NGridSurfaceSeries = CType(NChartControl1.Charts(0).Series.Item(0), NGridSurfaceSeries)

@@ -14,8 +14,8 @@ Public Class ThermoTableForm
         GasComboBox.SelectedIndex = 1
         ' Uses the main screen's atmospheric pressure so that psiG values convert the same way
         ' here as on the main screen.
-        Me.ucPMin.AtmPressure = AppHost.Screens.MainScreen.ucATMPress.ReturnValue
-        Me.ucPMax.AtmPressure = AppHost.Screens.MainScreen.ucATMPress.ReturnValue
+        Me.ucPMin.AtmPressure = My.Forms.MainForm.ucATMPress.ReturnValue
+        Me.ucPMax.AtmPressure = My.Forms.MainForm.ucATMPress.ReturnValue
 
         Me.ucPMin.DisplayUnit = AppUtilities.SavedTextField03
         Me.ucPMax.DisplayUnit = AppUtilities.SavedTextField03
@@ -47,6 +47,10 @@ Public Class ThermoTableForm
         Me.UpdateSuggestedCounts()
         Me.UpdateDeltas()
         Me.UpdateEstimatedFileSize()
+    End Sub
+    Private Sub GasComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles GasComboBox.SelectedIndexChanged
+        ' The chosen stream (0 main, 1 compressor, 2 side stream, 3 final) selects the table's gas.
+        AppUtilities.FlagCounter = GasComboBox.SelectedIndex
     End Sub
     Private Sub cmbClose_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmbClose.Click
         Me.Close()

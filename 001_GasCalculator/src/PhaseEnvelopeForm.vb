@@ -1,0 +1,3 @@
+Public Class PhaseEnvelopeForm
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class UnitsOfMeasureForm
+    Inherits System.Windows.Forms.Form
+End Class
