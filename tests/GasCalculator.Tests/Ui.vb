@@ -89,6 +89,13 @@ Friend Module Ui
         Return frm
     End Function
 
+    ''' <summary>Closes the main window, answering No to its unsaved-changes question.</summary>
+    Public Sub CloseDiscarding(frm As Form)
+        Using New DialogAnswerer("No")
+            frm.Close()
+        End Using
+    End Sub
+
     ''' <summary>Types a value into a grid cell and ends the edit, as a user does.</summary>
     Public Sub TypeInto(grid As DataGridView, column As Integer, row As Integer, text As String)
         grid.CurrentCell = grid(column, row)
