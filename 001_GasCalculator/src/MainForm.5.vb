@@ -147,9 +147,10 @@ Partial Public Class MainForm
         End If
         ' The edited cell is rewritten with three decimals. Zero, or text that can't be read,
         ' leaves the cell blank, so a blank cell always means no entry.
-        gridGases.Item(e.ColumnIndex, e.RowIndex).Value = Format(AppUtilities.ParseFloatOrZero(gridGases.Item(e.ColumnIndex, e.RowIndex).Value), "#######0.000")
-        If AppUtilities.ParseFloatOrZero(gridGases.Item(e.ColumnIndex, e.RowIndex).Value) = 0 Then
-            gridGases.Item(e.ColumnIndex, e.RowIndex).Value = ""
+        Dim grid As DataGridView = CType(sender, DataGridView)
+        grid.Item(e.ColumnIndex, e.RowIndex).Value = Format(AppUtilities.ParseFloatOrZero(grid.Item(e.ColumnIndex, e.RowIndex).Value), "#######0.000")
+        If AppUtilities.ParseFloatOrZero(grid.Item(e.ColumnIndex, e.RowIndex).Value) = 0 Then
+            grid.Item(e.ColumnIndex, e.RowIndex).Value = ""
         End If
         Recalculate()
         AppUtilities.BoxedTrue = True

@@ -20,6 +20,7 @@ Public Class CalculationTests
         Try
             NaturalGas(frm)
             TypeInto(frm.gridFlowDropout, 3, 1, "10")
+            Assert.Equal("94.89", CStr(frm.gridGases(3, 1).Value))
             Assert.False(frm.txtErrors.Visible, frm.txtErrors.Text)
             For column As Integer = 1 To 3
                 Assert.InRange(Cell(frm.gridResults, column, 0), 0.9, 1.0)
