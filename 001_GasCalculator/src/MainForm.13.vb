@@ -136,7 +136,7 @@ Partial Public Class MainForm
             ShowError("[ERROR] No inlet gas composition entered." & vbCrLf)
         ElseIf mainTotal < 98 Or mainTotal > 101 Then
             ShowError("[ERROR] Inlet gas composition totals " & Format(mainTotal, "##0.000") & "%; it must be within 98% and 101%." & vbCrLf)
-        ElseIf labels.Count + 1 > 31 Then
+        ElseIf labels.Count + If(mainWater > 0 Or sideWater > 0, 1, 0) > 31 Then
             ShowError("[ERROR] More than 31 gases entered; the calculation takes 31 at most." & vbCrLf)
         Else
             AppUtilities.IsFirstRun = True
@@ -240,7 +240,6 @@ Partial Public Class MainForm
                 ShowFlow(4, sideKmol, AppUtilities.SecondaryStreamCalculator.GlobalMolecularWeight)
             End If
             Dim totalKmol As Double = compressorKmol + sideKmol
-            Dim totalMass As Double = compressorKmol * suctionGasMW + sideKmol * final.GlobalMolecularWeight
             ShowFlow(6, totalKmol * final.VaporRatio, final.GasMolecularWeight)
             ShowDropout(5, totalKmol * final.GlobalMolecularWeight - totalKmol * final.VaporRatio * final.GasMolecularWeight, totalKmol * (1 - final.VaporRatio))
             ShowPhaseAmounts(final, 7, 8)
