@@ -123,8 +123,10 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub OpenRecentPlace(sender As Object, e As EventArgs) Handles mnuRecentPlace1.Click, mnuRecentPlace2.Click, mnuRecentPlace3.Click, mnuRecentPlace4.Click, mnuRecentPlace5.Click, mnuRecentPlace6.Click, mnuRecentPlace7.Click, mnuRecentPlace8.Click, mnuRecentPlace9.Click
-        ' The open dialog starts in the chosen folder.
+        ' The open dialog starts in the chosen folder. A file name with a folder, left from an
+        ' earlier open, would take the dialog to its own folder instead, so it is cleared.
         OpenFileDialog1.InitialDirectory = CType(sender, ToolStripMenuItem).Text
+        OpenFileDialog1.FileName = ""
         mnuOpen.PerformClick()
     End Sub
 
