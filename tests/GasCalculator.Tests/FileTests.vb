@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 
 ''' <summary>
 ''' The File menu's jobs: new, open (by the dialog, the recent lists and the command line), save,
@@ -42,12 +41,12 @@ Public Class FileTests
         Try
             EnterNaturalGas(frm)
             frm.PressureUnit.ReturnValue = 250
-            Using New Answers("No")
+            Using New DialogAnswerer("No")
                 frm.mnuNew.PerformClick()
             End Using
             Assert.Equal(94.89, AppUtilities.ParseFloatOrZero(frm.gridGases(3, 1).Value), 3)
 
-            Using answers As New Answers("Yes")
+            Using answers As New DialogAnswerer("Yes")
                 frm.mnuNew.PerformClick()
                 Assert.Equal({"eRCM Thermo: Unsaved progress will be lost. Continue?"}, answers.Seen)
             End Using
@@ -65,7 +64,7 @@ Public Class FileTests
         WriteProjectFile(project, CurrentVersion)
         Dim frm As MainForm = StartInFolder()
         Try
-            Using New Answers(project)
+            Using New DialogAnswerer(project)
                 frm.mnuOpen.PerformClick()
             End Using
             Assert.Equal(90, AppUtilities.ParseFloatOrZero(frm.gridGases(3, 1).Value))
@@ -92,7 +91,7 @@ Public Class FileTests
         Dim resaved As String = InFolder("resaved.aptm")
         Dim frm As MainForm = StartInFolder()
         Try
-            Using answers As New Answers(project, "Yes", resaved, "OK")
+            Using answers As New DialogAnswerer(project, "Yes", resaved, "OK")
                 frm.mnuOpen.PerformClick()
                 Assert.Contains("eRCM Thermo: This file was saved in an older format. Do you want to save to the newer format now?", answers.Seen)
                 ' Saving in the new format is Save As, which stays refused while unlicensed.
@@ -117,7 +116,7 @@ Public Class FileTests
         Dim frm As MainForm = StartInFolder()
         Try
             EnterNaturalGas(frm)
-            Using answers As New Answers("Yes", project, "OK")
+            Using answers As New DialogAnswerer("Yes", project, "OK")
                 frm.mnuOpen.PerformClick()
                 Assert.Contains("eRCM Thermo: Failed to load file. It is either corrupt or in a location that is not accessible.", answers.Seen)
             End Using
@@ -134,7 +133,7 @@ Public Class FileTests
         Dim argument As String = Path.GetFullPath(Environment.GetCommandLineArgs()(1))
         ' A first start accepts the agreement and reads the licence, as StartMainForm does.
         CloseWithoutSaving(StartMainForm())
-        Using answers As New Answers()
+        Using answers As New DialogAnswerer()
             Dim frm As New MainForm
             frm.Show()
             CloseWithoutSaving(frm)
@@ -150,18 +149,18 @@ Public Class FileTests
         Dim target As String = InFolder("saved-as.aptm")
         Dim frm As MainForm = StartInFolder()
         Try
-            Using New Answers(project)
+            Using New DialogAnswerer(project)
                 frm.mnuOpen.PerformClick()
             End Using
             ' A change that a save would write.
             frm.optLite.Checked = True
-            Using answers As New Answers("OK")
+            Using answers As New DialogAnswerer("OK")
                 frm.mnuSave.PerformClick()
                 Assert.Equal({": File saving is disabled for non-licensed users. Please contact Fabrikam to enable this feature."}, answers.Seen)
             End Using
             Assert.Equal(before, File.ReadAllBytes(project))
 
-            Using answers As New Answers(target, "OK")
+            Using answers As New DialogAnswerer(target, "OK")
                 frm.mnuSaveAs.PerformClick()
                 Assert.Contains(": File saving is disabled for non-licensed users. Please contact Fabrikam to enable this feature.", answers.Seen)
             End Using
@@ -182,16 +181,16 @@ Public Class FileTests
 
         Dim frm As MainForm = StartInFolder()
         Try
-            Using New Answers(fileA)
+            Using New DialogAnswerer(fileA)
                 frm.mnuOpen.PerformClick()
             End Using
-            Using New Answers(fileB)
+            Using New DialogAnswerer(fileB)
                 frm.mnuOpen.PerformClick()
             End Using
             Assert.Equal({fileB, fileA}, {frm.mnuRecentFile1.Text, frm.mnuRecentFile2.Text})
             Assert.Equal({folderB, folderA}, {frm.mnuRecentPlace1.Text, frm.mnuRecentPlace2.Text})
             ' A recent place starts the open dialog in its folder, so the bare file name is enough.
-            Using New Answers("a.aptm")
+            Using New DialogAnswerer("a.aptm")
                 frm.mnuRecentPlace2.PerformClick()
             End Using
             Assert.EndsWith(fileA, frm.Text)
@@ -220,7 +219,7 @@ Public Class FileTests
         Try
             EnterNaturalGas(frm)
             frm.cmbRelHumidity.SelectedIndex = 5
-            Using New Answers(gasSet)
+            Using New DialogAnswerer(gasSet)
                 frm.mnuExporteRCMProGasSet.PerformClick()
             End Using
             Using reader As New BinaryReader(File.OpenRead(gasSet))
@@ -239,11 +238,11 @@ Public Class FileTests
                 Assert.Equal(reader.BaseStream.Length, reader.BaseStream.Position)
             End Using
 
-            Using New Answers("Yes")
+            Using New DialogAnswerer("Yes")
                 frm.mnuNew.PerformClick()
             End Using
             ' New put the humidity back to 100 %, a change that counts as unsaved.
-            Using New Answers("Yes", gasSet)
+            Using New DialogAnswerer("Yes", gasSet)
                 frm.mnuImporteRCMProGasSet.PerformClick()
             End Using
             Assert.Equal(94.89, AppUtilities.ParseFloatOrZero(frm.gridGases(3, 1).Value), 3)
@@ -264,7 +263,7 @@ Public Class FileTests
         End Using
         Dim frm As MainForm = StartInFolder()
         Try
-            Using answers As New Answers(gasSet, "Ok")
+            Using answers As New DialogAnswerer(gasSet, "Ok")
                 frm.mnuImporteRCMProGasSet.PerformClick()
                 Assert.Contains("eRCM Thermo: eRCM Pro Gas Set file is not saved with ProSim Gas Method. Re-save file with ProSim gas method and try again.", answers.Seen)
             End Using
@@ -281,7 +280,7 @@ Public Class FileTests
         Try
             EnterNaturalGas(frm)
             ' The PDF is then handed to the desktop, which this host refuses with a box.
-            Using New Answers(report, "OK")
+            Using New DialogAnswerer(report, "OK")
                 frm.mnuPrintReport.PerformClick()
             End Using
             Dim text As String = PdfText(report)
@@ -303,7 +302,7 @@ Public Class FileTests
         Try
             EnterNaturalGas(frm)
             AppUtilities.ProfileName = Directory.CreateDirectory(InFolder("empty")).FullName & Path.DirectorySeparatorChar
-            Using answers As New Answers(report, "OK")
+            Using answers As New DialogAnswerer(report, "OK")
                 frm.mnuPrintReport.PerformClick()
                 Assert.Contains(answers.Seen, Function(s) s.StartsWith("eRCM Thermo: Failed to create report: ") AndAlso s.Contains("ReportTemplate.rtf"))
             End Using
@@ -318,7 +317,7 @@ Public Class FileTests
         Dim frm As MainForm = StartMainForm()
         Try
             EnterNaturalGas(frm)
-            Using answers As New Answers("Ok")
+            Using answers As New DialogAnswerer("Ok")
                 frm.mnuReportToClipboard.PerformClick()
                 Assert.Equal({"eRCM Thermo: Report copied to Windows Clipboard."}, answers.Seen)
             End Using
@@ -337,7 +336,7 @@ Public Class FileTests
         If File.Exists(mail) Then File.Delete(mail)
         Dim frm As MainForm = StartInFolder()
         Try
-            Using New Answers(project)
+            Using New DialogAnswerer(project)
                 frm.mnuOpen.PerformClick()
             End Using
             frm.mnuEmailFile.PerformClick()
@@ -352,12 +351,12 @@ Public Class FileTests
         Dim frm As MainForm = StartMainForm()
         Try
             EnterNaturalGas(frm)
-            Using answers As New Answers("Cancel")
+            Using answers As New DialogAnswerer("Cancel")
                 frm.mnuExit.PerformClick()
                 Assert.Equal({"eRCM Thermo: Latest changes are not saved!" & vbCrLf & vbCrLf & "Do you want to save your file now?"}, answers.Seen)
             End Using
             Assert.False(frm.IsDisposed)
-            Using New Answers("No")
+            Using New DialogAnswerer("No")
                 frm.mnuExit.PerformClick()
             End Using
             Assert.True(frm.IsDisposed)
@@ -372,11 +371,11 @@ Public Class FileTests
         Dim frm As MainForm = StartInFolder()
         Try
             EnterNaturalGas(frm)
-            Using New Answers("Yes", "Cancel")
+            Using New DialogAnswerer("Yes", "Cancel")
                 frm.mnuExit.PerformClick()
             End Using
             Assert.False(frm.IsDisposed)
-            Using answers As New Answers("Yes", target, "OK")
+            Using answers As New DialogAnswerer("Yes", target, "OK")
                 frm.mnuExit.PerformClick()
                 Assert.Contains(": File saving is disabled for non-licensed users. Please contact Fabrikam to enable this feature.", answers.Seen)
             End Using
@@ -498,88 +497,5 @@ Public Class FileTests
             writer.Write("HP")
         End Using
     End Sub
-
-    ''' <summary>
-    ''' Answers the windows a file job opens, one answer each in turn, as a user would: a file
-    ''' dialog gets the answer typed as its file name and its Open/Save button clicked ("Cancel"
-    ''' cancels it); a message box gets the button with the answer's text clicked (or is closed
-    ''' when none has it). Message boxes are recorded in Seen as "title: message".
-    ''' </summary>
-    Private Class Answers
-        Implements IDisposable
-
-        Private WithEvents _timer As New Timer With {.Interval = 50}
-        Private ReadOnly _answers As Queue(Of String)
-        Public ReadOnly Seen As New List(Of String)
-        Private _clicking As Form
-
-        Public Sub New(ParamArray answers() As String)
-            _answers = New Queue(Of String)(answers)
-            _timer.Start()
-        End Sub
-
-        Private Sub Answer(sender As Object, e As EventArgs) Handles _timer.Tick
-            For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                If Not box.Modal OrElse Not box.Visible OrElse box Is _clicking Then Continue For
-                Dim wanted As String = If(_answers.Count > 0, _answers.Dequeue(), Nothing)
-                Dim fileName As ComboBox = box.Controls.OfType(Of ComboBox)().FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
-                If fileName IsNot Nothing AndAlso box.AcceptButton IsNot Nothing Then
-                    If wanted Is Nothing OrElse wanted = "Cancel" Then
-                        CType(box.CancelButton, Button).PerformClick()
-                    Else
-                        fileName.Text = wanted
-                        ClickSoon(box, CType(box.AcceptButton, Button))
-                    End If
-                Else
-                    Seen.Add(box.Text & ": " & MessageOf(box))
-                    Dim button As Button = FindButton(box, wanted)
-                    If button Is Nothing Then box.Close() Else button.PerformClick()
-                End If
-            Next
-        End Sub
-
-        ''' <summary>
-        ''' Clicks a file dialog's Open/Save button from a timer of its own, so that a box the
-        ''' dialog opens in turn (a missing file, say) is answered by the next ticks rather than
-        ''' waiting on this one.
-        ''' </summary>
-        Private Sub ClickSoon(box As Form, button As Button)
-            _clicking = box
-            Dim clicker As New Timer With {.Interval = 1}
-            AddHandler clicker.Tick, Sub()
-                                         clicker.Dispose()
-                                         ' A folder selected in the dialog's list would be opened
-                                         ' instead of the typed name.
-                                         For Each list In box.Controls.OfType(Of ListView)()
-                                             list.SelectedItems.Clear()
-                                         Next
-                                         button.PerformClick()
-                                         _clicking = Nothing
-                                     End Sub
-            clicker.Start()
-        End Sub
-
-        Private Shared Function FindButton(parent As Control, text As String) As Button
-            For Each child As Control In parent.Controls
-                If TypeOf child Is Button AndAlso child.Text = text Then Return CType(child, Button)
-                Dim found As Button = FindButton(child, text)
-                If found IsNot Nothing Then Return found
-            Next
-            Return Nothing
-        End Function
-
-        Private Shared Function MessageOf(box As Form) As String
-            Dim label() As Control = box.Controls.Find("lblMessage", True)
-            If label.Length > 0 Then Return label(0).Text
-            Dim field As FieldInfo = box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-            If field IsNot Nothing Then Return CStr(field.GetValue(box))
-            Return ""
-        End Function
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            _timer.Stop()
-            _timer.Dispose()
-        End Sub
-    End Class
 
 End Class

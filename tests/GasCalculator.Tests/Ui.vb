@@ -1,9 +1,11 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Answers the modal boxes a job opens, as a user would: a WinForms timer finds each modal form,
-''' records its title and message, and clicks the button with the next answer's text (the box
-''' is closed when no answer is left or no button has that text).
+''' Answers the modal windows a job opens, one answer each in turn, as a user would: a WinForms
+''' timer finds each modal form. A file dialog gets the answer typed as its file name and its
+''' Open/Save button clicked ("Cancel" or no answer cancels it); a message box gets the button
+''' with the answer's text clicked (it is closed when no answer is left or no button has that
+''' text) and is recorded in Seen as "title: message".
 ''' </summary>
 Friend Class DialogAnswerer
     Implements IDisposable
@@ -11,6 +13,7 @@ Friend Class DialogAnswerer
     Private WithEvents _timer As New Timer With {.Interval = 50}
     Private ReadOnly _answers As Queue(Of String)
     Public ReadOnly Seen As New List(Of String)
+    Private _clicking As Form
 
     Public Sub New(ParamArray answers() As String)
         _answers = New Queue(Of String)(answers)
@@ -19,12 +22,43 @@ Friend Class DialogAnswerer
 
     Private Sub Answer(sender As Object, e As EventArgs) Handles _timer.Tick
         For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If Not box.Modal OrElse Not box.Visible Then Continue For
-            Seen.Add(box.Text & ": " & MessageOf(box))
+            If Not box.Modal OrElse Not box.Visible OrElse box Is _clicking Then Continue For
             Dim wanted As String = If(_answers.Count > 0, _answers.Dequeue(), Nothing)
-            Dim button As Button = FindButton(box, wanted)
-            If button Is Nothing Then box.Close() Else button.PerformClick()
+            Dim fileName As ComboBox = box.Controls.OfType(Of ComboBox)().FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+            If box.GetType().Assembly Is GetType(Form).Assembly AndAlso fileName IsNot Nothing AndAlso box.AcceptButton IsNot Nothing Then
+                If wanted Is Nothing OrElse wanted = "Cancel" Then
+                    CType(box.CancelButton, Button).PerformClick()
+                Else
+                    fileName.Text = wanted
+                    ClickSoon(box, CType(box.AcceptButton, Button))
+                End If
+            Else
+                Seen.Add(box.Text & ": " & MessageOf(box))
+                Dim button As Button = FindButton(box, wanted)
+                If button Is Nothing Then box.Close() Else button.PerformClick()
+            End If
         Next
+    End Sub
+
+    ''' <summary>
+    ''' Clicks a file dialog's Open/Save button from a timer of its own, so that a box the dialog
+    ''' opens in turn (a missing file, say) is answered by the next ticks rather than waiting on
+    ''' this one.
+    ''' </summary>
+    Private Sub ClickSoon(box As Form, button As Button)
+        _clicking = box
+        Dim clicker As New Timer With {.Interval = 1}
+        AddHandler clicker.Tick, Sub()
+                                     clicker.Dispose()
+                                     ' A folder selected in the dialog's list would be opened
+                                     ' instead of the typed name.
+                                     For Each list In box.Controls.OfType(Of ListView)()
+                                         list.SelectedItems.Clear()
+                                     Next
+                                     button.PerformClick()
+                                     _clicking = Nothing
+                                 End Sub
+        clicker.Start()
     End Sub
 
     Private Shared Function FindButton(parent As Control, text As String) As Button
