@@ -99,6 +99,10 @@ Partial Public Class ConversionSettingsForm
         UpdateEstimatedFileSize()
     End Sub
 
+    Private Sub cmbClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbClose.Click
+        Me.Close()
+    End Sub
+
     Private Sub CancelOnEscape(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         ' Escape only sets the flag; nothing here closes the form.

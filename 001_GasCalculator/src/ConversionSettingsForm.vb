@@ -357,20 +357,22 @@ Partial Public Class ConversionSettingsForm
 
     ''' <summary>
     ''' Packs compressibility and liquid dropout into one integer: Z is clamped to 0..9.9999 and
-    ''' dropout to 0..99.99, then the result is Z×10000×1000 plus dropout×10. For example, Z 0.8523
+    ''' dropout to 0..99.9, then the result is Z×10000×1000 plus dropout×10. For example, Z 0.8523
     ''' and dropout 2.5 give 8523×1000 + 25 = 8523025.
     ''' </summary>
     Private Function EncodeCompressibilityAndLiquid(ByVal cc As Single, ByVal llv As Single) As UInt32
         cc = Math.Max(0, cc)
         cc = CSng(Math.Min(9.9999, cc))
         llv = Math.Max(0, llv)
-        llv = CSng(Math.Min(99.99, llv))
+        ' 99.9 at most: 99.99 would round to 1000, which spills into the Z digits.
+        llv = CSng(Math.Min(99.9, llv))
 
         ' Adding 0.45 before Int rounds up only fractions of 0.55 or more, so 8523.6 becomes 8524
         ' but 8523.5 stays 8523.
         cc = CSng(Int(cc * 10000 + 0.45))
         llv = CSng(Int(llv * 10 + 0.45))
-        EncodeCompressibilityAndLiquid = CUInt(cc * 1000 + llv)
+        ' Summed as a Double: a Single holds whole numbers exactly only up to 16777216 (Z 1.6777).
+        EncodeCompressibilityAndLiquid = CUInt(CDbl(cc) * 1000 + llv)
 
     End Function
 

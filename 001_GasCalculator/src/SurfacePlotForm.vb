@@ -57,7 +57,38 @@ Public Class SurfacePlotForm
         AddHandler scrollZoom.Scroll, AddressOf scrollZoom_Scroll
     End Sub
 
+    ''' <summary>
+    ''' Gives chart 0 the grid surface as series 0 and the caller's titles, then brings the chart
+    ''' in line with what the controls show (projection, zoom, walls, grid lines, legend, smooth
+    ''' palette) by running their handlers once, plots GridValues and applies the palette.
+    ''' </summary>
     Private Sub InitializeSurfaceChart()
+        Dim chart As NChart = NChartControl1.Charts(0)
+        Dim surface As New NGridSurfaceSeries
+        chart.Series.Add(surface)
+
+        NChartControl1.Labels.Add(New NLabel With {.Text = TitleText})
+        NChartControl1.Labels.Add(New NLabel With {.Text = SubtitleText})
+        NChartControl1.Labels.Add(New NLabel With {.Text = FooterText, .Footer = True})
+        chart.Axis(S.StandardAxis.PrimaryY).ScaleConfigurator.Title.Text = AxisCaptionText
+
+        chart.Projection.Zoom = scrollZoom.Value
+        chart.Projection.Rotation = scrollViewingAngleX.Value
+        chart.Projection.Elevation = scrollViewingAngleY.Value
+        surface.SmoothPalette = chkSmoothPalette.Checked
+        chkPerspective_CheckedChanged(Me, EventArgs.Empty)
+        chkWallsLeft_CheckedChanged(Me, EventArgs.Empty)
+        chkWallsRight_CheckedChanged(Me, EventArgs.Empty)
+        chkWallsFront_CheckedChanged(Me, EventArgs.Empty)
+        chkWallsBack_CheckedChanged(Me, EventArgs.Empty)
+        chkWallsFloor_CheckedChanged(Me, EventArgs.Empty)
+        chkGridLines_CheckedChanged(Me, EventArgs.Empty)
+        chkLegend_CheckedChanged(Me, EventArgs.Empty)
+
+        ' Fills the surface and sets the vertical axis to the data range, which the palette's
+        ' stops follow.
+        ApplyZScale()
+        ApplyPalette()
     End Sub
 
     Private Sub chkSmoothPalette_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -63,6 +63,13 @@ namespace Nevron.Chart
 		public WallVisibilityMode VisibilityMode { get; set; } = WallVisibilityMode.Enable;
 	}
 
+	// A text shown with the chart: a title at the top, or a footer at the bottom.
+	public class NLabel
+	{
+		public string Text { get; set; } = "";
+		public bool Footer { get; set; }
+	}
+
 	public class NLegend
 	{
 		public VisibilityMode VisibilityMode { get; set; } = VisibilityMode.Enable;
