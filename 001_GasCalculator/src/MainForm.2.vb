@@ -319,6 +319,8 @@ Partial Public Class MainForm
                     AppUtilities.SavedTextField09 = .ReadString
                     AppUtilities.SavedTextField10 = .ReadString
                     AppUtilities.SavedTextField11 = .ReadString
+                    ' The flow grid now holds the file's mass flows, in the file's mass unit.
+                    AppUtilities.TextField14 = AppUtilities.SavedTextField02
 
                     For i = 0 To 13
                         DirectCast(mnuTempPressBase.DropDownItems.Item(i), ToolStripMenuItem).Checked = False

@@ -142,8 +142,9 @@ Partial Public Class MainForm
         'Uncheck all of the menus
         For i As Integer = 0 To 13
             With mnuTempPressBase.DropDownItems(i)
-                ' iChecked stays 0 unless the clicked item was already checked before the click.
-                If CType(mnuTempPressBase.DropDownItems(i), ToolStripMenuItem).Checked And CType(mnuTempPressBase.DropDownItems(i), ToolStripMenuItem) Is menuSelected Then iChecked = i
+                ' iChecked is the item checked before the click, which a cancelled custom base
+                ' checks again.
+                If CType(mnuTempPressBase.DropDownItems(i), ToolStripMenuItem).Checked Then iChecked = i
                 CType(mnuTempPressBase.DropDownItems(i), ToolStripMenuItem).Checked = False
             End With
         Next

@@ -28,8 +28,7 @@ Partial Public Class MainForm
 
     ''' <summary>
     ''' Nothing is written when the stream has no vapour, so these rows keep whatever they showed
-    ''' before. Each value is converted from the base unit named here into the unit the user saved;
-    ''' entropy in row 10 is shown as calculated.
+    ''' before. Each value is converted from the base unit named here into the unit the user saved.
     ''' </summary>
     Private Sub DisplayStreamProperties(ByVal column As Integer, ByVal stream As SFAStreamCalculator.SFAStreamCalculator)
         Dim calc As SFAStreamCalculator.SFAStreamCalculator
@@ -43,7 +42,7 @@ Partial Public Class MainForm
             gridResults.Item(column, 7).Value = Format(PressureUnit.Convert(calc.GasDensity(), UnitConversion.UnitTypeEnum.TypeDensity, "g/cm³", AppUtilities.SavedTextField06), "########0.0000")
             gridResults.Item(column, 8).Value = Format(PressureUnit.Convert(calc.GasSoundSpeed(), UnitConversion.UnitTypeEnum.TypeSpeedOfSound, "M/S", AppUtilities.SavedTextField07), "########0.0")
             gridResults.Item(column, 9).Value = Format(PressureUnit.Convert(calc.GasMassEnthalpy(), UnitConversion.UnitTypeEnum.TypeEnthalpy, "CAL/G", AppUtilities.SavedTextField08), "########0.0000")
-            gridResults.Item(column, 10).Value = Format(calc.GasMassEntropy(), "########0.0000")
+            gridResults.Item(column, 10).Value = Format(PressureUnit.Convert(calc.GasMassEntropy(), UnitConversion.UnitTypeEnum.TypeEntropy, "CAL/G-K", AppUtilities.SavedTextField09), "########0.0000")
             gridResults.Item(column, 11).Value = Format(PressureUnit.Convert(calc.GasDynamicViscosity(), UnitConversion.UnitTypeEnum.TypeViscosity, "PA-S", AppUtilities.SavedTextField10), "Scientific")
             gridResults.Item(column, 12).Value = Format(PressureUnit.Convert(calc.GasThermalConductivity(), UnitConversion.UnitTypeEnum.TypeThermalConductivity, "W/m-K", AppUtilities.SavedTextField11), "Scientific")
         End If
