@@ -4,11 +4,6 @@ Public Class CalculationTests
         Return AppUtilities.ParseFloatOrZero(CStr(grid(column, row).Value))
     End Function
 
-    Private Shared Sub NaturalGas(frm As MainForm, Optional column As Integer = 3)
-        frm.gridGases.CurrentCell = frm.gridGases(column, 1)
-        frm.mnuQuickNatGas.PerformClick()
-    End Sub
-
     ''' <summary>Moves a unit control's slider as a user drags it.</summary>
     Private Shared Sub Slide(control As UnitConversion.UnitConvert, position As Integer)
         CType(control.Controls.Find("hsbSlider", True)(0), ScrollBar).Value = position

@@ -39,7 +39,7 @@ Public Class FileTests
     Public Sub NewAsksBeforeDroppingUnsavedWorkAndThenClearsTheForm()
         Dim frm As MainForm = StartMainForm()
         Try
-            EnterNaturalGas(frm)
+            NaturalGas(frm)
             frm.PressureUnit.ReturnValue = 250
             Using New DialogAnswerer("No")
                 frm.mnuNew.PerformClick()
@@ -115,7 +115,7 @@ Public Class FileTests
         End Using
         Dim frm As MainForm = StartInFolder()
         Try
-            EnterNaturalGas(frm)
+            NaturalGas(frm)
             Using answers As New DialogAnswerer("Yes", project, "OK")
                 frm.mnuOpen.PerformClick()
                 Assert.Contains("eRCM Thermo: Failed to load file. It is either corrupt or in a location that is not accessible.", answers.Seen)
@@ -217,7 +217,7 @@ Public Class FileTests
         Dim gasSet As String = InFolder("natural-gas.epgs")
         Dim frm As MainForm = StartInFolder()
         Try
-            EnterNaturalGas(frm)
+            NaturalGas(frm)
             frm.cmbRelHumidity.SelectedIndex = 5
             Using New DialogAnswerer(gasSet)
                 frm.mnuExporteRCMProGasSet.PerformClick()
@@ -278,7 +278,7 @@ Public Class FileTests
         Dim report As String = InFolder("report.pdf")
         Dim frm As MainForm = StartInFolder()
         Try
-            EnterNaturalGas(frm)
+            NaturalGas(frm)
             ' The PDF is then handed to the desktop, which this host refuses with a box.
             Using New DialogAnswerer(report, "OK")
                 frm.mnuPrintReport.PerformClick()
@@ -300,7 +300,7 @@ Public Class FileTests
         Dim report As String = InFolder("report.pdf")
         Dim frm As MainForm = StartInFolder()
         Try
-            EnterNaturalGas(frm)
+            NaturalGas(frm)
             AppUtilities.ProfileName = Directory.CreateDirectory(InFolder("empty")).FullName & Path.DirectorySeparatorChar
             Using answers As New DialogAnswerer(report, "OK")
                 frm.mnuPrintReport.PerformClick()
@@ -316,7 +316,7 @@ Public Class FileTests
     Public Sub ReportToClipboardCopiesTheReportTabDelimited()
         Dim frm As MainForm = StartMainForm()
         Try
-            EnterNaturalGas(frm)
+            NaturalGas(frm)
             Using answers As New DialogAnswerer("Ok")
                 frm.mnuReportToClipboard.PerformClick()
                 Assert.Equal({"eRCM Thermo: Report copied to Windows Clipboard."}, answers.Seen)
@@ -350,7 +350,7 @@ Public Class FileTests
     Public Sub ExitWithUnsavedChangesAsksFirstCancelStaysNoCloses()
         Dim frm As MainForm = StartMainForm()
         Try
-            EnterNaturalGas(frm)
+            NaturalGas(frm)
             Using answers As New DialogAnswerer("Cancel")
                 frm.mnuExit.PerformClick()
                 Assert.Equal({"eRCM Thermo: Latest changes are not saved!" & vbCrLf & vbCrLf & "Do you want to save your file now?"}, answers.Seen)
@@ -370,7 +370,7 @@ Public Class FileTests
         Dim target As String = InFolder("on-exit.aptm")
         Dim frm As MainForm = StartInFolder()
         Try
-            EnterNaturalGas(frm)
+            NaturalGas(frm)
             Using New DialogAnswerer("Yes", "Cancel")
                 frm.mnuExit.PerformClick()
             End Using
@@ -408,11 +408,6 @@ Public Class FileTests
     End Property
 
     ''' <summary>The natural gas preset in the main gas column, as chosen from the gas table menu.</summary>
-    Private Shared Sub EnterNaturalGas(frm As MainForm)
-        frm.gridGases.CurrentCell = frm.gridGases(3, 1)
-        frm.mnuQuickNatGas.PerformClick()
-    End Sub
-
     Private Shared Sub CloseWithoutSaving(frm As MainForm)
         If frm.IsDisposed Then Exit Sub
         AppUtilities.BoxedTrue = False

@@ -123,6 +123,12 @@ Friend Module Ui
         Return frm
     End Function
 
+    ''' <summary>Picks Typical Natural Gas from the gas table's menu, in column 3 or 6.</summary>
+    Public Sub NaturalGas(frm As MainForm, Optional column As Integer = 3)
+        frm.gridGases.CurrentCell = frm.gridGases(column, 1)
+        frm.mnuQuickNatGas.PerformClick()
+    End Sub
+
     ''' <summary>Closes the main window, answering No to its unsaved-changes question.</summary>
     Public Sub CloseDiscarding(frm As Form)
         Using New DialogAnswerer("No")

@@ -58,8 +58,7 @@ Public Class UnitsTests
     Public Sub BasePresetChangesTheVolumetricFlowOfAFixedMassFlow()
         Dim frm As MainForm = StartMainForm()
         Try
-            frm.gridGases.CurrentCell = frm.gridGases(3, 1)
-            frm.mnuQuickNatGas.PerformClick()
+            NaturalGas(frm)
             frm.mnuMassFlowMode.PerformClick()
             TypeInto(frm.gridFlowDropout, 3, 0, "200000")
             Dim at60F As Double = CDbl(frm.gridFlowDropout(3, 1).Value)
@@ -113,8 +112,7 @@ Public Class UnitsTests
 
     ''' <summary>The Typical Natural Gas preset at 10 MMscfd.</summary>
     Private Shared Sub LoadNaturalGas(frm As MainForm)
-        frm.gridGases.CurrentCell = frm.gridGases(3, 1)
-        frm.mnuQuickNatGas.PerformClick()
+        NaturalGas(frm)
         TypeInto(frm.gridFlowDropout, 3, 1, "10")
     End Sub
 

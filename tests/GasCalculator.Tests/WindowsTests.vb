@@ -8,8 +8,7 @@ Public Class WindowsTests
     Public Sub PhaseEnvelopeOfNaturalGasDrawsDewCurveAtHigherTemperaturesThanBubbleCurve()
         Dim frm As MainForm = StartMainForm()
         Try
-            frm.gridGases.CurrentCell = frm.gridGases(3, 1)
-            frm.mnuQuickNatGas.PerformClick()
+            NaturalGas(frm)
             Dim envelope As PhaseEnvelopeForm = OpenedBy(Of PhaseEnvelopeForm)(Sub() frm.mnuPlots.PerformClick())
 
             Assert.Equal("", envelope.lblStatus.Text)
@@ -54,8 +53,7 @@ Public Class WindowsTests
                 Assert.Equal({"eRCM Thermo: A valid gas stream input is required to use this feature."}, answers.Seen)
             End Using
 
-            frm.gridGases.CurrentCell = frm.gridGases(3, 1)
-            frm.mnuQuickNatGas.PerformClick()
+            NaturalGas(frm)
             Using answers As New DialogAnswerer("Ok")
                 frm.mnuThermoPropTable.PerformClick()
                 Assert.Equal({"eRCM Thermo: This feature is only available to licensed users."}, answers.Seen)
@@ -72,8 +70,7 @@ Public Class WindowsTests
         If IO.File.Exists(path) Then IO.File.Delete(path)
         Dim tables As New ConversionSettingsForm
         Try
-            frm.gridGases.CurrentCell = frm.gridGases(3, 1)
-            frm.mnuQuickNatGas.PerformClick()
+            NaturalGas(frm)
             tables.Show()
             ' Double-clicking "Stage 1" loads the defaults: Ts 50-90 °F, Td 350 °F, Ps 50-150
             ' psiG, Pd 500 psiG, 70 rows and columns.
