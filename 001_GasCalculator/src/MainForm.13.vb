@@ -1,4 +1,4 @@
-Imports UnitConversion
+﻿Imports UnitConversion
 
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
@@ -30,7 +30,9 @@ Partial Public Class MainForm
         AppUtilities.PlotScaleX = 60
         AppUtilities.PlotScaleY = 14.696
         AppUtilities.LoadSettings()
-        ' TextField14 is the mass unit the flow grid holds, which ApplyDisplayUnits converts from.
+        ' TextField13 and TextField14 are the volume and mass units the flow grid holds, which
+        ' ApplyDisplayUnits converts from.
+        AppUtilities.TextField13 = AppUtilities.SavedTextField01
         AppUtilities.TextField14 = AppUtilities.SavedTextField02
         PressureUnit.BaseTemperatureR = PressureUnit.Convert(AppUtilities.PlotScaleX, UnitTypeEnum.TypeTemperature, "deg F", "R")
         PressureUnit.BasePressurePSIA = AppUtilities.PlotScaleY

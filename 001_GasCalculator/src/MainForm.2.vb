@@ -1,4 +1,4 @@
-Imports System.IO
+﻿Imports System.IO
 
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
@@ -319,7 +319,8 @@ Partial Public Class MainForm
                     AppUtilities.SavedTextField09 = .ReadString
                     AppUtilities.SavedTextField10 = .ReadString
                     AppUtilities.SavedTextField11 = .ReadString
-                    ' The flow grid now holds the file's mass flows, in the file's mass unit.
+                    ' The flow grid now holds the file's flows, in the file's units.
+                    AppUtilities.TextField13 = AppUtilities.SavedTextField01
                     AppUtilities.TextField14 = AppUtilities.SavedTextField02
 
                     For i = 0 To 13

@@ -1,4 +1,4 @@
-Imports UnitConversion
+﻿Imports UnitConversion
 
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
@@ -64,6 +64,8 @@ Partial Public Class MainForm
             ' Blank or non-numeric flow text parses as zero and is written back as "0.0000".
             .Item(3, 0).Value = Format(PressureUnit.Convert(AppUtilities.ParseFloatOrZero(CStr(.Item(3, 0).Value)), UnitTypeEnum.TypeFlowRate, AppUtilities.TextField14, AppUtilities.SavedTextField02), "#######0.0000")
             .Item(4, 0).Value = Format(PressureUnit.Convert(AppUtilities.ParseFloatOrZero(CStr(.Item(4, 0).Value)), UnitTypeEnum.TypeFlowRate, AppUtilities.TextField14, AppUtilities.SavedTextField02), "#######0.0000")
+            .Item(3, 1).Value = Format(PressureUnit.Convert(AppUtilities.ParseFloatOrZero(CStr(.Item(3, 1).Value)), UnitTypeEnum.TypeFlowRate, AppUtilities.TextField13, AppUtilities.SavedTextField01), "#######0.0000")
+            .Item(4, 1).Value = Format(PressureUnit.Convert(AppUtilities.ParseFloatOrZero(CStr(.Item(4, 1).Value)), UnitTypeEnum.TypeFlowRate, AppUtilities.TextField13, AppUtilities.SavedTextField01), "#######0.0000")
             .Item(0, 0).Value = "Mass Flow (" & AppUtilities.SavedTextField02 & "):"
             .Item(0, 1).Value = "Flow (Vapor " & AppUtilities.SavedTextField01 & ", Liquid "
             ' Liquid flow is labelled GPM when the mass unit contains "lb", otherwise LPM.
@@ -74,6 +76,7 @@ Partial Public Class MainForm
             End If
         End With
 
+        AppUtilities.TextField13 = AppUtilities.SavedTextField01
         AppUtilities.TextField14 = AppUtilities.SavedTextField02
         _isInitialized2 = bWasInitialized
 

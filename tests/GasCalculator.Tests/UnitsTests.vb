@@ -8,6 +8,7 @@ Public Class UnitsTests
             Dim suctionPsiG As Single = frm.PressureUnit.DisplayValue
             Dim densityLbFt3 As Double = CDbl(frm.gridResults(1, 7).Value)
             Dim entropyBtuLbF As Double = CDbl(frm.gridResults(1, 10).Value)
+            Dim massLbHr As Double = CDbl(frm.gridFlowDropout(3, 0).Value)
 
             Using New DialogUser(Of UnitsOfMeasureForm)(AddressOf ChooseSIUnits, "Ok")
                 frm.mnuDefineUnits.PerformClick()
@@ -18,6 +19,9 @@ Public Class UnitsTests
             Assert.Equal("kg/m³", frm.gridResultsUnits(0, 7).Value)
             Assert.Equal(densityLbFt3 * 16.018463, CDbl(frm.gridResults(1, 7).Value), 0.002)
             Assert.Equal(entropyBtuLbF * 4.1868, CDbl(frm.gridResults(1, 10).Value), 0.001)
+            ' The typed 10 MMscfd is about 11,800 Sm³/hr, and the flow it gives stays the same mass.
+            Assert.InRange(CDbl(frm.gridFlowDropout(3, 1).Value), 11000, 12500)
+            Assert.Equal(massLbHr * 0.45359237, CDbl(frm.gridFlowDropout(3, 0).Value), 0.5)
         Finally
             CloseDiscarding(frm)
         End Try
