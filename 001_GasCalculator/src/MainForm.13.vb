@@ -1,4 +1,4 @@
-﻿Imports UnitConversion
+Imports UnitConversion
 
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
