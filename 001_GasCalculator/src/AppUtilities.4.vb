@@ -38,14 +38,14 @@ Partial Module AppUtilities
             area.Width, area.Height, _
             sourceDc, area.X, _
             area.Y, 13369376)   '  SRCCOPY = 13369376 
-        ' The copy is cloned before the device contexts are released and the graphics objects
-        ' disposed.
-        Dim result As Bitmap = buffer.Clone
+        ' The copy is cloned once the device contexts are released, which puts the copied pixels
+        ' into the buffer bitmap.
         sourceGraphics.ReleaseHdc(sourceDc)
         bufferGraphics.ReleaseHdc(bufferDc)
+        Dim result As Bitmap = buffer.Clone
         sourceGraphics.Dispose()
         bufferGraphics.Dispose()
-        bufferGraphics.Dispose()
+        buffer.Dispose()
         Return result
     End Function
 

@@ -18,7 +18,8 @@ Partial Public Class ConversionSettingsForm
         ' about 8.08.
         Dim stepSize As Single = (maxTemp.ReturnValue - minTemp.ReturnValue) / 4
         If stepSize > 100 Then stepSize = (maxTemp.ReturnValue - minTemp.ReturnValue) / 99
-        colsControl.ReturnValue = stepSize
+        ' A column count is a whole number, as the grid and DeltaT both take it.
+        colsControl.ReturnValue = CInt(stepSize)
         UpdateStageDerivedValues(stage)
     End Sub
 

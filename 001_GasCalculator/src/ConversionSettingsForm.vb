@@ -125,13 +125,12 @@ Partial Public Class ConversionSettingsForm
         ProgressBar1.Value = 0
         ProgressBar1.Visible = True
 
-        'Populate the stage data structure with data from the stage controls
-        LoadStageInputs()
-
         For iCurStage = 1 To cmbNumStages.SelectedIndex + 1
             If iCurStage = 1 Then
 
                 Call UpdateStageDerivedValues(iCurStage)
+                'Populate the stage data structure with data from the stage controls, steps included
+                LoadStageInputs()
         With _stageData
         For iCurGrid = 0 To .Grids.Count() - 1
             ReDim .Grids(iCurGrid).Weights(.ColumnCount, .RowCount)
@@ -255,6 +254,8 @@ Partial Public Class ConversionSettingsForm
                                 _stageData.Grids(iCurPres).Indices(iCurRow, iCurCol) = EncodeCompressibilityAndLiquid(dCompFact, fLLVVal)
                                 ' Cancel is checked only after a point that has gas. Stopping
                                 ' skips the save, so a partial set of tables is never written.
+                                ' Pending messages are handled first, so Esc can set the flag.
+                                Application.DoEvents()
                                 If _cancelRequested Then Exit For
                             End If
                         Next iCurRow
@@ -392,7 +393,8 @@ Partial Public Class ConversionSettingsForm
         If sVal > 300 Then
             sVal = (ucPdMax.ReturnValue - ucPsMin.ReturnValue) / 299
         End If
-        ucRows.ReturnValue = sVal
+        ' A row count is a whole number, as the grid and DeltaP both take it.
+        ucRows.ReturnValue = CInt(sVal)
         UpdateStageDerivedValues(stg)
     End Sub
 

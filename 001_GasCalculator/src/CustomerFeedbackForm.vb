@@ -29,10 +29,10 @@ Public Class CustomerFeedbackForm
 
             strendMessage += "%0d%0A"
 
-            ' A mailto body needs line breaks written as %0d%0A; a raw CRLF would break the URI.
-            Me.txtMessage.Text = Me.txtMessage.Text.Replace(vbCrLf, "%0d%0A")
-            Me.txtMessage.Text = Me.txtMessage.Text.Replace("""", "'") 'Replaces " with '
-            strendMessage += Me.txtMessage.Text
+            ' The message is escaped for the mailto URI (line breaks become %0D%0A; &, # and %
+            ' stay text), and the box keeps the text as typed.
+            Dim message As String = Me.txtMessage.Text.Replace("""", "'") 'Replaces " with '
+            strendMessage += Uri.EscapeDataString(message)
             strendMessage += "%0d%0A%0d%0A"
             strendMessage += "Please feel free to attach any relevant pictures/files to this email."
             ' The mailto URI goes to the default mail handler; if none is registered this throws

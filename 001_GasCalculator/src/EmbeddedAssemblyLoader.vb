@@ -16,7 +16,7 @@ Public Class EmbeddedAssemblyLoader
         Dim assemblyHelper As Reflection.Assembly = Nothing
         Using streamAssembly As IO.Stream = Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream(resourceName)
             If streamAssembly Is Nothing Then Throw New Exception(resourceName & " is not found in Embedded Resources.")
-            ReDim btAssembly(CType(streamAssembly.Length, Int32))
+            ReDim btAssembly(CType(streamAssembly.Length, Int32) - 1)
             streamAssembly.Read(btAssembly, 0, CType(streamAssembly.Length, Int32))
             Try
                 ' Loading from bytes needs no file; any failure here falls through to the

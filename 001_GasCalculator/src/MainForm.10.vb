@@ -230,12 +230,11 @@ Partial Public Class MainForm
         Dim gasTmp As Single
         Dim gasID As Integer
         ' BoxedTrue is the changed-mixture flag. The presets set it, and here it triggers a prompt
-        ' before a file overwrites the grid.
+        ' before a file overwrites the grid. It is cleared only once a gas set file is being read.
         If AppUtilities.BoxedTrue Then
             Dim aciBox As New ACIMsgBox
             If aciBox.Display("Unsaved progress will be lost. Continue?", MsgBoxStyle.YesNo, "eRCM Thermo", "Yes", "No", "", Nothing, Nothing) = MsgBoxResult.No Then Exit Sub
         End If
-        AppUtilities.BoxedTrue = False
         Try
             If OpenFileDialog2.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
 
@@ -247,7 +246,12 @@ Partial Public Class MainForm
                                    "", "Ok", "", Nothing, Nothing)
                     Exit Sub
                 End If
+                AppUtilities.BoxedTrue = False
                 reader.ReadString() 'process number or name
+                ' The file holds the whole mixture, so shares of gases it does not list are cleared.
+                For i = 0 To gridGases.Rows.Count - 1
+                    gridGases(3, i).Value = ""
+                Next
 
                 For j = 1 To 31
                     ' Each record must be read in the saved order: string, single, string, single,

@@ -539,6 +539,8 @@ Partial Public Class MainForm
                     End If
 
                 Loop
+                ' Closed once read; an error ends the program, which releases the file.
+                myReader.Close()
             Catch ex As Exception
                 ' Any error while reading the gas table ends the application immediately.
                 MsgBox("An error occurred trying to populate the gas table: " & ex.Message, MsgBoxStyle.OkOnly, "eRCM Thermo")

@@ -99,24 +99,24 @@ Partial Public Class MainForm
 
     ''' <summary>
     ''' Each limit applies to the entry plus atmospheric pressure. When a limit is crossed, the
-    ''' entry is set to the limit and the control's Max or Min moves to that value, so the bound
-    ''' stays in place on later edits.
+    ''' entry is set so that it plus atmospheric pressure is the limit, and the control's Max or Min
+    ''' moves to that value, so the bound stays in place on later edits.
     ''' </summary>
     Private Sub ClampPressureLimits()
         If PressureUnit.ReturnValue + ucATMPress.ReturnValue > _fadeHighLimit Then
-            PressureUnit.ReturnValue = _fadeHighLimit
+            PressureUnit.ReturnValue = _fadeHighLimit - ucATMPress.ReturnValue
             PressureUnit.Max = PressureUnit.ReturnValue
         End If
         If PressureUnit.ReturnValue + ucATMPress.ReturnValue < _fadeLowLimit Then
-            PressureUnit.ReturnValue = _fadeLowLimit
+            PressureUnit.ReturnValue = _fadeLowLimit - ucATMPress.ReturnValue
             PressureUnit.Min = PressureUnit.ReturnValue
         End If
         If DesignPressureUnit.ReturnValue + ucATMPress.ReturnValue > _maxSumPd Then
-            DesignPressureUnit.ReturnValue = _maxSumPd
+            DesignPressureUnit.ReturnValue = _maxSumPd - ucATMPress.ReturnValue
             DesignPressureUnit.Max = DesignPressureUnit.ReturnValue
         End If
         If DesignPressureUnit.ReturnValue + ucATMPress.ReturnValue < _minSumPd Then
-            DesignPressureUnit.ReturnValue = _minSumPd
+            DesignPressureUnit.ReturnValue = _minSumPd - ucATMPress.ReturnValue
             DesignPressureUnit.Min = DesignPressureUnit.ReturnValue
         End If
     End Sub
@@ -171,7 +171,7 @@ Partial Public Class MainForm
         ' refused.
         If e.KeyChar <> ChrW(Keys.Back) And e.KeyChar <> ChrW(Keys.Escape) Then
             Select Case e.KeyChar
-                Case "n", "."
+                Case "."
                     ' A decimal point is refused when the text already has one, unless the whole
                     ' text is selected and about to be replaced.
                     If editBox.SelectionLength < Len(editBox.Text) Then
@@ -254,6 +254,8 @@ Partial Public Class MainForm
                                 For rr = pos + 1 To grid.Rows.Count - 1
                                     If grid.Rows(rr).Visible Then pos = rr : Exit For
                                 Next
+                                ' No visible row below: pasting stops.
+                                If Not grid.Rows(pos).Visible Then pos = grid.RowCount
                             End If
                             If pos > grid.RowCount - 1 Then Exit For
                             If AppUtilities.ParseFloatOrZero(lines(idx)) = 0 Then
@@ -346,6 +348,7 @@ Partial Public Class MainForm
     Private Sub ShowCalculationDialog(ByVal sender As Object, ByVal e As EventArgs) Handles mnuProcDiagram.Click
         Dim diagramForm As New ProcessDiagramForm
         diagramForm.ShowDialog()
+        diagramForm.Dispose()
     End Sub
 
     Private Sub ShowPhaseEnvelope(ByVal sender As Object, ByVal e As EventArgs) Handles mnuPlots.Click
@@ -356,9 +359,11 @@ Partial Public Class MainForm
             Dim aciBox As New ACI_Message_Box.ACIMsgBox
             aciBox.Display("You need to have at least a valid input gas composition to view Phase Envelope curves.", _
             MsgBoxStyle.OkOnly, "eRCM Thermo", "", "Ok", "", Nothing, Nothing)
+            envelopeForm.Dispose()
             Exit Sub
         End If
         envelopeForm.ShowDialog()
+        envelopeForm.Dispose()
     End Sub
 
     Private Sub HandleCalculateClick(ByVal sender As Object, ByVal e As EventArgs) Handles mnuNew.Click

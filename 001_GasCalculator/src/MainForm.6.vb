@@ -35,20 +35,15 @@ Partial Public Class MainForm
 
             Call SaveProcessState(_selectedProcessIndex)
 
-            ' The existing file is deleted because FileMode.OpenOrCreate does not truncate.
-            ' Without this, a save shorter than the old file would leave stale trailing bytes
-            ' after the new data.
-            If System.IO.File.Exists(AppUtilities.ReportTitle) Then
-                Dim saveMe As String
-                saveMe = AppUtilities.ReportTitle
-                File.Delete(saveMe)
-            End If
+            ' The project is written to a new file beside it first; the old file is replaced only
+            ' once the new one is complete, so a failed save leaves it as it was.
+            Dim newFile As String = AppUtilities.ReportTitle & ".tmp"
 
             ' The file has no field names or counts, so the write order below is the file format.
             ' Any reader must consume the values in exactly this order and with the same types.
             ' Strings carry a length prefix, and Integer, Boolean and numeric values are written
             ' in binary.
-            Using writer As BinaryWriter = New BinaryWriter(File.Open(AppUtilities.ReportTitle, FileMode.OpenOrCreate, FileAccess.Write))
+            Using writer As BinaryWriter = New BinaryWriter(File.Open(newFile, FileMode.Create, FileAccess.Write))
                 'REVISION HISTORY
                 writer.Write(My.Application.Info.Version.ToString)
 
@@ -204,6 +199,12 @@ Partial Public Class MainForm
                 Next
                 writer.Write(AppUtilities.SavedTextField12) ' Calc Step Key
             End Using
+            If System.IO.File.Exists(AppUtilities.ReportTitle) Then
+                Dim saveMe As String
+                saveMe = AppUtilities.ReportTitle
+                File.Delete(saveMe)
+            End If
+            File.Move(newFile, AppUtilities.ReportTitle)
 
             Me.Text = "eRCM Thermodynamics for Compression     " & AppUtilities.ReportTitle
 
@@ -378,13 +379,14 @@ Partial Public Class MainForm
 
         ' * Calculate the number of characters and lines
         ' that fit within the MarginBounds object.
-        e.Graphics.MeasureString(PrintReportString, New Font("Courier New", 9),
+        e.Graphics.MeasureString(PrintReportString, printFont,
             e.MarginBounds.Size, StringFormat.GenericTypographic, charactersOnPage, linesPerPage)
 
         ' Print the lines of text that
         ' fit on the current page.
-        e.Graphics.DrawString(PrintReportString, New Font("Courier New", 9),
+        e.Graphics.DrawString(PrintReportString, printFont,
             Brushes.Black, e.MarginBounds, StringFormat.GenericTypographic)
+        printFont.Dispose()
 
         ' * Update the string variable so that the next
         ' time around, the subset string that has already been

@@ -92,7 +92,7 @@ Partial Public Class MainForm
         With gridGases
             TempString = ""
             TempString = TempString & Microsoft.VisualBasic.Right(Space(15) & .Columns(0).HeaderText, 15) & Delim & Microsoft.VisualBasic.Right(Space(15) & .Columns(1).HeaderText, 15) & Delim
-            TempString = TempString & Microsoft.VisualBasic.Right(Space(15) & .Columns(2).HeaderText, 15) & Delim & Microsoft.VisualBasic.Right(Space(15) & .Columns(3).HeaderText, 15) & Delim
+            TempString = TempString & Microsoft.VisualBasic.Right(Space(15) & .Columns(2).HeaderText, 15) & Delim & Microsoft.VisualBasic.Right(Space(15) & .Columns(5).HeaderText, 15) & Delim
             TempString = TempString & Microsoft.VisualBasic.Right(Space(15) & .Columns(6).HeaderText, 15)
             TempString = TempString.Replace(vbNewLine, " ")
             strReport &= TempString & vbNewLine

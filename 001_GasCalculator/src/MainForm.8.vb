@@ -76,6 +76,8 @@ Partial Public Class MainForm
             If AppUtilities.ParseFloatOrZero(gridGases.Item(6, Count).Value) > 0 Then
 
 
+                ' The arrays hold 31 gases; in silent mode the flash stops without a message.
+                If gasCount > 30 And silent Then Exit Sub
                 If gasCount > 30 And Not silent Then
                     NORLETECMsgBox1 = New ACIMsgBox
                     NORLETECMsgBox1.Display("Maximum number of allowed gases (" & 30 & ") exceeded for Side Stream gas! Cannot flash.", vbOKOnly, "eRCM Thermo", "", "Ok")

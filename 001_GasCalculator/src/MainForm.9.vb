@@ -320,8 +320,6 @@ Partial Public Class MainForm
                 calculator.CalculationTemperature = temperatureK
                 Try
                     calculator.TPFlash()
-                    calculator.CalculationPressure = oldPressure
-                    calculator.CalculationTemperature = oldTemperature
                 Catch ex As Exception
                     Try
                         calculator.SetWetCompoundAmounts(originalAmounts)
@@ -331,6 +329,8 @@ Partial Public Class MainForm
                         Return result
                     End Try
                 End Try
+                calculator.CalculationPressure = oldPressure
+                calculator.CalculationTemperature = oldTemperature
                 result = True
             End If
         End If
@@ -348,7 +348,7 @@ Partial Public Class MainForm
             ' Goff–Gratch saturation pressure over liquid water, with logP as log10 of hPa.
             ' 373.16 K is the steam-point reference and 1013.246 hPa the pressure there.
             Dim logP As Double = -7.90298 * (373.16 / tempK - 1) + 5.02808 * Math.Log(373.16 / tempK) / Math.Log(10)
-            logP -= 0.00000013816 * Math.Pow(10, 11.344 * (1 - tempK / 373.16) - 1)
+            logP -= 0.00000013816 * (Math.Pow(10, 11.344 * (1 - tempK / 373.16)) - 1)
             logP = logP + 0.0081328 * (Math.Pow(10, -3.49149 * (373.16 / tempK - 1)) - 1) + Math.Log(1013.246) / Math.Log(10)
             ' Dividing by 68.94757 turns hPa into psi. At 212°F tempK is 373.15, so logP is
             ' close to log10(1013.246), giving about 14.7 psi.

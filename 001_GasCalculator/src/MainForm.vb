@@ -25,6 +25,7 @@ Partial Public Class MainForm
         ' The dialog result is ignored, so settings are saved and units reapplied however the
         ' dialog was closed.
         frmU.ShowDialog(Me)
+        frmU.Dispose()
         AppUtilities.SaveSettings()
         ApplyDisplayUnits()
     End Sub

@@ -10,7 +10,8 @@ Friend NotInheritable Class StringHasher
 
         If value IsNot Nothing Then
             For loopVar As Integer = 0 To value.Length - 1
-                Byte_Hash = (CUInt(AscW(value.Chars(loopVar))) Xor Byte_Hash) * 16777619UI
+                ' The product is kept to its low 32 bits, as FNV-1a wraps.
+                Byte_Hash = CUInt(((CUInt(AscW(value.Chars(loopVar))) Xor Byte_Hash) * 16777619UL) And &HFFFFFFFFUL)
             Next
         End If
 

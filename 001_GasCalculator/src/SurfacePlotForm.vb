@@ -656,6 +656,7 @@ Public Class SurfacePlotForm
         ' The image is drawn at offset 10,10 in the page graphics units, with no scaling to fit
         ' the page.
         e.Graphics.DrawImage(b, 10, 10)
+        b.Dispose()
 
     End Sub
 

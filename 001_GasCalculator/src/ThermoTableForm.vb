@@ -249,8 +249,8 @@ Public Class ThermoTableForm
             Me.ProgressBar1.Value = Me.ProgressBar1.Maximum
             Application.DoEvents()
 
-            ' FileMode.OpenOrCreate does not truncate, so an existing file is deleted first.
-            ' Otherwise a shorter table would leave old text at the end.
+            ' An existing file is deleted first, and FileMode.Create truncates one that could not
+            ' be, so a shorter table never leaves old text at the end.
             If System.IO.File.Exists(Me.SaveFileDialog1.FileName) Then
                 Try
                     System.IO.File.Delete(Me.SaveFileDialog1.FileName)
@@ -259,17 +259,20 @@ Public Class ThermoTableForm
                 End Try
             End If
 
-            Dim writer As New System.IO.StreamWriter(System.IO.File.Open(Me.SaveFileDialog1.FileName, System.IO.FileMode.OpenOrCreate, System.IO.FileAccess.Write))
-
-            ' Tables are written in a fixed order: Z, then entropy, then dropout.
-            Call Me.WriteTable(writer, 0)
-            Call Me.WriteTable(writer, 1)
-            Call Me.WriteTable(writer, 2)
-            writer.Close()
-
-            Me.Cursor = Cursors.Default
-            Me.ProgressBar1.Visible = False
-            Me.lblEstimatedFileSize.Visible = True
+            ' A write that fails still closes the file and puts the cursor and progress bar back.
+            Try
+                Using writer As New System.IO.StreamWriter(System.IO.File.Open(Me.SaveFileDialog1.FileName, System.IO.FileMode.Create, System.IO.FileAccess.Write))
+                    ' Tables are written in a fixed order: Z, then entropy, then dropout.
+                    Call Me.WriteTable(writer, 0)
+                    Call Me.WriteTable(writer, 1)
+                    Call Me.WriteTable(writer, 2)
+                    writer.Close()
+                End Using
+            Finally
+                Me.Cursor = Cursors.Default
+                Me.ProgressBar1.Visible = False
+                Me.lblEstimatedFileSize.Visible = True
+            End Try
             Application.DoEvents()
             ' Enabled only after a full run. TextAltered disables it again when any input changes.
             Me.Panel1.Enabled = True

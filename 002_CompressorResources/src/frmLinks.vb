@@ -120,7 +120,7 @@ Public Class frmLinks
         Dim URLResources As String = "https://www.aciservices.example/wp-content/uploads/compressor-resources/"
         ' CStr turns a missing cell value into an empty string, so a row with no text opens
         ' nothing.
-        If e.RowIndex < 0 Or CStr(Grid1(e.ColumnIndex, e.RowIndex).Value) = "" Then Exit Sub
+        If e.RowIndex < 0 OrElse CStr(Grid1(e.ColumnIndex, e.RowIndex).Value) = "" Then Exit Sub
         Select Case WhatToShow
             Case 1
                 ' Links are matched to rows only by position. The row order in Setup for this
@@ -164,7 +164,7 @@ Public Class frmLinks
                     Process.Start(URLFlySheets + "MKT-1095-Plug-type-Deactivators.pdf")
                 End If
                 If Grid1.CurrentCell.RowIndex = 5 Then
-                    Process.Start(URLFlySheets + "MKT-1101-Radial-Valves.pdf")
+                    Process.Start(URLFlySheets + "MKT-1101-Radial-Valve-Unloaders.pdf")
                 End If
                 If Grid1.CurrentCell.RowIndex = 6 Then
                     Process.Start(URLFlySheets + "MKT-1160-Rotavator-End-Deactivators.pdf")

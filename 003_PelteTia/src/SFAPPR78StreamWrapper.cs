@@ -540,9 +540,10 @@ namespace PelteTia
 								{
 									_ppr78Data.Allocate(aCompoundNumber, uNIFACParameters->NGDim);
 
-									_convertPPR78GroupData(aCompoundNumber, uNIFACParameters->NGDim,
+									if (!_convertPPR78GroupData(aCompoundNumber, uNIFACParameters->NGDim,
 										uNIFACParameters->NU, uNIFACParameters->A, uNIFACParameters->B,
-										ref _ppr78Data.ModelData->GroupsData);
+										ref _ppr78Data.ModelData->GroupsData))
+										throw new Exception("it returned false.");
 								}
 								catch (Exception error)
 								{

@@ -31,6 +31,8 @@ Public Class CompressorResourcesTests
         Assert.Equal("Acoustics", links.Text)
         Assert.Equal(3, links.Grid1.Rows.Count)
         Assert.Equal("Dynamic Variable Orifice™ (DVO)", links.Grid1(0, 2).Value)
+        ' A click on the column header reaches the grid's CellClick with row -1 and opens nothing.
+        GetType(frmLinks).GetMethod("Grid1_CellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(links, {links.Grid1, New DataGridViewCellEventArgs(0, -1)})
 
         Dim other As New frmLinks
         Dim caption As String = other.Text

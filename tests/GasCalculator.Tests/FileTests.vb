@@ -241,12 +241,15 @@ Public Class FileTests
             Using New DialogAnswerer("Yes")
                 frm.mnuNew.PerformClick()
             End Using
-            ' New put the humidity back to 100 %, a change that counts as unsaved.
+            ' New put the humidity back to 100 %, a change that counts as unsaved. A share of a gas
+            ' the set does not hold (hydrogen) is gone once the set is imported.
+            TypeInto(frm.gridGases, 3, 16, "3")
             Using New DialogAnswerer("Yes", gasSet)
                 frm.mnuImporteRCMProGasSet.PerformClick()
             End Using
             Assert.Equal(94.89, AppUtilities.ParseFloatOrZero(frm.gridGases(3, 1).Value), 3)
             Assert.Equal(1.6, AppUtilities.ParseFloatOrZero(frm.gridGases(3, 18).Value), 3)
+            Assert.Equal("", frm.gridGases(3, 16).Value)
             Assert.Equal(5, frm.cmbRelHumidity.SelectedIndex)
             Assert.NotEqual("", CStr(frm.gridResults(1, 0).Value))
         Finally

@@ -9,10 +9,11 @@ Public Class WindowsTests
         Dim frm As MainForm = StartMainForm()
         Try
             NaturalGas(frm)
-            Dim envelope As PhaseEnvelopeForm = OpenedBy(Of PhaseEnvelopeForm)(Sub() frm.mnuPlots.PerformClick())
+            Dim plot As Drawing.Image = Nothing
+            Dim envelope As PhaseEnvelopeForm = OpenedBy(Of PhaseEnvelopeForm)(Sub() frm.mnuPlots.PerformClick(), Sub(shown) plot = shown.picEnvelope.Image)
 
             Assert.Equal("", envelope.lblStatus.Text)
-            Assert.NotNull(envelope.picEnvelope.Image)
+            Assert.NotNull(plot)
             ' Both curves start at 1 atm, shown in the default psiA.
             Assert.Equal(14.696, envelope.BubblePressures(0), 2)
             Assert.Equal(14.696, envelope.DewPressures(0), 2)
@@ -88,15 +89,29 @@ Public Class WindowsTests
             ' The dialog shows the temporary folder, as a user browses there first (under Mono a
             ' dialog showing a folder that is gone accepts no file name).
             tables.SaveFileDialog1.InitialDirectory = IO.Path.GetTempPath()
+            ' Esc pressed once generation has started stops it before the save.
+            Using escape As New Timer With {.Interval = 1}, saveAnswer As New DialogAnswerer(path)
+                AddHandler escape.Tick, Sub()
+                                            escape.Stop()
+                                            GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tables, {New KeyEventArgs(Keys.Escape)})
+                                        End Sub
+                escape.Start()
+                tables.cmdPlot.PerformClick()
+            End Using
+            Assert.False(IO.File.Exists(path))
+            Assert.True(tables.cmdPlot.Enabled)
+
+            ' A discharge maximum whose box focus has not left yet is taken with its step.
+            tables.ucStg1PdMax.ReturnValue = 600
             Using New DialogAnswerer(path)
                 tables.cmdPlot.PerformClick()
             End Using
 
             Using reader As New IO.BinaryReader(IO.File.OpenRead(path))
                 Assert.Equal(1, reader.ReadInt32())
-                Assert.Equal({50.0F, 90, 50, 150, 500, 350}, Enumerable.Range(0, 6).Select(Function(i) reader.ReadSingle()).ToArray())
+                Assert.Equal({50.0F, 90, 50, 150, 600, 350}, Enumerable.Range(0, 6).Select(Function(i) reader.ReadSingle()).ToArray())
                 Assert.Equal({5, 5}, {reader.ReadInt32(), reader.ReadInt32()})
-                Assert.Equal({112.5F, 75}, {reader.ReadSingle(), reader.ReadSingle()})
+                Assert.Equal({137.5F, 75}, {reader.ReadSingle(), reader.ReadSingle()})
                 ' Centre points: dropout %, gas mole weight, pressure and temperature; tables 1-3
                 ' at 5/6 of the suction pressures, temperature rising within each three.
                 Dim centres()() As Single = Enumerable.Range(0, 9).Select(Function(i) Enumerable.Range(0, 4).Select(Function(k) reader.ReadSingle()).ToArray()).ToArray()
@@ -107,7 +122,7 @@ Public Class WindowsTests
                 Assert.Equal(66.667, centres(8)(2), 2)
                 Assert.Equal(83.333, centres(8)(3), 2)
                 ' Table 1: entropy and encoded Z and dropout for each temperature (50 to 350 °F),
-                ' pressure (50 to 500 psiG) varying fastest.
+                ' pressure (50 to 600 psiG) varying fastest.
                 Dim entropy(24) As Single, code(24) As UInteger
                 For i As Integer = 0 To 24
                     entropy(i) = reader.ReadSingle()
@@ -211,16 +226,17 @@ Public Class WindowsTests
     End Sub
 
     ''' <summary>
-    ''' Runs an action that opens a modal window of type T, closes that window once it shows and
-    ''' returns it (Nothing when none opened).
+    ''' Runs an action that opens a modal window of type T, looks at that window once it shows,
+    ''' closes it and returns it (Nothing when none opened).
     ''' </summary>
-    Private Function OpenedBy(Of T As Form)(open As Action) As T
+    Private Function OpenedBy(Of T As Form)(open As Action, look As Action(Of T)) As T
         Dim found As T = Nothing
         Using timer As New Timer With {.Interval = 50}
             AddHandler timer.Tick, Sub()
                                        For Each shown As T In Application.OpenForms.OfType(Of T)().ToList()
                                            If shown.Visible Then
                                                found = shown
+                                               look(shown)
                                                shown.Close()
                                            End If
                                        Next

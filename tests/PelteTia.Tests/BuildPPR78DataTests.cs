@@ -80,6 +80,10 @@ namespace PelteTia.Tests
 			{
 				var error = Assert.Throws<Exception>(() => Build(wrapper, new[] { "CH4", "C2H6", "H2S" }));
 				Assert.Equal("BuildPPR78Data call failed: QueryParametersLite call failed.", error.Message);
+
+				// A compound given no groups at all: the group conversion reports a failure.
+				error = Assert.Throws<Exception>(() => Build(wrapper, new[] { "CH4", "C2H6", "" }));
+				Assert.Equal("BuildPPR78Data call failed: ConvertPPR78GroupData call failed: it returned false.", error.Message);
 			}
 		}
 	}
