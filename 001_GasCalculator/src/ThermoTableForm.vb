@@ -266,7 +266,6 @@ Public Class ThermoTableForm
                     Call Me.WriteTable(writer, 0)
                     Call Me.WriteTable(writer, 1)
                     Call Me.WriteTable(writer, 2)
-                    writer.Close()
                 End Using
             Finally
                 Me.Cursor = Cursors.Default
