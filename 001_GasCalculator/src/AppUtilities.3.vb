@@ -6,20 +6,20 @@ Partial Module AppUtilities
 	Public TertiaryStreamCalculator As SFAStreamCalculator.SFAStreamCalculator
 	Public QuaternaryStreamCalculator As SFAStreamCalculator.SFAStreamCalculator
     Public ConvergenceLevel As Integer
-    Public SavedTextField01 As String
-    Public SavedTextField02 As String
-    Public SavedTextField03 As String
-    Public SavedTextField04 As String
-    Public SavedTextField05 As String
-    Public SavedTextField06 As String
-    Public SavedTextField07 As String
-    Public SavedTextField08 As String
-    Public SavedTextField09 As String
-    Public SavedTextField10 As String
-    Public SavedTextField11 As String
-    Public SavedTextField12 As String
-    Public TextField13 As String
-    Public TextField14 As String
+    Public VolumeFlowDisplayUnit As String
+    Public MassFlowDisplayUnit As String
+    Public GaugePressureDisplayUnit As String
+    Public AbsPressureDisplayUnit As String
+    Public TemperatureDisplayUnit As String
+    Public DensityDisplayUnit As String
+    Public SoundSpeedDisplayUnit As String
+    Public EnthalpyDisplayUnit As String
+    Public EntropyDisplayUnit As String
+    Public ViscosityDisplayUnit As String
+    Public ConductivityDisplayUnit As String
+    Public PowerDisplayUnit As String
+    Public FlowGridVolumeUnit As String
+    Public FlowGridMassUnit As String
     Public TextField15 As String
     Public TextField16 As String
     Public TextField17 As String
@@ -121,23 +121,23 @@ Partial Module AppUtilities
             ' string. LoadSettings must read in exactly this order. Write throws on a Nothing
             ' string, so every text field must be set before saving.
             Using writer As New BinaryWriter(File.Open(filePath, FileMode.OpenOrCreate, FileAccess.Write))
-                writer.Write(SavedTextField01)
-                writer.Write(SavedTextField02)
-                writer.Write(SavedTextField03)
-                writer.Write(SavedTextField04)
-                writer.Write(SavedTextField05)
-                writer.Write(SavedTextField06)
-                writer.Write(SavedTextField07)
-                writer.Write(SavedTextField08)
-                writer.Write(SavedTextField09)
-                writer.Write(SavedTextField10)
-                writer.Write(SavedTextField11)
+                writer.Write(VolumeFlowDisplayUnit)
+                writer.Write(MassFlowDisplayUnit)
+                writer.Write(GaugePressureDisplayUnit)
+                writer.Write(AbsPressureDisplayUnit)
+                writer.Write(TemperatureDisplayUnit)
+                writer.Write(DensityDisplayUnit)
+                writer.Write(SoundSpeedDisplayUnit)
+                writer.Write(EnthalpyDisplayUnit)
+                writer.Write(EntropyDisplayUnit)
+                writer.Write(ViscosityDisplayUnit)
+                writer.Write(ConductivityDisplayUnit)
                 writer.Write(PlotScaleX) 'user graph line thickness
                 writer.Write(PlotScaleY) 'user phase line thickness
                 writer.Write(SavedIntegerSetting) 'user update time
                 ' Written last because LoadSettings treats it as optional and reads it only when
                 ' bytes remain.
-                writer.Write(SavedTextField12)
+                writer.Write(PowerDisplayUnit)
             End Using
         Catch ex As Exception
             MsgBox("Failed to save User Settings: " & ex.Message)
@@ -154,21 +154,21 @@ Partial Module AppUtilities
             If File.Exists(filePath) Then
 
                 Using reader As New BinaryReader(File.Open(filePath, FileMode.Open, FileAccess.Read, FileShare.Read))
-                    SavedTextField01 = reader.ReadString()
-                    SavedTextField02 = reader.ReadString()
-                    SavedTextField03 = reader.ReadString()
-                    SavedTextField04 = reader.ReadString()
-                    SavedTextField05 = reader.ReadString()
-                    SavedTextField06 = reader.ReadString()
-                    SavedTextField07 = reader.ReadString()
-                    SavedTextField08 = reader.ReadString()
-                    SavedTextField09 = reader.ReadString()
-                    SavedTextField10 = reader.ReadString()
-                    SavedTextField11 = reader.ReadString()
+                    VolumeFlowDisplayUnit = reader.ReadString()
+                    MassFlowDisplayUnit = reader.ReadString()
+                    GaugePressureDisplayUnit = reader.ReadString()
+                    AbsPressureDisplayUnit = reader.ReadString()
+                    TemperatureDisplayUnit = reader.ReadString()
+                    DensityDisplayUnit = reader.ReadString()
+                    SoundSpeedDisplayUnit = reader.ReadString()
+                    EnthalpyDisplayUnit = reader.ReadString()
+                    EntropyDisplayUnit = reader.ReadString()
+                    ViscosityDisplayUnit = reader.ReadString()
+                    ConductivityDisplayUnit = reader.ReadString()
                     PlotScaleX = reader.ReadSingle() 'line thickness
                     PlotScaleY = reader.ReadSingle() 'phase line thickness
                     SavedIntegerSetting = reader.ReadInt32() 'update time
-                    If reader.BaseStream.Position < reader.BaseStream.Length Then SavedTextField12 = reader.ReadString()
+                    If reader.BaseStream.Position < reader.BaseStream.Length Then PowerDisplayUnit = reader.ReadString()
                 End Using
 
             End If

@@ -21,7 +21,7 @@ Partial Public Class ConversionSettingsForm
     Private _cancelRequested As Boolean
 
     Private Sub OnFormLoad(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        If AppUtilities.SavedTextField03.ToUpper() = "PSIG" Then
+        If AppUtilities.GaugePressureDisplayUnit.ToUpper() = "PSIG" Then
             lblStg1IdealDeltaPress.Text = "(Ideally from 1 to 20 psi)"
         Else
             lblStg1IdealDeltaPress.Text = "(Ideally from 5 to 150 kPa)"

@@ -112,7 +112,7 @@ Public Class CopyDataForm
 
         ' The fields on each later line follow this header: bottom-row value first, column-0 label
         ' second, then the cell.
-        result = "Temperature-" & AppUtilities.SavedTextField05 & vbTab & "Pressure-" & AppUtilities.SavedTextField03 & vbTab & _extraHeader & vbCrLf
+        result = "Temperature-" & AppUtilities.TemperatureDisplayUnit & vbTab & "Pressure-" & AppUtilities.GaugePressureDisplayUnit & vbTab & _extraHeader & vbCrLf
         ' The column count is fixed, so the grid needs at least 22 columns.
         For col = 1 To 21
             headerText = grid(col, grid.RowCount - 1).Value

@@ -24,8 +24,8 @@ Public Class CustomBaseForm
         ucBasePressure.AtmPressure = My.Forms.MainForm.ucATMPress.ReturnValue
 
         'set bases
-        ucBaseTemp.DisplayUnit = SavedTextField05
-        ucBasePressure.DisplayUnit = SavedTextField04
+        ucBaseTemp.DisplayUnit = TemperatureDisplayUnit
+        ucBasePressure.DisplayUnit = AbsPressureDisplayUnit
         ucBaseTemp.ReturnValue = PlotScaleX
         ucBasePressure.ReturnValue = PlotScaleY
         IsSavedFlagSet = False

@@ -15,25 +15,25 @@ Partial Public Class MainForm
 
         ' Default US units and the default base (60 °F, 14.696 psiA), replaced by the settings
         ' file when there is one.
-        AppUtilities.SavedTextField01 = "MMscfd"
-        AppUtilities.SavedTextField02 = "lb/hr"
-        AppUtilities.SavedTextField03 = "psiG"
-        AppUtilities.SavedTextField04 = "psiA"
-        AppUtilities.SavedTextField05 = "° F"
-        AppUtilities.SavedTextField06 = "lb/ft³"
-        AppUtilities.SavedTextField07 = "ft/s"
-        AppUtilities.SavedTextField08 = "BTU/lb"
-        AppUtilities.SavedTextField09 = "BTU/lb-°F"
-        AppUtilities.SavedTextField10 = "cP"
-        AppUtilities.SavedTextField11 = "BTU/hr-ft-°F"
-        AppUtilities.SavedTextField12 = "HP"
+        AppUtilities.VolumeFlowDisplayUnit = "MMscfd"
+        AppUtilities.MassFlowDisplayUnit = "lb/hr"
+        AppUtilities.GaugePressureDisplayUnit = "psiG"
+        AppUtilities.AbsPressureDisplayUnit = "psiA"
+        AppUtilities.TemperatureDisplayUnit = "° F"
+        AppUtilities.DensityDisplayUnit = "lb/ft³"
+        AppUtilities.SoundSpeedDisplayUnit = "ft/s"
+        AppUtilities.EnthalpyDisplayUnit = "BTU/lb"
+        AppUtilities.EntropyDisplayUnit = "BTU/lb-°F"
+        AppUtilities.ViscosityDisplayUnit = "cP"
+        AppUtilities.ConductivityDisplayUnit = "BTU/hr-ft-°F"
+        AppUtilities.PowerDisplayUnit = "HP"
         AppUtilities.PlotScaleX = 60
         AppUtilities.PlotScaleY = 14.696
         AppUtilities.LoadSettings()
-        ' TextField13 and TextField14 are the volume and mass units the flow grid holds, which
+        ' FlowGridVolumeUnit and FlowGridMassUnit are the volume and mass units the flow grid holds, which
         ' ApplyDisplayUnits converts from.
-        AppUtilities.TextField13 = AppUtilities.SavedTextField01
-        AppUtilities.TextField14 = AppUtilities.SavedTextField02
+        AppUtilities.FlowGridVolumeUnit = AppUtilities.VolumeFlowDisplayUnit
+        AppUtilities.FlowGridMassUnit = AppUtilities.MassFlowDisplayUnit
         PressureUnit.BaseTemperatureR = PressureUnit.Convert(AppUtilities.PlotScaleX, UnitTypeEnum.TypeTemperature, "deg F", "R")
         PressureUnit.BasePressurePSIA = AppUtilities.PlotScaleY
         If AppUtilities.PlotScaleX = 60 And AppUtilities.PlotScaleY = 14.696F Then
@@ -214,7 +214,7 @@ Partial Public Class MainForm
             AppUtilities.SecondaryStreamCalculator.SetDryCompoundIDs(AppUtilities.TertiaryLabels)
             Dim finalOK As Boolean = CalculateFlowDropout(PressureUnit.ReturnValue, DesignPressureUnit.ReturnValue)
 
-            Dim compressorLbHr As Double = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(3, 0).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.SavedTextField02, "lb/hr")
+            Dim compressorLbHr As Double = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(3, 0).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, "lb/hr")
             Dim compressorKmol As Double = compressorLbHr / suctionGasMW / 2.20462
             ucEstHP.ReturnValue = compressorKmol / 3600 * suction.GasCompressibilityFactor * 8.31446 * suctionK * n / (n - 1) * (ratio ^ ((n - 1) / n) - 1) / 0.7457
             ShowFlow(1, compressorKmol / suctionVaporRatio, feedMW)
@@ -238,7 +238,7 @@ Partial Public Class MainForm
             Dim final As SFAStreamCalculator.SFAStreamCalculator = AppUtilities.PrimaryStreamCalculator
             Dim sideKmol As Double
             If AppUtilities.ShowGridLines Then
-                sideKmol = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(4, 0).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.SavedTextField02, "lb/hr") / AppUtilities.SecondaryStreamCalculator.GlobalMolecularWeight / 2.20462
+                sideKmol = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(4, 0).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, "lb/hr") / AppUtilities.SecondaryStreamCalculator.GlobalMolecularWeight / 2.20462
                 ShowFlow(4, sideKmol, AppUtilities.SecondaryStreamCalculator.GlobalMolecularWeight)
             End If
             Dim totalKmol As Double = compressorKmol + sideKmol
@@ -296,9 +296,9 @@ Partial Public Class MainForm
     ''' </summary>
     Private Sub ShowFlow(column As Integer, kmolPerHour As Double, moleWeight As Double)
         PressureUnit.MoleWeight = moleWeight
-        Dim mass As Single = PressureUnit.Convert(kmolPerHour * moleWeight * 2.20462, UnitTypeEnum.TypeFlowRate, "lb/hr", AppUtilities.SavedTextField02)
+        Dim mass As Single = PressureUnit.Convert(kmolPerHour * moleWeight * 2.20462, UnitTypeEnum.TypeFlowRate, "lb/hr", AppUtilities.MassFlowDisplayUnit)
         gridFlowDropout.Item(column, 0).Value = Format(mass, "###########0.00")
-        gridFlowDropout.Item(column, 1).Value = Format(PressureUnit.Convert(mass, UnitTypeEnum.TypeFlowRate, AppUtilities.SavedTextField02, AppUtilities.SavedTextField01), "###########0.00")
+        gridFlowDropout.Item(column, 1).Value = Format(PressureUnit.Convert(mass, UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, AppUtilities.VolumeFlowDisplayUnit), "###########0.00")
         gridFlowDropout.Item(column, 2).Value = Format(moleWeight, "###0.000")
     End Sub
 
@@ -308,8 +308,8 @@ Partial Public Class MainForm
     ''' </summary>
     Private Sub ShowDropout(column As Integer, kgPerHour As Double, kmolPerHour As Double)
         If kgPerHour <= 0 Then kgPerHour = 0
-        gridFlowDropout.Item(column, 0).Value = Format(PressureUnit.Convert(kgPerHour * 2.20462, UnitTypeEnum.TypeFlowRate, "lb/hr", AppUtilities.SavedTextField02), "###########0.00")
-        If AppUtilities.SavedTextField02.Contains("lb") Then
+        gridFlowDropout.Item(column, 0).Value = Format(PressureUnit.Convert(kgPerHour * 2.20462, UnitTypeEnum.TypeFlowRate, "lb/hr", AppUtilities.MassFlowDisplayUnit), "###########0.00")
+        If AppUtilities.MassFlowDisplayUnit.Contains("lb") Then
             gridFlowDropout.Item(column, 1).Value = Format(kgPerHour * 2.20462 / 60 / (8.345404 * PressureUnit.Density_g_cm3), "###########0.00")
         Else
             gridFlowDropout.Item(column, 1).Value = Format(kgPerHour / 60 / PressureUnit.Density_g_cm3, "###########0.00")

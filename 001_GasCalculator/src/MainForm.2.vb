@@ -308,20 +308,20 @@ Partial Public Class MainForm
                     PressureUnit.BaseTemperatureR = CSng(PressureUnit.Convert(AppUtilities.PlotScaleX, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "R"))
                     PressureUnit.BasePressurePSIA = AppUtilities.PlotScaleY
 
-                    AppUtilities.SavedTextField01 = .ReadString 'labels
-                    AppUtilities.SavedTextField02 = .ReadString
-                    AppUtilities.SavedTextField03 = .ReadString
-                    AppUtilities.SavedTextField04 = .ReadString
-                    AppUtilities.SavedTextField05 = .ReadString
-                    AppUtilities.SavedTextField06 = .ReadString
-                    AppUtilities.SavedTextField07 = .ReadString
-                    AppUtilities.SavedTextField08 = .ReadString
-                    AppUtilities.SavedTextField09 = .ReadString
-                    AppUtilities.SavedTextField10 = .ReadString
-                    AppUtilities.SavedTextField11 = .ReadString
+                    AppUtilities.VolumeFlowDisplayUnit = .ReadString 'labels
+                    AppUtilities.MassFlowDisplayUnit = .ReadString
+                    AppUtilities.GaugePressureDisplayUnit = .ReadString
+                    AppUtilities.AbsPressureDisplayUnit = .ReadString
+                    AppUtilities.TemperatureDisplayUnit = .ReadString
+                    AppUtilities.DensityDisplayUnit = .ReadString
+                    AppUtilities.SoundSpeedDisplayUnit = .ReadString
+                    AppUtilities.EnthalpyDisplayUnit = .ReadString
+                    AppUtilities.EntropyDisplayUnit = .ReadString
+                    AppUtilities.ViscosityDisplayUnit = .ReadString
+                    AppUtilities.ConductivityDisplayUnit = .ReadString
                     ' The flow grid now holds the file's flows, in the file's units.
-                    AppUtilities.TextField13 = AppUtilities.SavedTextField01
-                    AppUtilities.TextField14 = AppUtilities.SavedTextField02
+                    AppUtilities.FlowGridVolumeUnit = AppUtilities.VolumeFlowDisplayUnit
+                    AppUtilities.FlowGridMassUnit = AppUtilities.MassFlowDisplayUnit
 
                     For i = 0 To 13
                         DirectCast(mnuTempPressBase.DropDownItems.Item(i), ToolStripMenuItem).Checked = False
@@ -421,7 +421,7 @@ Partial Public Class MainForm
                     End If
 
                     If .BaseStream.Position < .BaseStream.Length Then
-                        AppUtilities.SavedTextField12 = .ReadString
+                        AppUtilities.PowerDisplayUnit = .ReadString
                     End If
                 End With 'br
             End Using
@@ -602,11 +602,11 @@ Partial Public Class MainForm
                 .Item(i, 1).Style.BackColor = Color.Silver
                 .Item(i, 2).Style.BackColor = Color.Silver
             Next
-            .Item(0, 0).Value = "Mass Flow (" & AppUtilities.SavedTextField02 & "):"
-            .Item(0, 1).Value = "Volumetric Flow (" & AppUtilities.SavedTextField01 & ")"
+            .Item(0, 0).Value = "Mass Flow (" & AppUtilities.MassFlowDisplayUnit & "):"
+            .Item(0, 1).Value = "Volumetric Flow (" & AppUtilities.VolumeFlowDisplayUnit & ")"
             ' A mass unit label containing "lb" selects GPM for dropout. Any other label selects
             ' LPM.
-            If AppUtilities.SavedTextField02.Contains("lb") Then
+            If AppUtilities.MassFlowDisplayUnit.Contains("lb") Then
                 .Item(0, 1).Value &= ", Dropout (GPM):"
             Else
                 .Item(0, 1).Value &= ", Dropout (LPM):"

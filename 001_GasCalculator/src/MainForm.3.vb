@@ -29,28 +29,28 @@ Partial Public Class MainForm
         Dim bWasInitialized As Boolean = _isInitialized2
         _isInitialized2 = False
 
-        PressureUnit.DisplayUnit = AppUtilities.SavedTextField03
-        DesignPressureUnit.DisplayUnit = AppUtilities.SavedTextField03
-        TemperatureUnit.DisplayUnit = AppUtilities.SavedTextField05
-        SideStreamSuctionTempConverter.DisplayUnit = AppUtilities.SavedTextField05
-        ucCooler.DisplayUnit = AppUtilities.SavedTextField05
-        ucEstTd.DisplayUnit = AppUtilities.SavedTextField05
-        ucATMPress.DisplayUnit = AppUtilities.SavedTextField04
-        ucEstHP.DisplayUnit = AppUtilities.SavedTextField12
+        PressureUnit.DisplayUnit = AppUtilities.GaugePressureDisplayUnit
+        DesignPressureUnit.DisplayUnit = AppUtilities.GaugePressureDisplayUnit
+        TemperatureUnit.DisplayUnit = AppUtilities.TemperatureDisplayUnit
+        SideStreamSuctionTempConverter.DisplayUnit = AppUtilities.TemperatureDisplayUnit
+        ucCooler.DisplayUnit = AppUtilities.TemperatureDisplayUnit
+        ucEstTd.DisplayUnit = AppUtilities.TemperatureDisplayUnit
+        ucATMPress.DisplayUnit = AppUtilities.AbsPressureDisplayUnit
+        ucEstHP.DisplayUnit = AppUtilities.PowerDisplayUnit
 
 
         With gridResultsUnits
             .Item(0, 2).Value = "(Est.)"
             .Item(0, 3).Value = "(Thermo)"
             .Item(0, 4).Value = "(Thermo)"
-            .Item(0, 5).Value = AppUtilities.SavedTextField09
-            .Item(0, 6).Value = AppUtilities.SavedTextField09
-            .Item(0, 7).Value = AppUtilities.SavedTextField06
-            .Item(0, 8).Value = AppUtilities.SavedTextField07
-            .Item(0, 9).Value = AppUtilities.SavedTextField08
-            .Item(0, 10).Value = AppUtilities.SavedTextField09
-            .Item(0, 11).Value = AppUtilities.SavedTextField10
-            .Item(0, 12).Value = AppUtilities.SavedTextField11
+            .Item(0, 5).Value = AppUtilities.EntropyDisplayUnit
+            .Item(0, 6).Value = AppUtilities.EntropyDisplayUnit
+            .Item(0, 7).Value = AppUtilities.DensityDisplayUnit
+            .Item(0, 8).Value = AppUtilities.SoundSpeedDisplayUnit
+            .Item(0, 9).Value = AppUtilities.EnthalpyDisplayUnit
+            .Item(0, 10).Value = AppUtilities.EntropyDisplayUnit
+            .Item(0, 11).Value = AppUtilities.ViscosityDisplayUnit
+            .Item(0, 12).Value = AppUtilities.ConductivityDisplayUnit
 
         End With
 
@@ -62,22 +62,22 @@ Partial Public Class MainForm
             .Columns(5).HeaderText = "Dropout"
             .Columns(6).HeaderText = "Final" & vbCrLf & "Flow"
             ' Blank or non-numeric flow text parses as zero and is written back as "0.0000".
-            .Item(3, 0).Value = Format(PressureUnit.Convert(AppUtilities.ParseFloatOrZero(CStr(.Item(3, 0).Value)), UnitTypeEnum.TypeFlowRate, AppUtilities.TextField14, AppUtilities.SavedTextField02), "#######0.0000")
-            .Item(4, 0).Value = Format(PressureUnit.Convert(AppUtilities.ParseFloatOrZero(CStr(.Item(4, 0).Value)), UnitTypeEnum.TypeFlowRate, AppUtilities.TextField14, AppUtilities.SavedTextField02), "#######0.0000")
-            .Item(3, 1).Value = Format(PressureUnit.Convert(AppUtilities.ParseFloatOrZero(CStr(.Item(3, 1).Value)), UnitTypeEnum.TypeFlowRate, AppUtilities.TextField13, AppUtilities.SavedTextField01), "#######0.0000")
-            .Item(4, 1).Value = Format(PressureUnit.Convert(AppUtilities.ParseFloatOrZero(CStr(.Item(4, 1).Value)), UnitTypeEnum.TypeFlowRate, AppUtilities.TextField13, AppUtilities.SavedTextField01), "#######0.0000")
-            .Item(0, 0).Value = "Mass Flow (" & AppUtilities.SavedTextField02 & "):"
-            .Item(0, 1).Value = "Flow (Vapor " & AppUtilities.SavedTextField01 & ", Liquid "
+            .Item(3, 0).Value = Format(PressureUnit.Convert(AppUtilities.ParseFloatOrZero(CStr(.Item(3, 0).Value)), UnitTypeEnum.TypeFlowRate, AppUtilities.FlowGridMassUnit, AppUtilities.MassFlowDisplayUnit), "#######0.0000")
+            .Item(4, 0).Value = Format(PressureUnit.Convert(AppUtilities.ParseFloatOrZero(CStr(.Item(4, 0).Value)), UnitTypeEnum.TypeFlowRate, AppUtilities.FlowGridMassUnit, AppUtilities.MassFlowDisplayUnit), "#######0.0000")
+            .Item(3, 1).Value = Format(PressureUnit.Convert(AppUtilities.ParseFloatOrZero(CStr(.Item(3, 1).Value)), UnitTypeEnum.TypeFlowRate, AppUtilities.FlowGridVolumeUnit, AppUtilities.VolumeFlowDisplayUnit), "#######0.0000")
+            .Item(4, 1).Value = Format(PressureUnit.Convert(AppUtilities.ParseFloatOrZero(CStr(.Item(4, 1).Value)), UnitTypeEnum.TypeFlowRate, AppUtilities.FlowGridVolumeUnit, AppUtilities.VolumeFlowDisplayUnit), "#######0.0000")
+            .Item(0, 0).Value = "Mass Flow (" & AppUtilities.MassFlowDisplayUnit & "):"
+            .Item(0, 1).Value = "Flow (Vapor " & AppUtilities.VolumeFlowDisplayUnit & ", Liquid "
             ' Liquid flow is labelled GPM when the mass unit contains "lb", otherwise LPM.
-            If AppUtilities.SavedTextField02.Contains("lb") Then
+            If AppUtilities.MassFlowDisplayUnit.Contains("lb") Then
                 .Item(0, 1).Value = .Item(0, 1).Value & "GPM):"
             Else
                 .Item(0, 1).Value = .Item(0, 1).Value & "LPM):"
             End If
         End With
 
-        AppUtilities.TextField13 = AppUtilities.SavedTextField01
-        AppUtilities.TextField14 = AppUtilities.SavedTextField02
+        AppUtilities.FlowGridVolumeUnit = AppUtilities.VolumeFlowDisplayUnit
+        AppUtilities.FlowGridMassUnit = AppUtilities.MassFlowDisplayUnit
         _isInitialized2 = bWasInitialized
 
         ' Recalculation errors are shown in a message box and not passed on to the caller.
@@ -204,7 +204,7 @@ Partial Public Class MainForm
                 If Not AppUtilities.IsSavedFlagSet Or iChecked = 0 Then
                     ' The stored values are in deg F and psiA and are shown in the saved
                     ' temperature and pressure display units.
-                    menuSelected.Text = "Custom: Base Temperature: " & Format(PressureUnit.Convert(AppUtilities.PlotScaleX, UnitTypeEnum.TypeTemperature, "deg F", AppUtilities.SavedTextField05), "########0.00") & " " & AppUtilities.SavedTextField05 & ", Base Pressure: " & Format(PressureUnit.Convert(AppUtilities.PlotScaleY, UnitTypeEnum.TypeAbsPressure, "psiA", AppUtilities.SavedTextField04), "########0.00") & " " & AppUtilities.SavedTextField04
+                    menuSelected.Text = "Custom: Base Temperature: " & Format(PressureUnit.Convert(AppUtilities.PlotScaleX, UnitTypeEnum.TypeTemperature, "deg F", AppUtilities.TemperatureDisplayUnit), "########0.00") & " " & AppUtilities.TemperatureDisplayUnit & ", Base Pressure: " & Format(PressureUnit.Convert(AppUtilities.PlotScaleY, UnitTypeEnum.TypeAbsPressure, "psiA", AppUtilities.AbsPressureDisplayUnit), "########0.00") & " " & AppUtilities.AbsPressureDisplayUnit
                 Else
                     CType(mnuTempPressBase.DropDownItems(iChecked), ToolStripMenuItem).Checked = True
                     CType(mnuTempPressBase.DropDownItems(0), ToolStripMenuItem).Checked = False

@@ -91,12 +91,12 @@ Partial Public Class MainForm
             ' Column 3 is the first stage and column 4 the second. In mass-flow mode row 0 is the
             ' entered value and row 1 is derived; otherwise row 1 is entered and row 0 is derived.
             If mnuMassFlowMode.Checked Then
-                gridFlowDropout.Item(3, 1).Value = Format(PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(3, 0).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, AppUtilities.SavedTextField02, AppUtilities.SavedTextField01), "###########0.00")
+                gridFlowDropout.Item(3, 1).Value = Format(PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(3, 0).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, AppUtilities.VolumeFlowDisplayUnit), "###########0.00")
             Else
-                gridFlowDropout.Item(3, 0).Value = Format(PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(3, 1).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, AppUtilities.SavedTextField01, AppUtilities.SavedTextField02), "###########0.00")
+                gridFlowDropout.Item(3, 0).Value = Format(PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(3, 1).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, AppUtilities.VolumeFlowDisplayUnit, AppUtilities.MassFlowDisplayUnit), "###########0.00")
             End If
             Dim flowRate As Double
-            flowRate = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(3, 0).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, AppUtilities.SavedTextField02, "lb/hr")
+            flowRate = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(3, 0).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, "lb/hr")
             ' Dividing lb/hr by the molecular weight gives lbmol/hr, and dividing by 2.20462 lb/kg
             ' gives kgmol/hr. Example: 10000 lb/hr at MW 20 gives 500 lbmol/hr, or about 226.8
             ' kgmol/hr.
@@ -168,13 +168,13 @@ Partial Public Class MainForm
                 PressureUnit.MoleWeight = AppUtilities.SecondaryStreamCalculator.GlobalMolecularWeight
                 PressureUnit.BaseZ = 1
                 If mnuMassFlowMode.Checked Then
-                    gridFlowDropout.Item(4, 1).Value = Format(PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(4, 0).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, AppUtilities.SavedTextField02, AppUtilities.SavedTextField01), "###########0.00")
+                    gridFlowDropout.Item(4, 1).Value = Format(PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(4, 0).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, AppUtilities.VolumeFlowDisplayUnit), "###########0.00")
                 Else
-                    gridFlowDropout.Item(4, 0).Value = Format(PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(4, 1).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, AppUtilities.SavedTextField01, AppUtilities.SavedTextField02), "###########0.00")
+                    gridFlowDropout.Item(4, 0).Value = Format(PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(4, 1).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, AppUtilities.VolumeFlowDisplayUnit, AppUtilities.MassFlowDisplayUnit), "###########0.00")
                 End If
 
                 Dim secondStageFlowRate As Double
-                secondStageFlowRate = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(4, 0).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, AppUtilities.SavedTextField02, "lb/hr")
+                secondStageFlowRate = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(4, 0).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, "lb/hr")
                 secondStageFlowRate = secondStageFlowRate / PressureUnit.MoleWeight / 2.20462 'kgmol/hr
                 AppUtilities.SecondaryStreamCalculator.CalculationFlowrate = secondStageFlowRate
 
@@ -191,7 +191,7 @@ Partial Public Class MainForm
                 ' mixes the two calculators at the primary pressure.
                 If optLite.Checked Then
 
-                    If Not TryMixStreams(DesignPressureUnit.ReturnValue, PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(3, 1).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, AppUtilities.SavedTextField01, "MMscfd"), PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(4, 1).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, AppUtilities.SavedTextField01, "MMscfd")) Then
+                    If Not TryMixStreams(DesignPressureUnit.ReturnValue, PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(3, 1).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, AppUtilities.VolumeFlowDisplayUnit, "MMscfd"), PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(4, 1).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, AppUtilities.VolumeFlowDisplayUnit, "MMscfd")) Then
                         Return False
                     End If
                 Else

@@ -37,14 +37,14 @@ Partial Public Class MainForm
             gridResults.Item(column, 0).Value = Format(calc.GasCompressibilityFactor(), "########0.0000")
             gridResults.Item(column, 1).Value = Format(calc.GasSpecificGravity(), "########0.0000")
             gridResults.Item(column, 2).Value = Format(calc.GasCpCvRatio(), "########0.0000")
-            gridResults.Item(column, 5).Value = Format(PressureUnit.Convert(calc.GasIsobaricSpecificHeat(), UnitConversion.UnitTypeEnum.TypeEntropy, "CAL/G-K", AppUtilities.SavedTextField09), "########0.0000")
-            gridResults.Item(column, 6).Value = Format(PressureUnit.Convert(calc.GasIsochoricSpecificHeat(), UnitConversion.UnitTypeEnum.TypeEntropy, "CAL/G-K", AppUtilities.SavedTextField09), "########0.0000")
-            gridResults.Item(column, 7).Value = Format(PressureUnit.Convert(calc.GasDensity(), UnitConversion.UnitTypeEnum.TypeDensity, "g/cm³", AppUtilities.SavedTextField06), "########0.0000")
-            gridResults.Item(column, 8).Value = Format(PressureUnit.Convert(calc.GasSoundSpeed(), UnitConversion.UnitTypeEnum.TypeSpeedOfSound, "M/S", AppUtilities.SavedTextField07), "########0.0")
-            gridResults.Item(column, 9).Value = Format(PressureUnit.Convert(calc.GasMassEnthalpy(), UnitConversion.UnitTypeEnum.TypeEnthalpy, "CAL/G", AppUtilities.SavedTextField08), "########0.0000")
-            gridResults.Item(column, 10).Value = Format(PressureUnit.Convert(calc.GasMassEntropy(), UnitConversion.UnitTypeEnum.TypeEntropy, "CAL/G-K", AppUtilities.SavedTextField09), "########0.0000")
-            gridResults.Item(column, 11).Value = Format(PressureUnit.Convert(calc.GasDynamicViscosity(), UnitConversion.UnitTypeEnum.TypeViscosity, "PA-S", AppUtilities.SavedTextField10), "Scientific")
-            gridResults.Item(column, 12).Value = Format(PressureUnit.Convert(calc.GasThermalConductivity(), UnitConversion.UnitTypeEnum.TypeThermalConductivity, "W/m-K", AppUtilities.SavedTextField11), "Scientific")
+            gridResults.Item(column, 5).Value = Format(PressureUnit.Convert(calc.GasIsobaricSpecificHeat(), UnitConversion.UnitTypeEnum.TypeEntropy, "CAL/G-K", AppUtilities.EntropyDisplayUnit), "########0.0000")
+            gridResults.Item(column, 6).Value = Format(PressureUnit.Convert(calc.GasIsochoricSpecificHeat(), UnitConversion.UnitTypeEnum.TypeEntropy, "CAL/G-K", AppUtilities.EntropyDisplayUnit), "########0.0000")
+            gridResults.Item(column, 7).Value = Format(PressureUnit.Convert(calc.GasDensity(), UnitConversion.UnitTypeEnum.TypeDensity, "g/cm³", AppUtilities.DensityDisplayUnit), "########0.0000")
+            gridResults.Item(column, 8).Value = Format(PressureUnit.Convert(calc.GasSoundSpeed(), UnitConversion.UnitTypeEnum.TypeSpeedOfSound, "M/S", AppUtilities.SoundSpeedDisplayUnit), "########0.0")
+            gridResults.Item(column, 9).Value = Format(PressureUnit.Convert(calc.GasMassEnthalpy(), UnitConversion.UnitTypeEnum.TypeEnthalpy, "CAL/G", AppUtilities.EnthalpyDisplayUnit), "########0.0000")
+            gridResults.Item(column, 10).Value = Format(PressureUnit.Convert(calc.GasMassEntropy(), UnitConversion.UnitTypeEnum.TypeEntropy, "CAL/G-K", AppUtilities.EntropyDisplayUnit), "########0.0000")
+            gridResults.Item(column, 11).Value = Format(PressureUnit.Convert(calc.GasDynamicViscosity(), UnitConversion.UnitTypeEnum.TypeViscosity, "PA-S", AppUtilities.ViscosityDisplayUnit), "Scientific")
+            gridResults.Item(column, 12).Value = Format(PressureUnit.Convert(calc.GasThermalConductivity(), UnitConversion.UnitTypeEnum.TypeThermalConductivity, "W/m-K", AppUtilities.ConductivityDisplayUnit), "Scientific")
         End If
         calc = Nothing
     End Sub

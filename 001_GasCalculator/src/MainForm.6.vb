@@ -106,17 +106,17 @@ Partial Public Class MainForm
                 writer.Write(ucCooler.ReturnValue)
                 writer.Write(AppUtilities.PlotScaleX)
                 writer.Write(AppUtilities.PlotScaleY)
-                writer.Write(AppUtilities.SavedTextField01)
-                writer.Write(AppUtilities.SavedTextField02)
-                writer.Write(AppUtilities.SavedTextField03)
-                writer.Write(AppUtilities.SavedTextField04)
-                writer.Write(AppUtilities.SavedTextField05)
-                writer.Write(AppUtilities.SavedTextField06)
-                writer.Write(AppUtilities.SavedTextField07)
-                writer.Write(AppUtilities.SavedTextField08)
-                writer.Write(AppUtilities.SavedTextField09)
-                writer.Write(AppUtilities.SavedTextField10)
-                writer.Write(AppUtilities.SavedTextField11)
+                writer.Write(AppUtilities.VolumeFlowDisplayUnit)
+                writer.Write(AppUtilities.MassFlowDisplayUnit)
+                writer.Write(AppUtilities.GaugePressureDisplayUnit)
+                writer.Write(AppUtilities.AbsPressureDisplayUnit)
+                writer.Write(AppUtilities.TemperatureDisplayUnit)
+                writer.Write(AppUtilities.DensityDisplayUnit)
+                writer.Write(AppUtilities.SoundSpeedDisplayUnit)
+                writer.Write(AppUtilities.EnthalpyDisplayUnit)
+                writer.Write(AppUtilities.EntropyDisplayUnit)
+                writer.Write(AppUtilities.ViscosityDisplayUnit)
+                writer.Write(AppUtilities.ConductivityDisplayUnit)
 
                 ' Only the index of the first checked item is written. If no item is checked,
                 ' nothing is written here and every later value shifts.
@@ -197,7 +197,7 @@ Partial Public Class MainForm
                 For i = 0 To cmbProcessNum.Items.Count - 1
                     writer.Write(cmbProcessNum.Items.Item(i).ToString())
                 Next
-                writer.Write(AppUtilities.SavedTextField12) ' Calc Step Key
+                writer.Write(AppUtilities.PowerDisplayUnit)
             End Using
             If System.IO.File.Exists(AppUtilities.ReportTitle) Then
                 Dim saveMe As String

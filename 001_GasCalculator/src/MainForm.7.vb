@@ -169,14 +169,14 @@ Partial Public Class MainForm
             For i = 0 To .RowCount - 1
                 ' Column 0 and the last two columns are not written.
                 For j = 1 To .ColumnCount - 3
-                    ' Sets the unit suffix by row: row 0 uses SavedTextField02, row 1
-                    ' SavedTextField01 and row 2 " MW". Rows past 2 keep the previous suffix, "
+                    ' Sets the unit suffix by row: row 0 uses MassFlowDisplayUnit, row 1
+                    ' VolumeFlowDisplayUnit and row 2 " MW". Rows past 2 keep the previous suffix, "
                     ' MW".
                     Select Case i
                         Case 0
-                            TempString = " " & AppUtilities.SavedTextField02
+                            TempString = " " & AppUtilities.MassFlowDisplayUnit
                         Case 1
-                            TempString = " " & AppUtilities.SavedTextField01
+                            TempString = " " & AppUtilities.VolumeFlowDisplayUnit
                         Case 2
                             TempString = " MW"
                     End Select

@@ -312,12 +312,12 @@ Partial Public Class MainForm
 
             ' Flows are stored in fixed units: row 0 in lb/hr and row 1 in MMscfd.
             ' RestoreProcessState converts them back to the current display units.
-            .MaxX = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(3, 0).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.SavedTextField02, "lb/hr")
-            .MinX = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(3, 1).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.SavedTextField01, "MMscfd")
-            .MaxY = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(6, 0).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.SavedTextField02, "lb/hr")
-            .MinY = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(6, 1).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.SavedTextField01, "MMscfd")
-            .OffsetY = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(4, 0).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.SavedTextField02, "lb/hr")
-            .OffsetX = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(4, 1).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.SavedTextField01, "MMscfd")
+            .MaxX = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(3, 0).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, "lb/hr")
+            .MinX = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(3, 1).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.VolumeFlowDisplayUnit, "MMscfd")
+            .MaxY = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(6, 0).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, "lb/hr")
+            .MinY = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(6, 1).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.VolumeFlowDisplayUnit, "MMscfd")
+            .OffsetY = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(4, 0).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, "lb/hr")
+            .OffsetX = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(4, 1).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.VolumeFlowDisplayUnit, "MMscfd")
 
             .Tolerance = ucATMPress.ReturnValue
             .Spacing = PressureUnit.ReturnValue
@@ -398,11 +398,11 @@ Partial Public Class MainForm
             End If
             ' Linked processes keep the column 3 flows set by LoadProcess.
             If Not .ShowGrid Then
-                gridFlowDropout(3, 0).Value = Format(PressureUnit.Convert(.MaxX, UnitTypeEnum.TypeFlowRate, "lb/hr", AppUtilities.SavedTextField02), "###########0.00")
-                gridFlowDropout(3, 1).Value = Format(PressureUnit.Convert(.MinX, UnitTypeEnum.TypeFlowRate, "MMscfd", AppUtilities.SavedTextField01), "###########0.00")
+                gridFlowDropout(3, 0).Value = Format(PressureUnit.Convert(.MaxX, UnitTypeEnum.TypeFlowRate, "lb/hr", AppUtilities.MassFlowDisplayUnit), "###########0.00")
+                gridFlowDropout(3, 1).Value = Format(PressureUnit.Convert(.MinX, UnitTypeEnum.TypeFlowRate, "MMscfd", AppUtilities.VolumeFlowDisplayUnit), "###########0.00")
             End If
-            gridFlowDropout(4, 0).Value = Format(PressureUnit.Convert(.OffsetY, UnitTypeEnum.TypeFlowRate, "lb/hr", AppUtilities.SavedTextField02), "###########0.00")
-            gridFlowDropout(4, 1).Value = Format(PressureUnit.Convert(.OffsetX, UnitTypeEnum.TypeFlowRate, "MMscfd", AppUtilities.SavedTextField01), "###########0.00")
+            gridFlowDropout(4, 0).Value = Format(PressureUnit.Convert(.OffsetY, UnitTypeEnum.TypeFlowRate, "lb/hr", AppUtilities.MassFlowDisplayUnit), "###########0.00")
+            gridFlowDropout(4, 1).Value = Format(PressureUnit.Convert(.OffsetX, UnitTypeEnum.TypeFlowRate, "MMscfd", AppUtilities.VolumeFlowDisplayUnit), "###########0.00")
 
             ' The converter's range is widened first so the stored value lies within it when
             ' assigned.

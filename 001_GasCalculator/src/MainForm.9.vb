@@ -418,10 +418,10 @@ Partial Public Class MainForm
                 PressureUnit.Max = DesignPressureUnit.Max
                 ' Row 0 takes the previous process's MaxY from lb/hr and row 1 its MinY from
                 ' MMscfd, each converted into the saved display units.
-                gridFlowDropout(3, 0).Value = PressureUnit.Convert(.MaxY, UnitConversion.UnitTypeEnum.TypeFlowRate, "lb/hr", AppUtilities.SavedTextField02)
+                gridFlowDropout(3, 0).Value = PressureUnit.Convert(.MaxY, UnitConversion.UnitTypeEnum.TypeFlowRate, "lb/hr", AppUtilities.MassFlowDisplayUnit)
                 gridFlowDropout(3, 0).ReadOnly = True
                 gridFlowDropout(3, 0).Style.BackColor = Color.Silver
-                gridFlowDropout(3, 1).Value = PressureUnit.Convert(.MinY, UnitConversion.UnitTypeEnum.TypeFlowRate, "MMscfd", AppUtilities.SavedTextField01)
+                gridFlowDropout(3, 1).Value = PressureUnit.Convert(.MinY, UnitConversion.UnitTypeEnum.TypeFlowRate, "MMscfd", AppUtilities.VolumeFlowDisplayUnit)
                 gridFlowDropout(3, 1).ReadOnly = True
                 gridFlowDropout(3, 1).Style.BackColor = Color.Silver
                 ' Values are stored into this process's series first and then shown and

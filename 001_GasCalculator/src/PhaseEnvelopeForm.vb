@@ -7,16 +7,16 @@ Imports UnitConversion
 ''' </summary>
 Public Class PhaseEnvelopeForm
 
-    ' The curves as drawn: temperatures in AppUtilities.SavedTextField05, pressures in
-    ' SavedTextField04 (absolute), one pressure per temperature.
+    ' The curves as drawn: temperatures in AppUtilities.TemperatureDisplayUnit, pressures in
+    ' AbsPressureDisplayUnit (absolute), one pressure per temperature.
     Friend BubbleTemperatures() As Single = {}
     Friend BubblePressures() As Single = {}
     Friend DewTemperatures() As Single = {}
     Friend DewPressures() As Single = {}
 
     Private Sub PhaseEnvelopeForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        lblTemperatureAxis.Text = "Temperature (" & AppUtilities.SavedTextField05 & ")"
-        lblPressureAxis.Text = "Pressure (" & AppUtilities.SavedTextField04 & ")"
+        lblTemperatureAxis.Text = "Temperature (" & AppUtilities.TemperatureDisplayUnit & ")"
+        lblPressureAxis.Text = "Pressure (" & AppUtilities.AbsPressureDisplayUnit & ")"
         Cursor = Cursors.WaitCursor
         Try
             CalculateCurves()
@@ -48,10 +48,10 @@ Public Class PhaseEnvelopeForm
         calculator.PhaseEnvelope(bubbleK, bubbleAtm, dewK, dewAtm)
 
         Using converter As New UnitConvert
-            BubbleTemperatures = ConvertAll(converter, bubbleK, UnitTypeEnum.TypeTemperature, "K", AppUtilities.SavedTextField05)
-            BubblePressures = ConvertAll(converter, bubbleAtm, UnitTypeEnum.TypeAbsPressure, "atm", AppUtilities.SavedTextField04)
-            DewTemperatures = ConvertAll(converter, dewK, UnitTypeEnum.TypeTemperature, "K", AppUtilities.SavedTextField05)
-            DewPressures = ConvertAll(converter, dewAtm, UnitTypeEnum.TypeAbsPressure, "atm", AppUtilities.SavedTextField04)
+            BubbleTemperatures = ConvertAll(converter, bubbleK, UnitTypeEnum.TypeTemperature, "K", AppUtilities.TemperatureDisplayUnit)
+            BubblePressures = ConvertAll(converter, bubbleAtm, UnitTypeEnum.TypeAbsPressure, "atm", AppUtilities.AbsPressureDisplayUnit)
+            DewTemperatures = ConvertAll(converter, dewK, UnitTypeEnum.TypeTemperature, "K", AppUtilities.TemperatureDisplayUnit)
+            DewPressures = ConvertAll(converter, dewAtm, UnitTypeEnum.TypeAbsPressure, "atm", AppUtilities.AbsPressureDisplayUnit)
         End Using
     End Sub
 

@@ -601,7 +601,7 @@ Public Class SurfacePlotForm
             Case 1
                 ' Index 0 clears the title and index 1 builds it. The combo offers only "Off" and
                 ' "On".
-                scaleConfigurator.Title.Text = TemperatureUnitPrefix & " (Temperature " & AppUtilities.SavedTextField05 & ") " & TemperatureUnitSuffix
+                scaleConfigurator.Title.Text = TemperatureUnitPrefix & " (Temperature " & AppUtilities.TemperatureDisplayUnit & ") " & TemperatureUnitSuffix
         End Select
 
         NChartControl1.Refresh()
@@ -615,7 +615,7 @@ Public Class SurfacePlotForm
             Case 0
                 scaleConfigurator.Title.Text = ""
             Case 1
-                scaleConfigurator.Title.Text = PressureUnitPrefix & " (Pressure " & AppUtilities.SavedTextField03 & ") " & PressureUnitSuffix
+                scaleConfigurator.Title.Text = PressureUnitPrefix & " (Pressure " & AppUtilities.GaugePressureDisplayUnit & ") " & PressureUnitSuffix
         End Select
 
         NChartControl1.Refresh()

@@ -17,15 +17,15 @@ Public Class ThermoTableForm
         Me.ucPMin.AtmPressure = My.Forms.MainForm.ucATMPress.ReturnValue
         Me.ucPMax.AtmPressure = My.Forms.MainForm.ucATMPress.ReturnValue
 
-        Me.ucPMin.DisplayUnit = AppUtilities.SavedTextField03
-        Me.ucPMax.DisplayUnit = AppUtilities.SavedTextField03
+        Me.ucPMin.DisplayUnit = AppUtilities.GaugePressureDisplayUnit
+        Me.ucPMax.DisplayUnit = AppUtilities.GaugePressureDisplayUnit
 
-        Me.ucTMin.DisplayUnit = AppUtilities.SavedTextField05
-        Me.ucTMax.DisplayUnit = AppUtilities.SavedTextField05
+        Me.ucTMin.DisplayUnit = AppUtilities.TemperatureDisplayUnit
+        Me.ucTMax.DisplayUnit = AppUtilities.TemperatureDisplayUnit
 
-        Me.ucDeltaT.DisplayUnit = AppUtilities.SavedTextField05
-        Me.ucDeltaP.DisplayUnit = AppUtilities.SavedTextField04
-        If AppUtilities.SavedTextField03.ToUpper = "PSIG" Then
+        Me.ucDeltaT.DisplayUnit = AppUtilities.TemperatureDisplayUnit
+        Me.ucDeltaP.DisplayUnit = AppUtilities.AbsPressureDisplayUnit
+        If AppUtilities.GaugePressureDisplayUnit.ToUpper = "PSIG" Then
             Me.lblIdealDeltaPress.Text = "(Ideally from 1 to 20 psi)"
         Else
             Me.lblIdealDeltaPress.Text = "(Ideally from 5 to 150 kPa)"
@@ -291,13 +291,13 @@ Public Class ThermoTableForm
             If tableIndex = 1 Then output = "Entropy Table" & vbCrLf
             If tableIndex = 2 Then output = "Dropout Fraction Table" & vbCrLf
 
-            output &= "Pressure Units:" & vbTab & AppUtilities.SavedTextField03 & vbCrLf
-            output &= "Temperature Units:" & vbTab & AppUtilities.SavedTextField05 & vbCrLf
+            output &= "Pressure Units:" & vbTab & AppUtilities.GaugePressureDisplayUnit & vbCrLf
+            output &= "Temperature Units:" & vbTab & AppUtilities.TemperatureDisplayUnit & vbCrLf
 
-            output &= "T Min:" & vbTab & Format(CType(Me.ucPMin.Convert(.Top, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", AppUtilities.SavedTextField05), Object), "#####0.0") & vbCrLf
-            output &= "T Max:" & vbTab & Format(CType(Me.ucPMin.Convert(.Bottom, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", AppUtilities.SavedTextField05), Object), "#####0.0") & vbCrLf
-            output &= "P Min:" & vbTab & Format(CType(Me.ucPMin.Convert(.Left, UnitConversion.UnitTypeEnum.TypePressure, "psiG", AppUtilities.SavedTextField03), Object), "########0.0000") & vbCrLf
-            output &= "P Max:" & vbTab & Format(CType(Me.ucPMin.Convert(.Right, UnitConversion.UnitTypeEnum.TypePressure, "psiG", AppUtilities.SavedTextField03), Object), "########0.0000") & vbCrLf
+            output &= "T Min:" & vbTab & Format(CType(Me.ucPMin.Convert(.Top, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", AppUtilities.TemperatureDisplayUnit), Object), "#####0.0") & vbCrLf
+            output &= "T Max:" & vbTab & Format(CType(Me.ucPMin.Convert(.Bottom, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", AppUtilities.TemperatureDisplayUnit), Object), "#####0.0") & vbCrLf
+            output &= "P Min:" & vbTab & Format(CType(Me.ucPMin.Convert(.Left, UnitConversion.UnitTypeEnum.TypePressure, "psiG", AppUtilities.GaugePressureDisplayUnit), Object), "########0.0000") & vbCrLf
+            output &= "P Max:" & vbTab & Format(CType(Me.ucPMin.Convert(.Right, UnitConversion.UnitTypeEnum.TypePressure, "psiG", AppUtilities.GaugePressureDisplayUnit), Object), "########0.0000") & vbCrLf
             output &= "Rows:" & vbTab & .RowCount & vbCrLf
             output &= "Cols:" & vbTab & .ColumnCount & vbCrLf & vbCrLf
             For x = -1 To .ColumnCount - 1
@@ -308,7 +308,7 @@ Public Class ThermoTableForm
                     ' PTemp is a Single, so the formatted text is parsed back to a number and
                     ' written without the format's trailing zeros. For example, 50.0 is written as
                     ' 50.
-                    PTemp = Format(CType(Me.ucPMin.Convert(PTemp, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", AppUtilities.SavedTextField05), Object), "#####0.0")
+                    PTemp = Format(CType(Me.ucPMin.Convert(PTemp, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", AppUtilities.TemperatureDisplayUnit), Object), "#####0.0")
                     output &= PTemp & vbTab
                 End If
             Next
@@ -318,7 +318,7 @@ Public Class ThermoTableForm
                 For x = -1 To .ColumnCount - 1
                     If x = -1 Then
                         PTemp = .Left + .MaxValue * y
-                        PTemp = Format(CType(Me.ucPMin.Convert(PTemp, UnitConversion.UnitTypeEnum.TypePressure, "psiG", AppUtilities.SavedTextField03), Object), "########0.0000")
+                        PTemp = Format(CType(Me.ucPMin.Convert(PTemp, UnitConversion.UnitTypeEnum.TypePressure, "psiG", AppUtilities.GaugePressureDisplayUnit), Object), "########0.0000")
                         output &= PTemp & vbTab
                     Else
                         If tableIndex = 0 Then output &= CSng(.Coefficients(x, y)) & vbTab

@@ -6,18 +6,18 @@ Public Class UnitsOfMeasureForm
     ''' </summary>
     Private Sub cmdOk_Click(sender As System.Object, e As System.EventArgs) Handles cmdOk.Click
 
-        SavedTextField01 = ChosenUnit(cmbVolumetricFlow, SavedTextField01)
-        SavedTextField02 = ChosenUnit(cmbMassFlow, SavedTextField02)
-        SavedTextField03 = ChosenUnit(cmbGaugePressure, SavedTextField03)
-        SavedTextField04 = ChosenUnit(cmbAbsolutePressure, SavedTextField04)
-        SavedTextField05 = ChosenUnit(cmbTemperature, SavedTextField05)
-        SavedTextField06 = ChosenUnit(cmbDensity, SavedTextField06)
-        SavedTextField07 = ChosenUnit(cmbSoundSpeed, SavedTextField07)
-        SavedTextField08 = ChosenUnit(cmbEnthalpy, SavedTextField08)
-        SavedTextField09 = ChosenUnit(cmbEntropy, SavedTextField09)
-        SavedTextField10 = ChosenUnit(cmbViscosity, SavedTextField10)
-        SavedTextField11 = ChosenUnit(cmbThermalConductivity, SavedTextField11)
-        SavedTextField12 = ChosenUnit(cmbPower, SavedTextField12)
+        VolumeFlowDisplayUnit = ChosenUnit(cmbVolumetricFlow, VolumeFlowDisplayUnit)
+        MassFlowDisplayUnit = ChosenUnit(cmbMassFlow, MassFlowDisplayUnit)
+        GaugePressureDisplayUnit = ChosenUnit(cmbGaugePressure, GaugePressureDisplayUnit)
+        AbsPressureDisplayUnit = ChosenUnit(cmbAbsolutePressure, AbsPressureDisplayUnit)
+        TemperatureDisplayUnit = ChosenUnit(cmbTemperature, TemperatureDisplayUnit)
+        DensityDisplayUnit = ChosenUnit(cmbDensity, DensityDisplayUnit)
+        SoundSpeedDisplayUnit = ChosenUnit(cmbSoundSpeed, SoundSpeedDisplayUnit)
+        EnthalpyDisplayUnit = ChosenUnit(cmbEnthalpy, EnthalpyDisplayUnit)
+        EntropyDisplayUnit = ChosenUnit(cmbEntropy, EntropyDisplayUnit)
+        ViscosityDisplayUnit = ChosenUnit(cmbViscosity, ViscosityDisplayUnit)
+        ConductivityDisplayUnit = ChosenUnit(cmbThermalConductivity, ConductivityDisplayUnit)
+        PowerDisplayUnit = ChosenUnit(cmbPower, PowerDisplayUnit)
         Me.Close()
 
     End Sub
@@ -32,18 +32,18 @@ Public Class UnitsOfMeasureForm
     Private Sub UnitsOfMeasureForm_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         ' Each list starts at the unit in use.
-        cmbVolumetricFlow.SelectedItem = SavedTextField01
-        cmbMassFlow.SelectedItem = SavedTextField02
-        cmbGaugePressure.SelectedItem = SavedTextField03
-        cmbAbsolutePressure.SelectedItem = SavedTextField04
-        cmbTemperature.SelectedItem = SavedTextField05
-        cmbDensity.SelectedItem = SavedTextField06
-        cmbSoundSpeed.SelectedItem = SavedTextField07
-        cmbEnthalpy.SelectedItem = SavedTextField08
-        cmbEntropy.SelectedItem = SavedTextField09
-        cmbViscosity.SelectedItem = SavedTextField10
-        cmbThermalConductivity.SelectedItem = SavedTextField11
-        cmbPower.SelectedItem = SavedTextField12
+        cmbVolumetricFlow.SelectedItem = VolumeFlowDisplayUnit
+        cmbMassFlow.SelectedItem = MassFlowDisplayUnit
+        cmbGaugePressure.SelectedItem = GaugePressureDisplayUnit
+        cmbAbsolutePressure.SelectedItem = AbsPressureDisplayUnit
+        cmbTemperature.SelectedItem = TemperatureDisplayUnit
+        cmbDensity.SelectedItem = DensityDisplayUnit
+        cmbSoundSpeed.SelectedItem = SoundSpeedDisplayUnit
+        cmbEnthalpy.SelectedItem = EnthalpyDisplayUnit
+        cmbEntropy.SelectedItem = EntropyDisplayUnit
+        cmbViscosity.SelectedItem = ViscosityDisplayUnit
+        cmbThermalConductivity.SelectedItem = ConductivityDisplayUnit
+        cmbPower.SelectedItem = PowerDisplayUnit
 
     End Sub
 

@@ -30,11 +30,11 @@ Public Class StartTests
     <Fact>
     Public Sub SettingsSavedBySaveSettingsAreReadBackAtTheNextStart()
         Dim first As MainForm = StartMainForm()
-        AppUtilities.SavedTextField03 = "kPaG"
-        AppUtilities.SavedTextField05 = "° C"
+        AppUtilities.GaugePressureDisplayUnit = "kPaG"
+        AppUtilities.TemperatureDisplayUnit = "° C"
         AppUtilities.SaveSettings()
         first.Close()
-        AppUtilities.SavedTextField03 = "psiG"
+        AppUtilities.GaugePressureDisplayUnit = "psiG"
 
         Dim second As MainForm = StartMainForm(keepSettings:=True)
         Try
