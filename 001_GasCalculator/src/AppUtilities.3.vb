@@ -30,20 +30,20 @@ Partial Module AppUtilities
     Public TextField22 As String
     Public TextField23 As String
     Public TextField24 As String
-    Public FlagCounter As Integer
-    Public IsFirstRun As Boolean
-    Public IsLicensed As Boolean
-    Public ShowGridLines As Boolean
-    Public ShowLegend As Boolean
-    Public IsDirty As Boolean
+    Public ThermoTableStream As Integer
+    Public IsMainGasValid As Boolean
+    Public IsCompressorGasValid As Boolean
+    Public IsSideStreamValid As Boolean
+    Public IsFinalGasValid As Boolean
+    Public IsWetGas As Boolean
     Public IsCalculating As Boolean
     Public SettingsFilePath As String
-    Public ProfileName As String
-    Public PlotScaleX As Single
-    Public PlotScaleY As Single
+    Public ProgramFolder As String
+    Public BaseTemperatureF As Single
+    Public BasePressurePSIA As Single
     Public SavedIntegerSetting As Integer
-    Public IsSavedFlagSet As Boolean
-    Public ReportTitle As String
+    Public CustomBaseCancelled As Boolean
+    Public CurrentFilePath As String
     Public AxisMinX As Single
     Public AxisMaxX As Single
     Public AxisMinY As Single
@@ -69,7 +69,7 @@ Partial Module AppUtilities
         ByVal lParam As Integer) As Integer
     End Function
 
-    Public BoxedTrue As Object = True
+    Public HasUnsavedChanges As Boolean = True
     <System.Runtime.InteropServices.DllImport("GDI32.DLL", CharSet:=System.Runtime.InteropServices.CharSet.Auto, SetLastError:=True, _
       EntryPoint:="BitBlt")> Public Function BitBlt( _
           ByVal hdcDest As System.IntPtr, ByVal nXDest As Integer, ByVal nYDest As Integer, ByVal nWidth As Integer, ByVal nHeight As Integer, _
@@ -132,8 +132,8 @@ Partial Module AppUtilities
                 writer.Write(EntropyDisplayUnit)
                 writer.Write(ViscosityDisplayUnit)
                 writer.Write(ConductivityDisplayUnit)
-                writer.Write(PlotScaleX) 'user graph line thickness
-                writer.Write(PlotScaleY) 'user phase line thickness
+                writer.Write(BaseTemperatureF)
+                writer.Write(BasePressurePSIA)
                 writer.Write(SavedIntegerSetting) 'user update time
                 ' Written last because LoadSettings treats it as optional and reads it only when
                 ' bytes remain.
@@ -165,8 +165,8 @@ Partial Module AppUtilities
                     EntropyDisplayUnit = reader.ReadString()
                     ViscosityDisplayUnit = reader.ReadString()
                     ConductivityDisplayUnit = reader.ReadString()
-                    PlotScaleX = reader.ReadSingle() 'line thickness
-                    PlotScaleY = reader.ReadSingle() 'phase line thickness
+                    BaseTemperatureF = reader.ReadSingle()
+                    BasePressurePSIA = reader.ReadSingle()
                     SavedIntegerSetting = reader.ReadInt32() 'update time
                     If reader.BaseStream.Position < reader.BaseStream.Length Then PowerDisplayUnit = reader.ReadString()
                 End Using

@@ -1,7 +1,7 @@
 Imports SFAStreamCalculator.SFAStreamCalculator
 
 Partial Module AppUtilities
-	Public PlotSeries() As PlotSettings
+	Public Processes() As PlotSettings
 	Public CurrentMatrix As MatrixBuffer
 
 	''' <summary>
@@ -20,29 +20,30 @@ Partial Module AppUtilities
 	End Sub
 
 	''' <summary>
-	''' Holds one plot's parallel series arrays together with its axis range and drawing options.
+	''' Holds one process's inputs: the gas compositions by CAS (final gas by row ID), the flows
+	''' (mass in lb/hr, volume in MMscfd), pressures, temperatures, humidity choice and link flag.
 	''' </summary>
 	Public Structure PlotSettings
-		Public Names() As String
-		Public Values() As Single
-		Public Units() As String
-		Public Factors() As Single
-		Public Descriptions() As String
-		Public Limits() As Single
-		Public MinX As Single
-		Public MaxX As Single
-		Public MinY As Single
-		Public MaxY As Single
-		Public OffsetX As Single
-		Public OffsetY As Single
-		Public Precision As Integer
-		Public Tolerance As Single
-		Public Spacing As Single
-		Public Margin As Single
-		Public PenWidth As Single
-		Public Scale As Single
-		Public DashLength As Single
-		Public ShowGrid As Boolean
+		Public MainGasCAS() As String
+		Public MainGasAmounts() As Single
+		Public SideStreamCAS() As String
+		Public SideStreamAmounts() As Single
+		Public FinalGasIDs() As String
+		Public FinalGasAmounts() As Single
+		Public CompressorVolumeFlow As Single
+		Public CompressorMassFlow As Single
+		Public FinalVolumeFlow As Single
+		Public FinalMassFlow As Single
+		Public SideStreamVolumeFlow As Single
+		Public SideStreamMassFlow As Single
+		Public HumidityIndex As Integer
+		Public AtmPressure As Single
+		Public SuctionPressure As Single
+		Public DischargePressure As Single
+		Public SuctionTemperature As Single
+		Public CoolerTemperature As Single
+		Public SideStreamTemperature As Single
+		Public IsLinked As Boolean
 	End Structure
 
 	Public Structure GridSnapshot

@@ -156,7 +156,7 @@ Partial Public Class ConversionSettingsForm
                     ' Compounds are reset from the main feed before every table, so each centre
                     ' point starts from the full mixture and not from the last grid gas.
                     Call cnCalc.SetDryCompoundIDs(AppUtilities.PrimaryLabels)
-                    If AppUtilities.IsDirty Then
+                    If AppUtilities.IsWetGas Then
                         Call cnCalc.SetWetCompoundAmounts(AppUtilities.PrimaryValues)
                     Else
                         Call cnCalc.SetDryCompoundAmounts(AppUtilities.PrimaryValues)

@@ -2,19 +2,17 @@ Public Class CustomBaseForm
 
     Private Sub cmdCancel_Click(sender As System.Object, e As System.EventArgs) Handles cmdCancel.Click
 
-        ' Cancel leaves PlotScaleX, PlotScaleY and BoxedTrue unchanged. Load resets this flag to
-        ' False.
-        IsSavedFlagSet = True
+        ' Cancel leaves the base and HasUnsavedChanges unchanged. Load resets this flag to False.
+        CustomBaseCancelled = True
         Me.Close()
 
     End Sub
 
     Private Sub cmdOk_Click(sender As System.Object, e As System.EventArgs) Handles cmdOk.Click
 
-        ' X holds base temperature and Y holds base pressure, in each control's return unit.
-        PlotScaleX = ucBaseTemp.ReturnValue
-        PlotScaleY = ucBasePressure.ReturnValue
-        BoxedTrue = True
+        BaseTemperatureF = ucBaseTemp.ReturnValue
+        BasePressurePSIA = ucBasePressure.ReturnValue
+        HasUnsavedChanges = True
         Me.Close()
 
     End Sub
@@ -26,9 +24,9 @@ Public Class CustomBaseForm
         'set bases
         ucBaseTemp.DisplayUnit = TemperatureDisplayUnit
         ucBasePressure.DisplayUnit = AbsPressureDisplayUnit
-        ucBaseTemp.ReturnValue = PlotScaleX
-        ucBasePressure.ReturnValue = PlotScaleY
-        IsSavedFlagSet = False
+        ucBaseTemp.ReturnValue = BaseTemperatureF
+        ucBasePressure.ReturnValue = BasePressurePSIA
+        CustomBaseCancelled = False
 
 
     End Sub

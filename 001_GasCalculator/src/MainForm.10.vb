@@ -124,7 +124,7 @@ Partial Public Class MainForm
         gridGases(j, 17).Value = 0.02
         gridGases(j, 18).Value = 1.6
         Call Recalculate()
-        AppUtilities.BoxedTrue = True
+        AppUtilities.HasUnsavedChanges = True
     End Sub
 
     Private Sub LoadPresetB(ByVal sender As Object, ByVal e As EventArgs) Handles mnuQuickBioGas.Click
@@ -145,7 +145,7 @@ Partial Public Class MainForm
         gridGases(j, 17).Value = 1
         gridGases(j, 18).Value = 1
         Call Recalculate()
-        AppUtilities.BoxedTrue = True
+        AppUtilities.HasUnsavedChanges = True
     End Sub
 
     Private Sub LoadPresetC(ByVal sender As Object, ByVal e As EventArgs) Handles mnuQuickCO2Injection.Click
@@ -173,7 +173,7 @@ Partial Public Class MainForm
         gridGases(j, 17).Value = 0
         gridGases(j, 18).Value = 0.11
         Call Recalculate()
-        AppUtilities.BoxedTrue = True
+        AppUtilities.HasUnsavedChanges = True
     End Sub
 
     Private Sub LoadPresetD(ByVal sender As Object, ByVal e As EventArgs) Handles mnuQuickDryCO2.Click
@@ -190,7 +190,7 @@ Partial Public Class MainForm
         ' The same humidity index that save writes as 20.
         cmbRelHumidity.SelectedIndex = 20
         Call Recalculate()
-        AppUtilities.BoxedTrue = True
+        AppUtilities.HasUnsavedChanges = True
     End Sub
 
     Private Sub LoadPresetE(ByVal sender As Object, ByVal e As EventArgs) Handles mnuQuickDryH2.Click
@@ -206,7 +206,7 @@ Partial Public Class MainForm
         gridGases(j, 16).Value = 100
         cmbRelHumidity.SelectedIndex = 20
         Call Recalculate()
-        AppUtilities.BoxedTrue = True
+        AppUtilities.HasUnsavedChanges = True
     End Sub
 
     Private Sub LoadPresetF(ByVal sender As Object, ByVal e As EventArgs) Handles mnuQuickAir.Click
@@ -222,16 +222,16 @@ Partial Public Class MainForm
         ' Row 28 is used, so the grid needs at least 29 rows.
         gridGases(j, 28).Value = 100
         Call Recalculate()
-        AppUtilities.BoxedTrue = True
+        AppUtilities.HasUnsavedChanges = True
     End Sub
 
     Private Sub ImportGasSetClick(ByVal sender As Object, ByVal e As EventArgs) Handles mnuImporteRCMProGasSet.Click
         Dim i As Integer, j As Integer
         Dim gasTmp As Single
         Dim gasID As Integer
-        ' BoxedTrue is the changed-mixture flag. The presets set it, and here it triggers a prompt
-        ' before a file overwrites the grid. It is cleared only once a gas set file is being read.
-        If AppUtilities.BoxedTrue Then
+        ' The presets set HasUnsavedChanges, and here it triggers a prompt before a file overwrites
+        ' the grid. It is cleared only once a gas set file is being read.
+        If AppUtilities.HasUnsavedChanges Then
             Dim aciBox As New ACIMsgBox
             If aciBox.Display("Unsaved progress will be lost. Continue?", MsgBoxStyle.YesNo, "eRCM Thermo", "Yes", "No", "", Nothing, Nothing) = MsgBoxResult.No Then Exit Sub
         End If
@@ -246,7 +246,7 @@ Partial Public Class MainForm
                                    "", "Ok", "", Nothing, Nothing)
                     Exit Sub
                 End If
-                AppUtilities.BoxedTrue = False
+                AppUtilities.HasUnsavedChanges = False
                 reader.ReadString() 'process number or name
                 ' The file holds the whole mixture, so shares of gases it does not list are cleared.
                 For i = 0 To gridGases.Rows.Count - 1

@@ -11,7 +11,7 @@ Partial Public Class MainForm
         ' User settings live in the documents folder that SaveSettings creates. The report
         ' templates and the gas table sit beside the program.
         AppUtilities.SettingsFilePath = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\ACI ProSim Thermo\UserSettings.dat"
-        AppUtilities.ProfileName = My.Application.Info.DirectoryPath & "\"
+        AppUtilities.ProgramFolder = My.Application.Info.DirectoryPath & "\"
 
         ' Default US units and the default base (60 °F, 14.696 psiA), replaced by the settings
         ' file when there is one.
@@ -27,30 +27,30 @@ Partial Public Class MainForm
         AppUtilities.ViscosityDisplayUnit = "cP"
         AppUtilities.ConductivityDisplayUnit = "BTU/hr-ft-°F"
         AppUtilities.PowerDisplayUnit = "HP"
-        AppUtilities.PlotScaleX = 60
-        AppUtilities.PlotScaleY = 14.696
+        AppUtilities.BaseTemperatureF = 60
+        AppUtilities.BasePressurePSIA = 14.696
         AppUtilities.LoadSettings()
         ' FlowGridVolumeUnit and FlowGridMassUnit are the volume and mass units the flow grid holds, which
         ' ApplyDisplayUnits converts from.
         AppUtilities.FlowGridVolumeUnit = AppUtilities.VolumeFlowDisplayUnit
         AppUtilities.FlowGridMassUnit = AppUtilities.MassFlowDisplayUnit
-        PressureUnit.BaseTemperatureR = PressureUnit.Convert(AppUtilities.PlotScaleX, UnitTypeEnum.TypeTemperature, "deg F", "R")
-        PressureUnit.BasePressurePSIA = AppUtilities.PlotScaleY
-        If AppUtilities.PlotScaleX = 60 And AppUtilities.PlotScaleY = 14.696F Then
+        PressureUnit.BaseTemperatureR = PressureUnit.Convert(AppUtilities.BaseTemperatureF, UnitTypeEnum.TypeTemperature, "deg F", "R")
+        PressureUnit.BasePressurePSIA = AppUtilities.BasePressurePSIA
+        If AppUtilities.BaseTemperatureF = 60 And AppUtilities.BasePressurePSIA = 14.696F Then
             mnuBase0.Checked = True
         Else
             mnuBaseCustom.Checked = True
         End If
 
         ' Process storage: one entry per process number, 31 slots in each list.
-        ReDim AppUtilities.PlotSeries(cmbProcessNum.Items.Count - 1)
-        For i = 0 To AppUtilities.PlotSeries.Count - 1
-            With AppUtilities.PlotSeries(i)
-                ReDim .Names(30), .Values(30), .Units(30), .Factors(30), .Descriptions(30), .Limits(30)
+        ReDim AppUtilities.Processes(cmbProcessNum.Items.Count - 1)
+        For i = 0 To AppUtilities.Processes.Count - 1
+            With AppUtilities.Processes(i)
+                ReDim .MainGasCAS(30), .MainGasAmounts(30), .SideStreamCAS(30), .SideStreamAmounts(30), .FinalGasIDs(30), .FinalGasAmounts(30)
                 For j = 0 To 30
-                    .Names(j) = ""
-                    .Units(j) = ""
-                    .Descriptions(j) = ""
+                    .MainGasCAS(j) = ""
+                    .SideStreamCAS(j) = ""
+                    .FinalGasIDs(j) = ""
                 Next
             End With
         Next
@@ -67,7 +67,7 @@ Partial Public Class MainForm
         InitializeGrids()
         mnuVolFlowMode.Checked = True
         ' Default conditions and empty processes; there is nothing unsaved to ask about yet.
-        AppUtilities.BoxedTrue = False
+        AppUtilities.HasUnsavedChanges = False
         ResetForm()
 
         ' The license agreement is shown until it has been accepted once; Reject ends the program.
@@ -110,10 +110,10 @@ Partial Public Class MainForm
         Dim mainCount, sideCount As Integer
 
         ClearGrids()
-        AppUtilities.IsFirstRun = False
-        AppUtilities.IsLicensed = False
-        AppUtilities.ShowGridLines = False
-        AppUtilities.ShowLegend = False
+        AppUtilities.IsMainGasValid = False
+        AppUtilities.IsCompressorGasValid = False
+        AppUtilities.IsSideStreamValid = False
+        AppUtilities.IsFinalGasValid = False
 
         ' One compound list serves both streams, so that the side stream mixes slot by slot with
         ' the main gas. Water is not listed: its amount goes first in the wet amounts.
@@ -141,21 +141,21 @@ Partial Public Class MainForm
         ElseIf labels.Count + If(mainWater > 0 Or sideWater > 0, 1, 0) > 31 Then
             ShowError("[ERROR] More than 31 gases entered; the calculation takes 31 at most." & vbCrLf)
         Else
-            AppUtilities.IsFirstRun = True
+            AppUtilities.IsMainGasValid = True
         End If
-        If sideCount > 0 And AppUtilities.IsFirstRun Then
+        If sideCount > 0 And AppUtilities.IsMainGasValid Then
             If sideTotal < 98 Or sideTotal > 101 Then
                 ShowError("[ERROR] Side stream composition totals " & Format(sideTotal, "##0.000") & "%; it must be within 98% and 101%." & vbCrLf)
             Else
-                AppUtilities.ShowGridLines = True
+                AppUtilities.IsSideStreamValid = True
             End If
         End If
-        If Not AppUtilities.IsFirstRun Then Exit Sub
+        If Not AppUtilities.IsMainGasValid Then Exit Sub
 
         AppUtilities.PrimaryLabels = labels.ToArray()
         AppUtilities.TertiaryLabels = labels.ToArray()
-        AppUtilities.IsDirty = mainWater > 0
-        If AppUtilities.IsDirty Then mainAmounts.Insert(0, mainWater)
+        AppUtilities.IsWetGas = mainWater > 0
+        If AppUtilities.IsWetGas Then mainAmounts.Insert(0, mainWater)
         AppUtilities.PrimaryValues = mainAmounts.ToArray()
         sideAmounts.Insert(0, sideWater)
         AppUtilities.TertiaryValues = sideAmounts.ToArray()
@@ -170,7 +170,7 @@ Partial Public Class MainForm
             ' Suction scrubber: the inlet gas, humidified as chosen, flashed at suction conditions.
             Dim suction As SFAStreamCalculator.SFAStreamCalculator = AppUtilities.QuaternaryStreamCalculator
             suction.SetDryCompoundIDs(AppUtilities.PrimaryLabels)
-            If AppUtilities.IsDirty Then
+            If AppUtilities.IsWetGas Then
                 suction.SetWetCompoundAmounts(AppUtilities.PrimaryValues)
             Else
                 suction.SetDryCompoundAmounts(AppUtilities.PrimaryValues)
@@ -191,7 +191,7 @@ Partial Public Class MainForm
                 ShowError("[ERROR] 100% liquid dropout at suction conditions." & vbCrLf)
                 Exit Sub
             End If
-            AppUtilities.IsLicensed = True
+            AppUtilities.IsCompressorGasValid = True
             Dim feedMW As Double = suction.GlobalMolecularWeight
             Dim suctionGasMW As Double = suction.GasMolecularWeight
             Dim suctionVaporRatio As Double = suction.VaporRatio
@@ -234,10 +234,10 @@ Partial Public Class MainForm
                 ShowError("[ERROR] No gas left at final (cooler) conditions." & vbCrLf)
                 Exit Sub
             End If
-            AppUtilities.ShowLegend = True
+            AppUtilities.IsFinalGasValid = True
             Dim final As SFAStreamCalculator.SFAStreamCalculator = AppUtilities.PrimaryStreamCalculator
             Dim sideKmol As Double
-            If AppUtilities.ShowGridLines Then
+            If AppUtilities.IsSideStreamValid Then
                 sideKmol = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(4, 0).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, "lb/hr") / AppUtilities.SecondaryStreamCalculator.GlobalMolecularWeight / 2.20462
                 ShowFlow(4, sideKmol, AppUtilities.SecondaryStreamCalculator.GlobalMolecularWeight)
             End If

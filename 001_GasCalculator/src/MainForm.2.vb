@@ -113,12 +113,12 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub OpenRecentFile(sender As Object, e As EventArgs) Handles mnuRecentFile1.Click, mnuRecentFile2.Click, mnuRecentFile3.Click, mnuRecentFile4.Click, mnuRecentFile5.Click, mnuRecentFile6.Click, mnuRecentFile7.Click, mnuRecentFile8.Click, mnuRecentFile9.Click
-        If AppUtilities.BoxedTrue Then
+        If AppUtilities.HasUnsavedChanges Then
             Dim aciBox As New ACI_Message_Box.ACIMsgBox
             If aciBox.Display("Unsaved progress will be lost. Continue?", MsgBoxStyle.YesNo, "eRCM Thermo", "Yes", "No", "", Nothing, Nothing) = MsgBoxResult.No Then Exit Sub
         End If
-        AppUtilities.BoxedTrue = False
-        AppUtilities.ReportTitle = CType(sender, ToolStripMenuItem).Text
+        AppUtilities.HasUnsavedChanges = False
+        AppUtilities.CurrentFilePath = CType(sender, ToolStripMenuItem).Text
         LoadDataFile()
     End Sub
 
@@ -147,7 +147,7 @@ Partial Public Class MainForm
                     ' dot, because GetExtension returns it, for example ".dat".
                     If String.Equals(System.IO.Path.GetExtension(myNewFile).ToLower, extension.ToLower) Then
                         'Windows passed the file from a windows context menu
-                        AppUtilities.ReportTitle = myNewFile 'Windows passed file name to this application's code
+                        AppUtilities.CurrentFilePath = myNewFile 'Windows passed file name to this application's code
                         LoadDataFile() 'Open the file and return True
                         ' This returns True even if loading fails, because LoadDataFile handles
                         ' its own errors.
@@ -173,13 +173,13 @@ Partial Public Class MainForm
         Dim acir As New ACI_Message_Box.ACIMsgBox
         Dim i, i2 As Integer
 
-        ' When BoxedTrue is set, the user is asked first. Answering No leaves the form unchanged.
-        If CBool(AppUtilities.BoxedTrue) Then
+        ' When HasUnsavedChanges is set, the user is asked first. Answering No leaves the form unchanged.
+        If AppUtilities.HasUnsavedChanges Then
             If acir.Display("Unsaved progress will be lost. Continue?", vbYesNo, "eRCM Thermo", "Yes", "No", "", Nothing, Nothing) = vbNo Then
                 Exit Sub
             End If
         End If
-        AppUtilities.BoxedTrue = False
+        AppUtilities.HasUnsavedChanges = False
 
         'gases
         With gridGases
@@ -221,9 +221,9 @@ Partial Public Class MainForm
         SideStreamSuctionTempConverter.ReturnValue = 120
         ucCooler.ReturnValue = 120
 
-        For i = 0 To AppUtilities.PlotSeries.Count - 1
+        For i = 0 To AppUtilities.Processes.Count - 1
             SaveProcessState(i)
-            AppUtilities.PlotSeries(i).ShowGrid = False
+            AppUtilities.Processes(i).IsLinked = False
         Next
 
         ' Process numbers go back to 1..n, since a loaded file can replace them with saved text.
@@ -263,7 +263,7 @@ Partial Public Class MainForm
             ' Fields are read strictly in sequence, so this order must match the writer exactly.
             ' One extra or missing read shifts every later field. Any read failure, including
             ' reading past the end, drops into the Catch below and resets the form.
-            Using br As New BinaryReader(File.Open(AppUtilities.ReportTitle, FileMode.Open, FileAccess.Read))
+            Using br As New BinaryReader(File.Open(AppUtilities.CurrentFilePath, FileMode.Open, FileAccess.Read))
                 With br
                     Dim fileVersionText As String = .ReadString
                     Dim fileVersion As Version = Nothing
@@ -301,12 +301,12 @@ Partial Public Class MainForm
                     .ReadSingle()
                     .ReadSingle()
                     .ReadSingle()
-                    AppUtilities.PlotScaleX = .ReadSingle 'basis temp
-                    AppUtilities.PlotScaleY = .ReadSingle 'basis pres
+                    AppUtilities.BaseTemperatureF = .ReadSingle 'basis temp
+                    AppUtilities.BasePressurePSIA = .ReadSingle 'basis pres
                     ' The base temperature is stored in deg F and converted to R here, for example
                     ' 60 F to 519.67 R. The base pressure is used as read.
-                    PressureUnit.BaseTemperatureR = CSng(PressureUnit.Convert(AppUtilities.PlotScaleX, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "R"))
-                    PressureUnit.BasePressurePSIA = AppUtilities.PlotScaleY
+                    PressureUnit.BaseTemperatureR = CSng(PressureUnit.Convert(AppUtilities.BaseTemperatureF, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "R"))
+                    PressureUnit.BasePressurePSIA = AppUtilities.BasePressurePSIA
 
                     AppUtilities.VolumeFlowDisplayUnit = .ReadString 'labels
                     AppUtilities.MassFlowDisplayUnit = .ReadString
@@ -347,25 +347,25 @@ Partial Public Class MainForm
                     ' The blocks must keep this order.
                     If .BaseStream.Position < .BaseStream.Length Then
                         'Process information
-                        For i = 0 To AppUtilities.PlotSeries.Count - 1
-                            With AppUtilities.PlotSeries(i)
-                                .Tolerance = br.ReadSingle
-                                .MaxX = br.ReadSingle
-                                .MinX = br.ReadSingle
-                                .Scale = br.ReadSingle
-                                For j As Integer = 0 To .Names.Count - 1 'Stream component information
-                                    .Names(j) = br.ReadString
-                                    .Values(j) = br.ReadSingle
-                                    .Units(j) = br.ReadString
-                                    .Factors(j) = br.ReadSingle
+                        For i = 0 To AppUtilities.Processes.Count - 1
+                            With AppUtilities.Processes(i)
+                                .AtmPressure = br.ReadSingle
+                                .CompressorMassFlow = br.ReadSingle
+                                .CompressorVolumeFlow = br.ReadSingle
+                                .CoolerTemperature = br.ReadSingle
+                                For j As Integer = 0 To .MainGasCAS.Count - 1 'Stream component information
+                                    .MainGasCAS(j) = br.ReadString
+                                    .MainGasAmounts(j) = br.ReadSingle
+                                    .SideStreamCAS(j) = br.ReadString
+                                    .SideStreamAmounts(j) = br.ReadSingle
                                 Next
-                                .Margin = br.ReadSingle
-                                .Spacing = br.ReadSingle
-                                .Precision = br.ReadInt32()
-                                .OffsetY = br.ReadSingle
-                                .OffsetX = br.ReadSingle
-                                .DashLength = br.ReadSingle
-                                .PenWidth = br.ReadSingle
+                                .DischargePressure = br.ReadSingle
+                                .SuctionPressure = br.ReadSingle
+                                .HumidityIndex = br.ReadInt32()
+                                .SideStreamMassFlow = br.ReadSingle
+                                .SideStreamVolumeFlow = br.ReadSingle
+                                .SideStreamTemperature = br.ReadSingle
+                                .SuctionTemperature = br.ReadSingle
                             End With
                         Next
                         ' _isInitialized2 stays False from the start of the read until it
@@ -396,19 +396,19 @@ Partial Public Class MainForm
                         ' This boolean is read and discarded.
                         .ReadBoolean()
 
-                        For i = 0 To AppUtilities.PlotSeries.Count - 1
-                            With AppUtilities.PlotSeries(i)
-                                For j As Integer = 0 To .Descriptions.Count - 1
-                                    .Descriptions(j) = br.ReadString
-                                    .Limits(j) = br.ReadSingle
+                        For i = 0 To AppUtilities.Processes.Count - 1
+                            With AppUtilities.Processes(i)
+                                For j As Integer = 0 To .FinalGasIDs.Count - 1
+                                    .FinalGasIDs(j) = br.ReadString
+                                    .FinalGasAmounts(j) = br.ReadSingle
                                 Next
                             End With
                         Next
                     End If
 
                     If .BaseStream.Position < .BaseStream.Length Then 'process active flags
-                        For i = 0 To AppUtilities.PlotSeries.Count - 1
-                            AppUtilities.PlotSeries(i).ShowGrid = .ReadBoolean
+                        For i = 0 To AppUtilities.Processes.Count - 1
+                            AppUtilities.Processes(i).IsLinked = .ReadBoolean
                         Next
                     End If
 
@@ -427,10 +427,10 @@ Partial Public Class MainForm
             End Using
 
         Catch ex As Exception
-            ' BoxedTrue is cleared before ResetForm so the reset skips its unsaved-progress
+            ' HasUnsavedChanges is cleared before ResetForm so the reset skips its unsaved-progress
             ' question. The reset also wipes any values read before the failure.
             MsgBox("Failed to load file. It is either corrupt or in a location that is not accessible.", MsgBoxStyle.OkOnly, "eRCM Thermo")
-            AppUtilities.BoxedTrue = False
+            AppUtilities.HasUnsavedChanges = False
 
             ResetForm()
             _isInitialized2 = True
@@ -438,7 +438,7 @@ Partial Public Class MainForm
         End Try
 
         ' The title shows the file path only after a successful load.
-        Me.Text = "eRCM Thermodynamics for Compression     " & AppUtilities.ReportTitle
+        Me.Text = "eRCM Thermodynamics for Compression     " & AppUtilities.CurrentFilePath
 
         If AppUtilities.CheckLicense() Then
             Me.Text = Me.Text & "    [Licensed to " & AppUtilities.License.UserData & "]"
@@ -456,8 +456,8 @@ Partial Public Class MainForm
             MsgBox(ex.Message)
         End Try
 
-        SetLastFolder(System.IO.Path.GetDirectoryName(AppUtilities.ReportTitle))
-        AddRecentFile(AppUtilities.ReportTitle)
+        SetLastFolder(System.IO.Path.GetDirectoryName(AppUtilities.CurrentFilePath))
+        AddRecentFile(AppUtilities.CurrentFilePath)
 
         ' The re-save offer comes only after the file is fully loaded and added to the recent
         ' list.

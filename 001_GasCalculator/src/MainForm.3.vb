@@ -155,56 +155,56 @@ Partial Public Class MainForm
         'Check the menu that was clicked and set the base temp and press accordingly
         mnuTempPressBase.DropDownItems(0).Text = "Custom"
         menuSelected.Checked = True
-        ' Each preset sets the base temperature in deg F (PlotScaleX) and the base pressure in
-        ' psiA (PlotScaleY).
+        ' Each preset sets the base temperature in deg F (BaseTemperatureF) and the base pressure in
+        ' psiA (BasePressurePSIA).
         Select Case menuSelected.Name
             Case "mnuBase0"
-                AppUtilities.PlotScaleX = 60
-                AppUtilities.PlotScaleY = 14.696
+                AppUtilities.BaseTemperatureF = 60
+                AppUtilities.BasePressurePSIA = 14.696
             Case "mnuBase1"
-                AppUtilities.PlotScaleX = 60
-                AppUtilities.PlotScaleY = 14.73
+                AppUtilities.BaseTemperatureF = 60
+                AppUtilities.BasePressurePSIA = 14.73
             Case "mnuBase2"
-                AppUtilities.PlotScaleX = 59
-                AppUtilities.PlotScaleY = 14.503
+                AppUtilities.BaseTemperatureF = 59
+                AppUtilities.BasePressurePSIA = 14.503
             Case "mnuBase3"
-                AppUtilities.PlotScaleX = 59
-                AppUtilities.PlotScaleY = 14.696
+                AppUtilities.BaseTemperatureF = 59
+                AppUtilities.BasePressurePSIA = 14.696
             Case "mnuBase4"
-                AppUtilities.PlotScaleX = 70
-                AppUtilities.PlotScaleY = 14.696
+                AppUtilities.BaseTemperatureF = 70
+                AppUtilities.BasePressurePSIA = 14.696
             Case "mnuBase5"
-                AppUtilities.PlotScaleX = 32
-                AppUtilities.PlotScaleY = 14.503774
+                AppUtilities.BaseTemperatureF = 32
+                AppUtilities.BasePressurePSIA = 14.503774
             Case "mnuBase6"
-                AppUtilities.PlotScaleX = 32
-                AppUtilities.PlotScaleY = 14.695949
+                AppUtilities.BaseTemperatureF = 32
+                AppUtilities.BasePressurePSIA = 14.695949
             Case "mnuBase7"
-                AppUtilities.PlotScaleX = 59
-                AppUtilities.PlotScaleY = 14.695949
+                AppUtilities.BaseTemperatureF = 59
+                AppUtilities.BasePressurePSIA = 14.695949
             Case "mnuBase8"
-                AppUtilities.PlotScaleX = 68
-                AppUtilities.PlotScaleY = 14.695949
+                AppUtilities.BaseTemperatureF = 68
+                AppUtilities.BasePressurePSIA = 14.695949
             Case "mnuBase9"
-                AppUtilities.PlotScaleX = 77
-                AppUtilities.PlotScaleY = 14.695949
+                AppUtilities.BaseTemperatureF = 77
+                AppUtilities.BasePressurePSIA = 14.695949
             Case "mnuBase10"
-                AppUtilities.PlotScaleX = 77
-                AppUtilities.PlotScaleY = 14.503774
+                AppUtilities.BaseTemperatureF = 77
+                AppUtilities.BasePressurePSIA = 14.503774
             Case "mnuBase11"
-                AppUtilities.PlotScaleX = 68
-                AppUtilities.PlotScaleY = 14.503774
+                AppUtilities.BaseTemperatureF = 68
+                AppUtilities.BasePressurePSIA = 14.503774
             Case "mnuBase12"
-                AppUtilities.PlotScaleX = 59
-                AppUtilities.PlotScaleY = 14.503774
+                AppUtilities.BaseTemperatureF = 59
+                AppUtilities.BasePressurePSIA = 14.503774
             Case "mnuBaseCustom"
                 Dim frmBaseCustom As New CustomBaseForm
                 frmBaseCustom.ShowDialog(Me)
 
-                If Not AppUtilities.IsSavedFlagSet Or iChecked = 0 Then
+                If Not AppUtilities.CustomBaseCancelled Or iChecked = 0 Then
                     ' The stored values are in deg F and psiA and are shown in the saved
                     ' temperature and pressure display units.
-                    menuSelected.Text = "Custom: Base Temperature: " & Format(PressureUnit.Convert(AppUtilities.PlotScaleX, UnitTypeEnum.TypeTemperature, "deg F", AppUtilities.TemperatureDisplayUnit), "########0.00") & " " & AppUtilities.TemperatureDisplayUnit & ", Base Pressure: " & Format(PressureUnit.Convert(AppUtilities.PlotScaleY, UnitTypeEnum.TypeAbsPressure, "psiA", AppUtilities.AbsPressureDisplayUnit), "########0.00") & " " & AppUtilities.AbsPressureDisplayUnit
+                    menuSelected.Text = "Custom: Base Temperature: " & Format(PressureUnit.Convert(AppUtilities.BaseTemperatureF, UnitTypeEnum.TypeTemperature, "deg F", AppUtilities.TemperatureDisplayUnit), "########0.00") & " " & AppUtilities.TemperatureDisplayUnit & ", Base Pressure: " & Format(PressureUnit.Convert(AppUtilities.BasePressurePSIA, UnitTypeEnum.TypeAbsPressure, "psiA", AppUtilities.AbsPressureDisplayUnit), "########0.00") & " " & AppUtilities.AbsPressureDisplayUnit
                 Else
                     CType(mnuTempPressBase.DropDownItems(iChecked), ToolStripMenuItem).Checked = True
                     CType(mnuTempPressBase.DropDownItems(0), ToolStripMenuItem).Checked = False
@@ -212,9 +212,9 @@ Partial Public Class MainForm
         End Select
 
         ' The base temperature is kept in Rankine. For example, 60 deg F gives 519.67 R.
-        PressureUnit.BaseTemperatureR = PressureUnit.Convert(AppUtilities.PlotScaleX, UnitTypeEnum.TypeTemperature, "deg F", "R")
-        ' PlotScaleY is already in psiA, so this conversion keeps the value as it is.
-        PressureUnit.BasePressurePSIA = PressureUnit.Convert(AppUtilities.PlotScaleY, UnitTypeEnum.TypeAbsPressure, "psiA", "psiA")
+        PressureUnit.BaseTemperatureR = PressureUnit.Convert(AppUtilities.BaseTemperatureF, UnitTypeEnum.TypeTemperature, "deg F", "R")
+        ' BasePressurePSIA is already in psiA, so this conversion keeps the value as it is.
+        PressureUnit.BasePressurePSIA = PressureUnit.Convert(AppUtilities.BasePressurePSIA, UnitTypeEnum.TypeAbsPressure, "psiA", "psiA")
 
         ' Settings are saved before the recalculation, so a calculation error does not lose the
         ' new base.

@@ -15,9 +15,9 @@ Partial Public Class MainForm
 
         Dim isBothStage As Boolean
 
-        If AppUtilities.ShowGridLines Then isBothStage = True
+        If AppUtilities.IsSideStreamValid Then isBothStage = True
         ' Dry amounts are loaded when the data is not dirty, and wet amounts otherwise.
-        If Not AppUtilities.IsDirty Then
+        If Not AppUtilities.IsWetGas Then
             AppUtilities.PrimaryStreamCalculator.SetDryCompoundAmounts(AppUtilities.PrimaryValues)
         Else
             AppUtilities.PrimaryStreamCalculator.SetWetCompoundAmounts(AppUtilities.PrimaryValues)
@@ -131,8 +131,8 @@ Partial Public Class MainForm
                 Return False
             End If
             PressureUnit.MoleWeight = AppUtilities.PrimaryStreamCalculator.GasMolecularWeight
-            ' isBothStage comes from ShowGridLines, so both tests follow the same flag.
-            If (isBothStage) And AppUtilities.ShowGridLines Then
+            ' isBothStage comes from IsSideStreamValid, so both tests follow the same flag.
+            If (isBothStage) And AppUtilities.IsSideStreamValid Then
 
                 'CASE Both Stage Dropout
                 AppUtilities.SecondaryStreamCalculator.SetWetCompoundAmounts(AppUtilities.TertiaryValues)

@@ -87,7 +87,7 @@ Partial Public Class MainForm
         ' start-up does not mark the file as changed.
         Recalculate()
         If _isInitialized2 Then
-            AppUtilities.BoxedTrue = True
+            AppUtilities.HasUnsavedChanges = True
         End If
     End Sub
 
@@ -152,7 +152,7 @@ Partial Public Class MainForm
             grid.Item(e.ColumnIndex, e.RowIndex).Value = ""
         End If
         Recalculate()
-        AppUtilities.BoxedTrue = True
+        AppUtilities.HasUnsavedChanges = True
     End Sub
 
     Private Sub HandleEditingControlShowing(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs) Handles gridGases.EditingControlShowing, gridFlowDropout.EditingControlShowing
@@ -276,7 +276,7 @@ Partial Public Class MainForm
             End If
         End If
         If changed Then
-            AppUtilities.BoxedTrue = True
+            AppUtilities.HasUnsavedChanges = True
             Recalculate()
         End If
     End Sub
@@ -353,9 +353,9 @@ Partial Public Class MainForm
 
     Private Sub ShowPhaseEnvelope(ByVal sender As Object, ByVal e As EventArgs) Handles mnuPlots.Click
         Dim envelopeForm As New PhaseEnvelopeForm
-        ' The envelope form opens only when AppUtilities.IsFirstRun is True; otherwise the user
+        ' The envelope form opens only when AppUtilities.IsMainGasValid is True; otherwise the user
         ' sees the message.
-        If AppUtilities.IsFirstRun = False Then
+        If AppUtilities.IsMainGasValid = False Then
             Dim aciBox As New ACI_Message_Box.ACIMsgBox
             aciBox.Display("You need to have at least a valid input gas composition to view Phase Envelope curves.", _
             MsgBoxStyle.OkOnly, "eRCM Thermo", "", "Ok", "", Nothing, Nothing)
@@ -371,7 +371,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub HandleOpenClick(ByVal sender As Object, ByVal e As EventArgs) Handles mnuOpen.Click
-        If AppUtilities.BoxedTrue Then
+        If AppUtilities.HasUnsavedChanges Then
             Dim aciBox As New ACI_Message_Box.ACIMsgBox
             Dim answer As Integer = aciBox.Display("Unsaved progress will be lost. Continue?", _
                                           MsgBoxStyle.YesNo, "eRCM Thermo", "Yes", "No", "", Nothing, Nothing)
@@ -380,18 +380,18 @@ Partial Public Class MainForm
         End If
         ' The unsaved flag is cleared before the dialog opens, so it stays cleared even if the
         ' dialog is cancelled.
-        AppUtilities.BoxedTrue = False
+        AppUtilities.HasUnsavedChanges = False
         If OpenFileDialog1.ShowDialog <> DialogResult.Cancel Then
-            ' ReportTitle holds the path of the open file. Save uses this path, and an empty value
+            ' CurrentFilePath holds the path of the open file. Save uses this path, and an empty value
             ' makes Save ask for a file name.
-            AppUtilities.ReportTitle = OpenFileDialog1.FileName
+            AppUtilities.CurrentFilePath = OpenFileDialog1.FileName
             LoadDataFile()
         End If
     End Sub
 
     Private Sub HandleSaveClick(ByVal sender As Object, ByVal e As EventArgs) Handles mnuSave.Click
         ' No file has been chosen yet, so Save behaves as Save As.
-        If AppUtilities.ReportTitle = "" Then
+        If AppUtilities.CurrentFilePath = "" Then
             PromptSaveFilePath()
             Exit Sub
         End If
@@ -403,11 +403,11 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub PromptSaveFilePath()
-        ' The dialog starts with the current file name. ReportTitle changes only when the user
+        ' The dialog starts with the current file name. CurrentFilePath changes only when the user
         ' confirms.
-        SaveFileDialog1.FileName = Path.GetFileName(AppUtilities.ReportTitle)
+        SaveFileDialog1.FileName = Path.GetFileName(AppUtilities.CurrentFilePath)
         If SaveFileDialog1.ShowDialog <> DialogResult.Cancel Then
-            AppUtilities.ReportTitle = SaveFileDialog1.FileName
+            AppUtilities.CurrentFilePath = SaveFileDialog1.FileName
             Save()
         End If
     End Sub

@@ -37,7 +37,7 @@ Partial Public Class MainForm
 
             ' The project is written to a new file beside it first; the old file is replaced only
             ' once the new one is complete, so a failed save leaves it as it was.
-            Dim newFile As String = AppUtilities.ReportTitle & ".tmp"
+            Dim newFile As String = AppUtilities.CurrentFilePath & ".tmp"
 
             ' The file has no field names or counts, so the write order below is the file format.
             ' Any reader must consume the values in exactly this order and with the same types.
@@ -104,8 +104,8 @@ Partial Public Class MainForm
                 writer.Write(TemperatureUnit.ReturnValue)
                 writer.Write(SideStreamSuctionTempConverter.ReturnValue)
                 writer.Write(ucCooler.ReturnValue)
-                writer.Write(AppUtilities.PlotScaleX)
-                writer.Write(AppUtilities.PlotScaleY)
+                writer.Write(AppUtilities.BaseTemperatureF)
+                writer.Write(AppUtilities.BasePressurePSIA)
                 writer.Write(AppUtilities.VolumeFlowDisplayUnit)
                 writer.Write(AppUtilities.MassFlowDisplayUnit)
                 writer.Write(AppUtilities.GaugePressureDisplayUnit)
@@ -134,26 +134,26 @@ Partial Public Class MainForm
                     writer.Write(1)
                 End If
                 'Write each Process row information
-                For i = 0 To AppUtilities.PlotSeries.Count - 1
-                    With AppUtilities.PlotSeries(i)
-                        writer.Write(.Tolerance)
-                        writer.Write(.MaxX)
-                        writer.Write(.MinX)
-                        writer.Write(.Scale)
-                        For j = 0 To .Names.Count - 1
-                            writer.Write(.Names(j))
-                            writer.Write(.Values(j))
-                            writer.Write(.Units(j))
-                            writer.Write(.Factors(j))
+                For i = 0 To AppUtilities.Processes.Count - 1
+                    With AppUtilities.Processes(i)
+                        writer.Write(.AtmPressure)
+                        writer.Write(.CompressorMassFlow)
+                        writer.Write(.CompressorVolumeFlow)
+                        writer.Write(.CoolerTemperature)
+                        For j = 0 To .MainGasCAS.Count - 1
+                            writer.Write(.MainGasCAS(j))
+                            writer.Write(.MainGasAmounts(j))
+                            writer.Write(.SideStreamCAS(j))
+                            writer.Write(.SideStreamAmounts(j))
                         Next
                         'Flow Leak information
-                        writer.Write(.Margin)
-                        writer.Write(.Spacing)
-                        writer.Write(.Precision)
-                        writer.Write(.OffsetY)
-                        writer.Write(.OffsetX)
-                        writer.Write(.DashLength)
-                        writer.Write(.PenWidth)
+                        writer.Write(.DischargePressure)
+                        writer.Write(.SuctionPressure)
+                        writer.Write(.HumidityIndex)
+                        writer.Write(.SideStreamMassFlow)
+                        writer.Write(.SideStreamVolumeFlow)
+                        writer.Write(.SideStreamTemperature)
+                        writer.Write(.SuctionTemperature)
                     End With
                 Next
 
@@ -177,19 +177,19 @@ Partial Public Class MainForm
                 writer.Write(False)
 
                 'Bank Stream
-                For i = 0 To AppUtilities.PlotSeries.Count - 1
-                    With AppUtilities.PlotSeries(i)
-                        For j = 0 To .Descriptions.Count - 1
-                            writer.Write(.Descriptions(j))
-                            writer.Write(.Limits(j))
+                For i = 0 To AppUtilities.Processes.Count - 1
+                    With AppUtilities.Processes(i)
+                        For j = 0 To .FinalGasIDs.Count - 1
+                            writer.Write(.FinalGasIDs(j))
+                            writer.Write(.FinalGasAmounts(j))
                         Next
                     End With
                 Next
 
                 'Loop for selected row press ratios
-                For i = 0 To AppUtilities.PlotSeries.Count - 1
-                    With AppUtilities.PlotSeries(i)
-                        writer.Write(.ShowGrid)
+                For i = 0 To AppUtilities.Processes.Count - 1
+                    With AppUtilities.Processes(i)
+                        writer.Write(.IsLinked)
                     End With
                 Next
 
@@ -199,23 +199,23 @@ Partial Public Class MainForm
                 Next
                 writer.Write(AppUtilities.PowerDisplayUnit)
             End Using
-            If System.IO.File.Exists(AppUtilities.ReportTitle) Then
+            If System.IO.File.Exists(AppUtilities.CurrentFilePath) Then
                 Dim saveMe As String
-                saveMe = AppUtilities.ReportTitle
+                saveMe = AppUtilities.CurrentFilePath
                 File.Delete(saveMe)
             End If
-            File.Move(newFile, AppUtilities.ReportTitle)
+            File.Move(newFile, AppUtilities.CurrentFilePath)
 
-            Me.Text = "eRCM Thermodynamics for Compression     " & AppUtilities.ReportTitle
+            Me.Text = "eRCM Thermodynamics for Compression     " & AppUtilities.CurrentFilePath
 
             If AppUtilities.CheckLicense() = True Then
                 Me.Text = Me.Text & "    " & "[" & "Licensed to " & AppUtilities.License.UserData & "]"
             End If
 
-            SetLastFolder(System.IO.Path.GetDirectoryName(AppUtilities.ReportTitle))
-            Call AddRecentFile(AppUtilities.ReportTitle)
+            SetLastFolder(System.IO.Path.GetDirectoryName(AppUtilities.CurrentFilePath))
+            Call AddRecentFile(AppUtilities.CurrentFilePath)
 
-            AppUtilities.BoxedTrue = False
+            AppUtilities.HasUnsavedChanges = False
         Catch ex As Exception
             MsgBox("Failed to save file: " & ex.Message, MsgBoxStyle.OkOnly, "eRCM Thermo")
             ' This flag is only set here, on failure. Save never clears it.
@@ -274,7 +274,7 @@ Partial Public Class MainForm
 
         Try
 
-            Using sr = New StreamReader(File.Open(AppUtilities.ProfileName & "ACIRptLogo.rtf", FileMode.Open, FileAccess.Read, FileShare.Read))
+            Using sr = New StreamReader(File.Open(AppUtilities.ProgramFolder & "ACIRptLogo.rtf", FileMode.Open, FileAccess.Read, FileShare.Read))
                 rtf = sr.ReadToEnd
             End Using
 
@@ -315,12 +315,12 @@ Partial Public Class MainForm
 
             ReportFileSavePath = SaveFileDialog2.FileName
 
-            Using sr = New StreamReader(File.Open(AppUtilities.ProfileName & "ReportTemplate.rtf", FileMode.Open, FileAccess.Read, FileShare.Read))
+            Using sr = New StreamReader(File.Open(AppUtilities.ProgramFolder & "ReportTemplate.rtf", FileMode.Open, FileAccess.Read, FileShare.Read))
                 ReportTemplate = sr.ReadToEnd
             End Using
 
 
-            Using sr1 = New StreamReader(File.Open(AppUtilities.ProfileName & "ACIRptLogo.rtf", FileMode.Open, FileAccess.Read, FileShare.Read))
+            Using sr1 = New StreamReader(File.Open(AppUtilities.ProgramFolder & "ACIRptLogo.rtf", FileMode.Open, FileAccess.Read, FileShare.Read))
                 ACIRptLogoTemplate = sr1.ReadToEnd
             End Using
 

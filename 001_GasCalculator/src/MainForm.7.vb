@@ -226,7 +226,7 @@ Partial Public Class MainForm
 
     Private Sub OnEmailReportClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEmailFile.Click
         ' With no saved report file, nothing happens and no message is shown.
-        If AppUtilities.ReportTitle <> "" Then
+        If AppUtilities.CurrentFilePath <> "" Then
             Dim strFileName As String
             Dim OutLook_App As Outlook.Application
             Dim OutLook_Mail As Outlook.MailItem
@@ -235,7 +235,7 @@ Partial Public Class MainForm
 
             Try
                 OutLook_App = New Outlook.Application
-                strFileName = AppUtilities.ReportTitle
+                strFileName = AppUtilities.CurrentFilePath
 
                 OutLook_Mail = CType(OutLook_App.CreateItem(Outlook.OlItemType.olMailItem), Outlook.MailItem)
                 With OutLook_Mail

@@ -36,7 +36,7 @@ Partial Public Class MainForm
         Dim INComp(30) As String
         Dim INAmt(30) As Double
 
-        If Not AppUtilities.ShowGridLines Then
+        If Not AppUtilities.IsSideStreamValid Then
             Exit Sub
         End If
 
@@ -258,73 +258,70 @@ Partial Public Class MainForm
     End Sub
 
     ''' <summary>
-    ''' The plot-series fields are reused as storage. Names and Values hold CAS and column 3
-    ''' amounts, Units and Factors hold CAS and column 6 amounts, and Limits and Descriptions hold
-    ''' column 8 and the last column. Each list is packed from slot 0 with positive rows only, and
-    ''' .Names.Count caps all three.
+    ''' The final gas (column 8) is kept by the row ID in the last column. Each list is packed from
+    ''' slot 0 with positive rows only, and .MainGasCAS.Count caps all three.
     ''' </summary>
     Private Sub SaveProcessState(processIndex As Integer)
         Dim count, slot As Integer
-        With AppUtilities.PlotSeries(processIndex)
+        With AppUtilities.Processes(processIndex)
             ' Everything is cleared first so a shorter list does not leave entries from an earlier
             ' save.
-            For count = 0 To .Names.Count - 1
-                .Names(count) = ""
-                .Values(count) = 0
-                .Units(count) = ""
-                .Factors(count) = 0
-                .Limits(count) = 0
-                .Descriptions(count) = ""
+            For count = 0 To .MainGasCAS.Count - 1
+                .MainGasCAS(count) = ""
+                .MainGasAmounts(count) = 0
+                .SideStreamCAS(count) = ""
+                .SideStreamAmounts(count) = 0
+                .FinalGasAmounts(count) = 0
+                .FinalGasIDs(count) = ""
             Next
 
             slot = 0
             For count = 0 To gridGases.RowCount - 1
                 If AppUtilities.ParseFloatOrZero(gridGases(3, count).Value) > 0 Then
-                    .Names(slot) = gridGases(9, count).Value
-                    .Values(slot) = AppUtilities.ParseFloatOrZero(gridGases(3, count).Value)
+                    .MainGasCAS(slot) = gridGases(9, count).Value
+                    .MainGasAmounts(slot) = AppUtilities.ParseFloatOrZero(gridGases(3, count).Value)
                     slot = slot + 1
-                    If slot > .Names.Count - 1 Then Exit For
+                    If slot > .MainGasCAS.Count - 1 Then Exit For
                 End If
             Next
 
             slot = 0
             For count = 0 To gridGases.RowCount - 1
                 If AppUtilities.ParseFloatOrZero(gridGases(6, count).Value) > 0 Then
-                    .Units(slot) = gridGases(9, count).Value
-                    .Factors(slot) = AppUtilities.ParseFloatOrZero(gridGases(6, count).Value)
+                    .SideStreamCAS(slot) = gridGases(9, count).Value
+                    .SideStreamAmounts(slot) = AppUtilities.ParseFloatOrZero(gridGases(6, count).Value)
                     slot = slot + 1
-                    If slot > .Names.Count - 1 Then Exit For
+                    If slot > .MainGasCAS.Count - 1 Then Exit For
                 End If
             Next
 
             slot = 0
             For count = 0 To gridGases.RowCount - 1
                 If AppUtilities.ParseFloatOrZero(gridGases(8, count).Value) > 0 Then
-                    AppUtilities.PlotSeries(processIndex).Limits(slot) = AppUtilities.ParseFloatOrZero(gridGases(8, count).Value)
-                    AppUtilities.PlotSeries(processIndex).Descriptions(slot) = gridGases(gridGases.ColumnCount - 1, count).Value
+                    AppUtilities.Processes(processIndex).FinalGasAmounts(slot) = AppUtilities.ParseFloatOrZero(gridGases(8, count).Value)
+                    AppUtilities.Processes(processIndex).FinalGasIDs(slot) = gridGases(gridGases.ColumnCount - 1, count).Value
                     slot = slot + 1
-                    If slot > .Names.Count - 1 Then Exit For
+                    If slot > .MainGasCAS.Count - 1 Then Exit For
                 End If
             Next
 
-            ' Precision holds the humidity combo index, not a precision.
-            .Precision = cmbRelHumidity.SelectedIndex
+            .HumidityIndex = cmbRelHumidity.SelectedIndex
 
             ' Flows are stored in fixed units: row 0 in lb/hr and row 1 in MMscfd.
             ' RestoreProcessState converts them back to the current display units.
-            .MaxX = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(3, 0).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, "lb/hr")
-            .MinX = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(3, 1).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.VolumeFlowDisplayUnit, "MMscfd")
-            .MaxY = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(6, 0).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, "lb/hr")
-            .MinY = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(6, 1).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.VolumeFlowDisplayUnit, "MMscfd")
-            .OffsetY = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(4, 0).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, "lb/hr")
-            .OffsetX = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(4, 1).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.VolumeFlowDisplayUnit, "MMscfd")
+            .CompressorMassFlow = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(3, 0).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, "lb/hr")
+            .CompressorVolumeFlow = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(3, 1).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.VolumeFlowDisplayUnit, "MMscfd")
+            .FinalMassFlow = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(6, 0).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, "lb/hr")
+            .FinalVolumeFlow = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(6, 1).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.VolumeFlowDisplayUnit, "MMscfd")
+            .SideStreamMassFlow = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(4, 0).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, "lb/hr")
+            .SideStreamVolumeFlow = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(4, 1).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.VolumeFlowDisplayUnit, "MMscfd")
 
-            .Tolerance = ucATMPress.ReturnValue
-            .Spacing = PressureUnit.ReturnValue
-            .Margin = DesignPressureUnit.ReturnValue
-            .PenWidth = TemperatureUnit.ReturnValue
-            .Scale = ucCooler.ReturnValue
-            .DashLength = SideStreamSuctionTempConverter.ReturnValue
+            .AtmPressure = ucATMPress.ReturnValue
+            .SuctionPressure = PressureUnit.ReturnValue
+            .DischargePressure = DesignPressureUnit.ReturnValue
+            .SuctionTemperature = TemperatureUnit.ReturnValue
+            .CoolerTemperature = ucCooler.ReturnValue
+            .SideStreamTemperature = SideStreamSuctionTempConverter.ReturnValue
         End With
     End Sub
     ''' <summary>
@@ -334,39 +331,39 @@ Partial Public Class MainForm
     ''' </summary>
     Private Sub RestoreProcessState(processIndex As Integer)
         Dim count, row As Integer
-        With AppUtilities.PlotSeries(processIndex)
+        With AppUtilities.Processes(processIndex)
             _isRestoringState = True
             For count = 0 To gridGases.RowCount - 1
                 gridGases.Item(3, count).Value = ""
                 gridGases.Item(6, count).Value = ""
             Next
-            For count = 0 To .Names.Count - 1
-                If .Names(count) <> "" Then
+            For count = 0 To .MainGasCAS.Count - 1
+                If .MainGasCAS(count) <> "" Then
                     For row = 0 To gridGases.RowCount - 1
-                        If .Names(count) = gridGases.Item(9, row).Value Then
-                            gridGases.Item(3, row).Value = .Values(count)
+                        If .MainGasCAS(count) = gridGases.Item(9, row).Value Then
+                            gridGases.Item(3, row).Value = .MainGasAmounts(count)
                             Exit For
                         End If
                     Next
                 End If
             Next
-            For count = 0 To .Units.Count - 1
-                If .Units(count) <> "" Then
+            For count = 0 To .SideStreamCAS.Count - 1
+                If .SideStreamCAS(count) <> "" Then
                     For row = 0 To gridGases.RowCount - 1
-                        If .Units(count) = gridGases.Item(9, row).Value Then
-                            gridGases.Item(6, row).Value = .Factors(count)
+                        If .SideStreamCAS(count) = gridGases.Item(9, row).Value Then
+                            gridGases.Item(6, row).Value = .SideStreamAmounts(count)
                             Exit For
                         End If
                     Next
                 End If
             Next
 
-            cmbRelHumidity.SelectedIndex = .Precision
+            cmbRelHumidity.SelectedIndex = .HumidityIndex
 
-            chkLinkProcesses.Checked = .ShowGrid
+            chkLinkProcesses.Checked = .IsLinked
             ' A linked process other than 0 gets column 3 from LoadProcess rather than from its
             ' own saved values.
-            If .ShowGrid And processIndex <> 0 Then
+            If .IsLinked And processIndex <> 0 Then
                 For count = 0 To gridGases.RowCount - 1
                     gridGases.Item(3, count).Value = ""
                 Next
@@ -397,27 +394,27 @@ Partial Public Class MainForm
                 End If
             End If
             ' Linked processes keep the column 3 flows set by LoadProcess.
-            If Not .ShowGrid Then
-                gridFlowDropout(3, 0).Value = Format(PressureUnit.Convert(.MaxX, UnitTypeEnum.TypeFlowRate, "lb/hr", AppUtilities.MassFlowDisplayUnit), "###########0.00")
-                gridFlowDropout(3, 1).Value = Format(PressureUnit.Convert(.MinX, UnitTypeEnum.TypeFlowRate, "MMscfd", AppUtilities.VolumeFlowDisplayUnit), "###########0.00")
+            If Not .IsLinked Then
+                gridFlowDropout(3, 0).Value = Format(PressureUnit.Convert(.CompressorMassFlow, UnitTypeEnum.TypeFlowRate, "lb/hr", AppUtilities.MassFlowDisplayUnit), "###########0.00")
+                gridFlowDropout(3, 1).Value = Format(PressureUnit.Convert(.CompressorVolumeFlow, UnitTypeEnum.TypeFlowRate, "MMscfd", AppUtilities.VolumeFlowDisplayUnit), "###########0.00")
             End If
-            gridFlowDropout(4, 0).Value = Format(PressureUnit.Convert(.OffsetY, UnitTypeEnum.TypeFlowRate, "lb/hr", AppUtilities.MassFlowDisplayUnit), "###########0.00")
-            gridFlowDropout(4, 1).Value = Format(PressureUnit.Convert(.OffsetX, UnitTypeEnum.TypeFlowRate, "MMscfd", AppUtilities.VolumeFlowDisplayUnit), "###########0.00")
+            gridFlowDropout(4, 0).Value = Format(PressureUnit.Convert(.SideStreamMassFlow, UnitTypeEnum.TypeFlowRate, "lb/hr", AppUtilities.MassFlowDisplayUnit), "###########0.00")
+            gridFlowDropout(4, 1).Value = Format(PressureUnit.Convert(.SideStreamVolumeFlow, UnitTypeEnum.TypeFlowRate, "MMscfd", AppUtilities.VolumeFlowDisplayUnit), "###########0.00")
 
             ' The converter's range is widened first so the stored value lies within it when
             ' assigned.
-            If .Spacing < PressureUnit.Min Then PressureUnit.Min = .Spacing
-            If .Spacing > PressureUnit.Max Then PressureUnit.Max = .Spacing
-            PressureUnit.ReturnValue = .Spacing
+            If .SuctionPressure < PressureUnit.Min Then PressureUnit.Min = .SuctionPressure
+            If .SuctionPressure > PressureUnit.Max Then PressureUnit.Max = .SuctionPressure
+            PressureUnit.ReturnValue = .SuctionPressure
 
-            If .Margin < DesignPressureUnit.Min Then DesignPressureUnit.Min = .Margin
-            If .Margin > DesignPressureUnit.Max Then DesignPressureUnit.Max = .Margin
-            DesignPressureUnit.ReturnValue = .Margin
+            If .DischargePressure < DesignPressureUnit.Min Then DesignPressureUnit.Min = .DischargePressure
+            If .DischargePressure > DesignPressureUnit.Max Then DesignPressureUnit.Max = .DischargePressure
+            DesignPressureUnit.ReturnValue = .DischargePressure
 
-            TemperatureUnit.ReturnValue = .PenWidth
-            ucCooler.ReturnValue = .Scale
+            TemperatureUnit.ReturnValue = .SuctionTemperature
+            ucCooler.ReturnValue = .CoolerTemperature
 
-            SideStreamSuctionTempConverter.ReturnValue = .DashLength
+            SideStreamSuctionTempConverter.ReturnValue = .SideStreamTemperature
 
             _isRestoringState = False
 

@@ -59,7 +59,7 @@ Partial Public Class MainForm
             msg.Display("This feature is only available to licensed users.", MsgBoxStyle.OkOnly, "eRCM Thermo", "", "Ok", "")
             Exit Sub
         End If
-        If Not AppUtilities.IsFirstRun Then
+        If Not AppUtilities.IsMainGasValid Then
             msg.Display("Invalid inlet gas composition. Please fix and try again.", MsgBoxStyle.OkOnly, "eRCM Thermo", "", "Ok", "")
             Exit Sub
         End If
@@ -69,7 +69,7 @@ Partial Public Class MainForm
     Private Sub OpenCalculationDialog(sender As Object, e As EventArgs) Handles mnuThermoPropTable.Click
         Dim msg As New ACI_Message_Box.ACIMsgBox
         Dim frm As New ThermoTableForm
-        If Not AppUtilities.IsFirstRun Then
+        If Not AppUtilities.IsMainGasValid Then
             msg.Display("A valid gas stream input is required to use this feature.", MsgBoxStyle.OkOnly, "eRCM Thermo", "", "Ok", "")
             Exit Sub
         End If
@@ -177,9 +177,8 @@ Partial Public Class MainForm
 
     Private Sub ConfirmSaveOnClose(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Dim i As Integer
-        ' AppUtilities.BoxedTrue serves as the unsaved-changes flag, and MarkDirtyAndRefresh
-        ' sets it.
-        If CBool(AppUtilities.BoxedTrue) Then
+        ' MarkDirtyAndRefresh sets AppUtilities.HasUnsavedChanges.
+        If AppUtilities.HasUnsavedChanges Then
             Dim msg As New ACI_Message_Box.ACIMsgBox
             ' Cleared before asking, so a flag left from an earlier attempt cannot cancel this
             ' close.
@@ -187,14 +186,14 @@ Partial Public Class MainForm
             Select Case msg.Display("Latest changes are not saved!" & vbCrLf & vbCrLf & "Do you want to save your file now?", MsgBoxStyle.YesNoCancel, "eRCM Thermo", "Yes", "No", "Cancel")
                 Case MsgBoxResult.No
                 Case MsgBoxResult.Yes
-                    If AppUtilities.ReportTitle = "" Then
+                    If AppUtilities.CurrentFilePath = "" Then
                         PromptSaveFilePath()
                     Else
                         Save()
                     End If
-                    ' An empty ReportTitle after the save prompt, or _saveAborted set during
+                    ' An empty CurrentFilePath after the save prompt, or _saveAborted set during
                     ' saving, keeps the form open.
-                    If AppUtilities.ReportTitle = "" Or _saveAborted Then
+                    If AppUtilities.CurrentFilePath = "" Or _saveAborted Then
                         e.Cancel = True
                         Exit Sub
                     End If
@@ -228,7 +227,7 @@ Partial Public Class MainForm
         ' Guarded so that a CheckedChanged raised during setup neither marks the file dirty
         ' nor recalculates.
         If _isInitialized2 Then
-            AppUtilities.BoxedTrue = True
+            AppUtilities.HasUnsavedChanges = True
             Recalculate()
         End If
     End Sub
@@ -364,9 +363,9 @@ Partial Public Class MainForm
 
     Private Sub OnLinkProcessesChanged(sender As Object, e As EventArgs) Handles chkLinkProcesses.CheckedChanged
         ' Guarded so that changes made while initialising or restoring state do not rewrite
-        ' ShowGrid or reload values.
+        ' IsLinked or reload values.
         If _isInitialized2 AndAlso Not _isRestoringState Then
-            AppUtilities.PlotSeries(_currentProcessIndex).ShowGrid = chkLinkProcesses.Checked
+            AppUtilities.Processes(_currentProcessIndex).IsLinked = chkLinkProcesses.Checked
             If chkLinkProcesses.Checked Then
                 LoadProcess(_currentProcessIndex)
                 Recalculate()
@@ -401,14 +400,14 @@ Partial Public Class MainForm
         ' Process 0 has no predecessor, so nothing is linked for it.
         If processIndex - 1 >= 0 Then
             Dim i, j As Integer
-            With AppUtilities.PlotSeries(processIndex - 1)
-                For i = 0 To .Descriptions.Count - 1
-                    If .Descriptions(i) <> "" Then
+            With AppUtilities.Processes(processIndex - 1)
+                For i = 0 To .FinalGasIDs.Count - 1
+                    If .FinalGasIDs(i) <> "" Then
                         For j = 0 To gridGases.RowCount - 1
-                            ' Gas rows are matched by the description in the last column.
-                            ' Descriptions not found in the grid are skipped.
-                            If gridGases(gridGases.ColumnCount - 1, j).Value = .Descriptions(i) Then
-                                gridGases(3, j).Value = .Limits(i)
+                            ' Gas rows are matched by the ID in the last column.
+                            ' IDs not found in the grid are skipped.
+                            If gridGases(gridGases.ColumnCount - 1, j).Value = .FinalGasIDs(i) Then
+                                gridGases(3, j).Value = .FinalGasAmounts(i)
                                 Exit For
                             End If
                         Next
@@ -416,32 +415,32 @@ Partial Public Class MainForm
                 Next
                 PressureUnit.Min = DesignPressureUnit.Min
                 PressureUnit.Max = DesignPressureUnit.Max
-                ' Row 0 takes the previous process's MaxY from lb/hr and row 1 its MinY from
-                ' MMscfd, each converted into the saved display units.
-                gridFlowDropout(3, 0).Value = PressureUnit.Convert(.MaxY, UnitConversion.UnitTypeEnum.TypeFlowRate, "lb/hr", AppUtilities.MassFlowDisplayUnit)
+                ' Row 0 takes the previous process's final mass flow from lb/hr and row 1 its
+                ' final volume flow from MMscfd, each converted into the saved display units.
+                gridFlowDropout(3, 0).Value = PressureUnit.Convert(.FinalMassFlow, UnitConversion.UnitTypeEnum.TypeFlowRate, "lb/hr", AppUtilities.MassFlowDisplayUnit)
                 gridFlowDropout(3, 0).ReadOnly = True
                 gridFlowDropout(3, 0).Style.BackColor = Color.Silver
-                gridFlowDropout(3, 1).Value = PressureUnit.Convert(.MinY, UnitConversion.UnitTypeEnum.TypeFlowRate, "MMscfd", AppUtilities.VolumeFlowDisplayUnit)
+                gridFlowDropout(3, 1).Value = PressureUnit.Convert(.FinalVolumeFlow, UnitConversion.UnitTypeEnum.TypeFlowRate, "MMscfd", AppUtilities.VolumeFlowDisplayUnit)
                 gridFlowDropout(3, 1).ReadOnly = True
                 gridFlowDropout(3, 1).Style.BackColor = Color.Silver
-                ' Values are stored into this process's series first and then shown and
-                ' locked, so the series and the controls agree.
-                AppUtilities.PlotSeries(processIndex).Spacing = .Margin
-                PressureUnit.ReturnValue = AppUtilities.PlotSeries(processIndex).Spacing
+                ' Values are stored into this process's settings first and then shown and
+                ' locked, so the settings and the controls agree.
+                AppUtilities.Processes(processIndex).SuctionPressure = .DischargePressure
+                PressureUnit.ReturnValue = AppUtilities.Processes(processIndex).SuctionPressure
                 PressureUnit.LockText = True
                 PressureUnit.TextBackColor = Color.LightGray
-                AppUtilities.PlotSeries(processIndex).PenWidth = .Scale
-                TemperatureUnit.ReturnValue = AppUtilities.PlotSeries(processIndex).PenWidth
+                AppUtilities.Processes(processIndex).SuctionTemperature = .CoolerTemperature
+                TemperatureUnit.ReturnValue = AppUtilities.Processes(processIndex).SuctionTemperature
                 TemperatureUnit.LockText = True
                 TemperatureUnit.TextBackColor = Color.LightGray
                 gridGases.Columns(3).ReadOnly = True
                 For i = 0 To gridGases.Rows.Count - 1
                     gridGases(3, i).Style.BackColor = Color.Silver
                 Next
-                AppUtilities.PlotSeries(processIndex).Precision = .Precision
-                ' Precision is used directly as the list index, so it must lie within
+                AppUtilities.Processes(processIndex).HumidityIndex = .HumidityIndex
+                ' HumidityIndex is used directly as the list index, so it must lie within
                 ' cmbRelHumidity's items.
-                cmbRelHumidity.SelectedIndex = AppUtilities.PlotSeries(processIndex).Precision
+                cmbRelHumidity.SelectedIndex = AppUtilities.Processes(processIndex).HumidityIndex
             End With
         End If
     End Sub

@@ -3,7 +3,7 @@ Imports UnitConversion
 ''' <summary>
 ''' Draws the bubble and dew point curves of the main gas (AppUtilities.PrimaryLabels and
 ''' PrimaryValues, as the main calculation left them) in the saved temperature and absolute
-''' pressure units. The menu opens it only when the main gas is valid (AppUtilities.IsFirstRun).
+''' pressure units. The menu opens it only when the main gas is valid (AppUtilities.IsMainGasValid).
 ''' </summary>
 Public Class PhaseEnvelopeForm
 
@@ -34,13 +34,13 @@ Public Class PhaseEnvelopeForm
 
     ''' <summary>
     ''' Traces the curves with a calculator of its own, so the main calculation's streams keep
-    ''' their state. Water, when present, is the first of the wet amounts (IsDirty).
+    ''' their state. Water, when present, is the first of the wet amounts (IsWetGas).
     ''' </summary>
     Private Sub CalculateCurves()
         Dim calculator As New SFAStreamCalculator.SFAStreamCalculator
         Dim bubbleK() As Double = Nothing, bubbleAtm() As Double = Nothing, dewK() As Double = Nothing, dewAtm() As Double = Nothing
         calculator.SetDryCompoundIDs(AppUtilities.PrimaryLabels)
-        If AppUtilities.IsDirty Then
+        If AppUtilities.IsWetGas Then
             calculator.SetWetCompoundAmounts(AppUtilities.PrimaryValues)
         Else
             calculator.SetDryCompoundAmounts(AppUtilities.PrimaryValues)

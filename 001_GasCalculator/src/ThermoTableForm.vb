@@ -50,7 +50,7 @@ Public Class ThermoTableForm
     End Sub
     Private Sub GasComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles GasComboBox.SelectedIndexChanged
         ' The chosen stream (0 main, 1 compressor, 2 side stream, 3 final) selects the table's gas.
-        AppUtilities.FlagCounter = GasComboBox.SelectedIndex
+        AppUtilities.ThermoTableStream = GasComboBox.SelectedIndex
     End Sub
     Private Sub cmbClose_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmbClose.Click
         Me.Close()
@@ -112,24 +112,24 @@ Public Class ThermoTableForm
             msgDialog.Display("Total number of cells must be greater than 0!", MsgBoxStyle.OkOnly, "eRCM Thermo", "", "Ok")
             Exit Sub
         End If
-        Select Case AppUtilities.FlagCounter
+        Select Case AppUtilities.ThermoTableStream
             Case 0
-                If Not AppUtilities.IsFirstRun Then
+                If Not AppUtilities.IsMainGasValid Then
                     MsgBox("Unable to create table for main gas input. Verify you have a valid gas composition.", MsgBoxStyle.OkOnly, "eRCM Thermo")
                     Exit Sub
                 End If
             Case 1
-                If Not AppUtilities.IsLicensed Then
+                If Not AppUtilities.IsCompressorGasValid Then
                     MsgBox("Unable to create table for main gas compressor. Verify you have a valid gas composition.", MsgBoxStyle.OkOnly, "eRCM Thermo")
                     Exit Sub
                 End If
             Case 2
-                If Not AppUtilities.ShowGridLines Then
+                If Not AppUtilities.IsSideStreamValid Then
                     MsgBox("Unable to create table for main side stream gas input. Verify you have a valid side stream gas composition.", MsgBoxStyle.OkOnly, "eRCM Thermo")
                     Exit Sub
                 End If
             Case 3
-                If Not AppUtilities.ShowLegend Then
+                If Not AppUtilities.IsFinalGasValid Then
                     MsgBox("Unable to create table for main gas final. Verify you have a valid gas composition.", MsgBoxStyle.OkOnly, "eRCM Thermo")
                     Exit Sub
                 End If
@@ -177,7 +177,7 @@ Public Class ThermoTableForm
             Dim count As Integer
 
             count = 0
-            Select Case AppUtilities.FlagCounter
+            Select Case AppUtilities.ThermoTableStream
                 Case 0 : SFAThermoCalcTPEP1.SetDryCompoundIDs(AppUtilities.PrimaryLabels)
                 Case 1 : SFAThermoCalcTPEP1.SetDryCompoundIDs(AppUtilities.SecondaryLabels)
                 Case 2 : SFAThermoCalcTPEP1.SetDryCompoundIDs(AppUtilities.TertiaryLabels)
@@ -187,9 +187,9 @@ Public Class ThermoTableForm
             For x = 0 To CInt(Me.ucNumCols.ReturnValue - 1)
                 TIter = .Top + .MinValue * x
                 For y = 0 To CInt(Me.ucNumRows.ReturnValue - 1)
-                    Select Case AppUtilities.FlagCounter
+                    Select Case AppUtilities.ThermoTableStream
                         Case 0
-                            If AppUtilities.IsDirty Then
+                            If AppUtilities.IsWetGas Then
                                 SFAThermoCalcTPEP1.SetWetCompoundAmounts(AppUtilities.PrimaryValues)
                             Else
                                 SFAThermoCalcTPEP1.SetDryCompoundAmounts(AppUtilities.PrimaryValues)

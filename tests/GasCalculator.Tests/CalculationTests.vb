@@ -103,7 +103,7 @@ Public Class CalculationTests
             frm.gridGases.CurrentCell = frm.gridGases(6, 1)
             frm.mnuPasteCol.PerformClick()
             Assert.Equal(37.5, Cell(frm.gridGases, 6, 1))
-            Assert.True(AppUtilities.ShowGridLines)
+            Assert.True(AppUtilities.IsSideStreamValid)
 
             frm.mnuOnlyShowGasesWithData.Checked = True
             Assert.False(frm.gridGases.Rows(4).Visible)
@@ -114,7 +114,7 @@ Public Class CalculationTests
             frm.gridGases.CurrentCell = frm.gridGases(6, 1)
             frm.mnuClear.PerformClick()
             Assert.Equal("", frm.gridGases(6, 1).Value)
-            Assert.False(AppUtilities.ShowGridLines)
+            Assert.False(AppUtilities.IsSideStreamValid)
 
             frm.TextBoxSearch.Text = "butane"
             GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(frm.TextBoxSearch, {New KeyEventArgs(Keys.E)})
@@ -134,7 +134,7 @@ Public Class CalculationTests
             Assert.True(frm.txtErrors.Visible)
             Assert.Contains("95.000%", frm.txtErrors.Text)
             Assert.Equal("", frm.gridResults(1, 0).Value)
-            Assert.False(AppUtilities.IsFirstRun)
+            Assert.False(AppUtilities.IsMainGasValid)
 
             For row As Integer = 1 To 32
                 frm.gridGases(3, row).Value = "3.125"
@@ -160,7 +160,7 @@ Public Class CalculationTests
             frm.cmbRelHumidity.SelectedIndex = frm.cmbRelHumidity.Items.Count - 1
             TypeInto(frm.gridGases, 3, 1, "93.89")
             TypeInto(frm.gridGases, 3, 0, "1")
-            Assert.True(AppUtilities.IsDirty)
+            Assert.True(AppUtilities.IsWetGas)
             Assert.Equal(1, AppUtilities.PrimaryValues(0), 3)
             Assert.True(Cell(frm.gridGases, 5, 0) > 0)
         Finally
@@ -174,7 +174,7 @@ Public Class CalculationTests
         Try
             TypeInto(frm.gridGases, 3, 8, "100")
             Assert.Contains("100% liquid dropout at suction", frm.txtErrors.Text)
-            Assert.False(AppUtilities.IsLicensed)
+            Assert.False(AppUtilities.IsCompressorGasValid)
             Assert.Equal("", frm.gridResults(1, 0).Value)
         Finally
             CloseDiscarding(frm)
@@ -194,7 +194,7 @@ Public Class CalculationTests
             frm.mnuQuickDryCO2.PerformClick()
             frm.cmbRelHumidity.SelectedIndex = 0
             TypeInto(frm.gridFlowDropout, 4, 1, "5")
-            Assert.True(AppUtilities.ShowGridLines)
+            Assert.True(AppUtilities.IsSideStreamValid)
             Assert.True(Cell(frm.gridFlowDropout, 6, 0) > finalWithout + Cell(frm.gridFlowDropout, 4, 0) * 0.9)
             Assert.True(Cell(frm.gridGases, 8, 14) > 20)
 

@@ -14,7 +14,7 @@ Public Class FileTests
     Public Sub New()
         Directory.CreateDirectory(_folder)
         ' The project path is kept between windows; each test starts with none, as the program does.
-        AppUtilities.ReportTitle = ""
+        AppUtilities.CurrentFilePath = ""
         Using key As Microsoft.Win32.RegistryKey = SettingsKey()
             For i = 1 To 9
                 _recentLists("RecentFile" & i) = key.GetValue("RecentFile" & i, "")
@@ -31,7 +31,7 @@ Public Class FileTests
             ' Written out now: Mono writes registry changes a few seconds later, after the run.
             key.Flush()
         End Using
-        AppUtilities.ReportTitle = ""
+        AppUtilities.CurrentFilePath = ""
         Directory.Delete(_folder, True)
     End Sub
 
@@ -304,7 +304,7 @@ Public Class FileTests
         Dim frm As MainForm = StartInFolder()
         Try
             NaturalGas(frm)
-            AppUtilities.ProfileName = Directory.CreateDirectory(InFolder("empty")).FullName & Path.DirectorySeparatorChar
+            AppUtilities.ProgramFolder = Directory.CreateDirectory(InFolder("empty")).FullName & Path.DirectorySeparatorChar
             Using answers As New DialogAnswerer(report, "OK")
                 frm.mnuPrintReport.PerformClick()
                 Assert.Contains(answers.Seen, Function(s) s.StartsWith("eRCM Thermo: Failed to create report: ") AndAlso s.Contains("ReportTemplate.rtf"))
@@ -413,7 +413,7 @@ Public Class FileTests
     ''' <summary>The natural gas preset in the main gas column, as chosen from the gas table menu.</summary>
     Private Shared Sub CloseWithoutSaving(frm As MainForm)
         If frm.IsDisposed Then Exit Sub
-        AppUtilities.BoxedTrue = False
+        AppUtilities.HasUnsavedChanges = False
         frm.Close()
     End Sub
 

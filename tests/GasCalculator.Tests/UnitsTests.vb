@@ -90,7 +90,7 @@ Public Class UnitsTests
             End Using
             Assert.True(frm.mnuBase3.Checked)
             Assert.False(frm.mnuBaseCustom.Checked)
-            Assert.Equal(59.0F, AppUtilities.PlotScaleX)
+            Assert.Equal(59.0F, AppUtilities.BaseTemperatureF)
 
             Using New DialogUser(Of CustomBaseForm)(AddressOf TypeCustomBase, "Ok")
                 frm.mnuBaseCustom.PerformClick()
