@@ -7,7 +7,7 @@ Public Class frmCompressorResourcesMain
     ''' Case. Each tile handler sets it in the same click that rebuilds the menu, so it always
     ''' matches the entries on screen. Every tile must use a distinct code.
     ''' </summary>
-    Dim ItemClicked As Integer
+    Dim TileClicked As Integer
 
     Private Sub frmCompressorResources_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
@@ -23,7 +23,7 @@ Public Class frmCompressorResourcesMain
     Private Sub pbCylinders_Click(sender As Object, e As EventArgs) Handles pbCylinders.Click
 
         ' Tile code 1 selects Case 1 in MenuStripItem_Click. It has six entries, indexes 0 to 5.
-        ItemClicked = 1
+        TileClicked = 1
 
         ' Clear must come before the Adds so that indexes start at 0 for this tile. Without it,
         ' the new entries would be appended after the last tile's entries. The loop below would
@@ -60,7 +60,7 @@ Public Class frmCompressorResourcesMain
 
 
         ' Tile code 2 selects Case 2. It has ten entries, indexes 0 to 9.
-        ItemClicked = 2
+        TileClicked = 2
         ContextMenuStrip1.Items.Clear()
 
         ContextMenuStrip1.Items.Add("Performance Control Solutions")
@@ -89,7 +89,7 @@ Public Class frmCompressorResourcesMain
 
 
         ' Tile code 3 selects Case 3. It has nine entries, indexes 0 to 8.
-        ItemClicked = 3
+        TileClicked = 3
         ContextMenuStrip1.Items.Clear()
 
         ContextMenuStrip1.Items.Add("NORLETEC is an Authorized Distributor of Ariel Parts")
@@ -117,7 +117,7 @@ Public Class frmCompressorResourcesMain
     Private Sub pbSoftware_Click(sender As Object, e As EventArgs) Handles pbSoftware.Click
 
         ' Tile code 4 selects Case 4. It has four entries, indexes 0 to 3.
-        ItemClicked = 4
+        TileClicked = 4
         ContextMenuStrip1.Items.Clear()
 
         ContextMenuStrip1.Items.Add("eRCM Software Line")
@@ -139,7 +139,7 @@ Public Class frmCompressorResourcesMain
     Private Sub pbServices_Click(sender As Object, e As EventArgs) Handles pbServices.Click
 
         ' Tile code 5 selects Case 5. It has five entries, indexes 0 to 4.
-        ItemClicked = 5
+        TileClicked = 5
         ContextMenuStrip1.Items.Clear()
 
         ContextMenuStrip1.Items.Add("Compressor Electrification")
@@ -162,7 +162,7 @@ Public Class frmCompressorResourcesMain
     Private Sub pbMiscResources_Click(sender As Object, e As EventArgs) Handles pbMiscResources.Click
 
         ' Tile code 6 selects Case 6. It has eleven entries, indexes 0 to 10.
-        ItemClicked = 6
+        TileClicked = 6
         ContextMenuStrip1.Items.Clear()
         ContextMenuStrip1.Items.Add("Identifying what Performance Reports you Really need from the Packager/OEM")
         ContextMenuStrip1.Items.Add("Collection of useful Resources for Compression Industry")
@@ -196,7 +196,7 @@ Public Class frmCompressorResourcesMain
     Private Sub pbAutomation_Click(sender As Object, e As EventArgs) Handles pbAutomation.Click
 
         ' Tile code 7 selects Case 7. It has two entries, indexes 0 and 1.
-        ItemClicked = 7
+        TileClicked = 7
         ContextMenuStrip1.Items.Clear()
 
         ContextMenuStrip1.Items.Add("eRCM Express™ Performance Prediction and Safety Advisor")
@@ -216,7 +216,7 @@ Public Class frmCompressorResourcesMain
     Private Sub pbValves_Click(sender As Object, e As EventArgs) Handles pbValves.Click
 
         ' Tile code 8 selects Case 8. It has six entries, indexes 0 to 5.
-        ItemClicked = 8
+        TileClicked = 8
         ContextMenuStrip1.Items.Clear()
 
         ContextMenuStrip1.Items.Add("Poppet Valves")
@@ -239,7 +239,7 @@ Public Class frmCompressorResourcesMain
     Private Sub pbAcoustics_Click(sender As Object, e As EventArgs) Handles pbAcoustics.Click
 
         ' Tile code 9 selects Case 9. It has three entries, indexes 0 to 2.
-        ItemClicked = 9
+        TileClicked = 9
         ContextMenuStrip1.Items.Clear()
 
         ContextMenuStrip1.Items.Add("Performance Augmentation Network™ (PAN)")
@@ -261,7 +261,7 @@ Public Class frmCompressorResourcesMain
 
     ''' <summary>
     ''' Shared click handler for every entry in every tile menu. The document it opens depends on
-    ''' two values. ItemClicked is set by the tile handler that last built the menu. The entry's
+    ''' two values. TileClicked is set by the tile handler that last built the menu. The entry's
     ''' position in that menu is carried in its Name. The two tables must stay in step: adding,
     ''' removing or reordering an Add call in a tile handler shifts the indexes below it, and the
     ''' matching If tests here must change with it.
@@ -281,7 +281,7 @@ Public Class frmCompressorResourcesMain
 
         ' There is no Case Else and no test for an index outside each list, so an unknown tile
         ' code or index opens nothing.
-        Select Case ItemClicked
+        Select Case TileClicked
 
             Case 1
                 If ItemNumber = 0 Then
