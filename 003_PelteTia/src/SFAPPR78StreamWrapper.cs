@@ -21,7 +21,7 @@ namespace PelteTia
 
 	[UnmanagedFunctionPointer(CallingConvention.StdCall)]
 		private delegate bool ConvertPPR78GroupData_delegate(Int32 aCompoundNumber, Int32 aSubGroupNumber,
-			IntPtr aNUI, IntPtr aAI, IntPtr BI, ref TPPR78GroupsData aPPR78GroupsData);
+			IntPtr aNUI, IntPtr aAI, IntPtr aBI, ref TPPR78GroupsData aPPR78GroupsData);
 		
 	[UnmanagedFunctionPointer(CallingConvention.StdCall)]
 		private delegate Int32 MolecularWeight_delegate(Int32 aCompoundNumber, ref double aMolarFractions, 
@@ -69,7 +69,7 @@ namespace PelteTia
 
 	[UnmanagedFunctionPointer(CallingConvention.StdCall)]
 		private delegate Int32 GasThermalConductivity_PPR78_delegate(double aTemperature, double aPressure, ref double aGasMolarFractions,
-			IntPtr aPPR78Data, ref double aGashermalConductivity);
+			IntPtr aPPR78Data, ref double aGasThermalConductivity);
 
 	[UnmanagedFunctionPointer(CallingConvention.StdCall)]
 		// Gas derivatives flags: bit 0-n-derivative, bit 1-T-derivative, bit 2-P-derivative
@@ -101,9 +101,9 @@ namespace PelteTia
 	[UnmanagedFunctionPointer(CallingConvention.StdCall)]
 		// derivatives flags: bit 0-n-derivative, bit 1-T-derivative, bit 2-P-derivative
 		// aPropertyType = 0 or 1: Fugacity Coefficient; aPropertyType = aPropertyType + 2: Activity Coefficient (IdealReference * Phi)
-		private delegate Int32 LiquidPhi_Derivatives_PPR78_delegate(double aTemperature, double aPressure, ref double aGasMolarFractions, 
+		private delegate Int32 LiquidPhi_Derivatives_PPR78_delegate(double aTemperature, double aPressure, ref double aLiquidMolarFractions, 
 			IntPtr aPPR78Data, Int32 aPropertyType, Int32 aDerivativeFlags,
-			ref double aGasPhi, ref double aDGasPhiDT, ref double aDGasPhiDP, ref double aDGasPhiDn);
+			ref double aLiquidPhi, ref double aDLiquidPhiDT, ref double aDLiquidPhiDP, ref double aDLiquidPhiDn);
 
 	[UnmanagedFunctionPointer(CallingConvention.StdCall)]
 		// Computes LL equilibrium
@@ -141,7 +141,7 @@ namespace PelteTia
 		// Computes LV equilibrium,  liquid phase pressure <= 0. =====> klvwp
 		private delegate Int32 FlashLVatWP_PPR78_delegate(double aGasMolarRatio, double aPressure, ref double aMolarFractions, 
 			IntPtr aPPR78Data, IntPtr aPropertyMethods, Boolean aInitAutoFlag,
-			ref double Temperature, ref double aLiquidMolarFractions, ref double aGasMolarFractions, ref double aEquilibriumConstants);
+			ref double aTemperature, ref double aLiquidMolarFractions, ref double aGasMolarFractions, ref double aEquilibriumConstants);
 
 	[UnmanagedFunctionPointer(CallingConvention.StdCall)]
 		// Computes LLV equilibrium,   =====> klltp
