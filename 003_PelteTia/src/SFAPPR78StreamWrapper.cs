@@ -312,9 +312,7 @@ namespace PelteTia
 
 		private String GetSpecificLibraryFolder()
 		{
-			string path = Assembly.GetExecutingAssembly().Location;
-
-			return Path.GetDirectoryName(path) + "\\";
+			return Path.GetDirectoryName(Assembly.GetExecutingAssembly().Location) + "\\";
 		}
 
 		private IntPtr SpecificLoadLibrary(String aLibraryName)
@@ -547,8 +545,7 @@ namespace PelteTia
 								}
 								catch (Exception error)
 								{
-									Exception EDecorated = new Exception("ConvertPPR78GroupData call failed: " + error.Message);
-									throw EDecorated;
+									throw new Exception("ConvertPPR78GroupData call failed: " + error.Message);
 								}
 							}
 							finally
@@ -628,8 +625,7 @@ namespace PelteTia
 				}
 					catch(Exception error)
 					{
-						Exception EDecorated = new Exception("BuildPPR78Data call failed: " + error.Message);
-						throw EDecorated;
+						throw new Exception("BuildPPR78Data call failed: " + error.Message);
 					}
 				}
 				else
