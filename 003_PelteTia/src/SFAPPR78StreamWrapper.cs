@@ -557,7 +557,7 @@ namespace PelteTia
 							throw new Exception("QueryParametersLite call failed.");
 
 						Int32 k = 0;
-						double* p_double_Pur = (double*)(void*)_ppr78Data.PurData.Pur;
+						double* p_double_Pur = (double*)_ppr78Data.PurData.Pur;
 						for (var j = 0; j < aCompoundProperties.GetLength(1); ++j)
 							for (var i = 0; i < aCompoundProperties.GetLength(0); ++i)
 							{
@@ -566,7 +566,7 @@ namespace PelteTia
 							}
 
 						k = 0;
-						double* p_double_T_Pur = (double*)(void*)_ppr78Data.PurData.T_Pur;
+						double* p_double_T_Pur = (double*)_ppr78Data.PurData.T_Pur;
 						for (var i = 0; i < aCompoundProperties.GetLength(0); ++i)
 							for (var j = 0; j < aCompoundProperties.GetLength(1); ++j)
 							{
@@ -575,7 +575,7 @@ namespace PelteTia
 							}
 
 					k = 0;
-					CompoundCorrelation* p_CompoundCorrelation = (CompoundCorrelation*)(void*)_ppr78Data.PurData.Correlations;
+					CompoundCorrelation* p_CompoundCorrelation = (CompoundCorrelation*)_ppr78Data.PurData.Correlations;
 					for (var i = 0; i < aCorrelations.GetLength(0); ++i)
 						for (var j = 0; j < aCorrelations.GetLength(1); ++j)
 						{
@@ -589,11 +589,9 @@ namespace PelteTia
 							else
 							{
 								p_CompoundCorrelation[k].CorrelationCoefficients = Marshal.AllocHGlobal(p_CompoundCorrelation[k].CoefficientNumber * Marshal.SizeOf(typeof(double)));
-								double* tmpPtr = (double*)(void*)p_CompoundCorrelation[k].CorrelationCoefficients;
+								double* tmpPtr = (double*)p_CompoundCorrelation[k].CorrelationCoefficients;
 								for (Int32 l = 0; l < p_CompoundCorrelation[k].CoefficientNumber; ++l)
 									tmpPtr[l] = aCorrelations[i,j].CorrelationCoefficients[l];
-
-								p_CompoundCorrelation[k].CorrelationCoefficients = (IntPtr)tmpPtr;
 							}
 							p_CompoundCorrelation[k].TMin = aCorrelations[i, j].MinimumTemperature;
 							p_CompoundCorrelation[k].TMax = aCorrelations[i, j].MaximumTemperature;
