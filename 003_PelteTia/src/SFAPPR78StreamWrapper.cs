@@ -589,9 +589,9 @@ namespace PelteTia
 							else
 							{
 								p_CompoundCorrelation[k].CorrelationCoefficients = Marshal.AllocHGlobal(p_CompoundCorrelation[k].CoefficientNumber * Marshal.SizeOf(typeof(double)));
-								double* tmpPtr = (double*)p_CompoundCorrelation[k].CorrelationCoefficients;
+								double* coefficients = (double*)p_CompoundCorrelation[k].CorrelationCoefficients;
 								for (Int32 l = 0; l < p_CompoundCorrelation[k].CoefficientNumber; ++l)
-									tmpPtr[l] = aCorrelations[i,j].CorrelationCoefficients[l];
+									coefficients[l] = aCorrelations[i,j].CorrelationCoefficients[l];
 							}
 							p_CompoundCorrelation[k].TMin = aCorrelations[i, j].MinimumTemperature;
 							p_CompoundCorrelation[k].TMax = aCorrelations[i, j].MaximumTemperature;
