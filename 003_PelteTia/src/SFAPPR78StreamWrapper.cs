@@ -317,12 +317,12 @@ namespace PelteTia
 
 		private IntPtr SpecificLoadLibrary(String aLibraryName)
 		{
-			String fullName = GetSpecificLibraryFolder() + _libName;
+			String fullName = GetSpecificLibraryFolder() + aLibraryName;
 
 			if (File.Exists(fullName))
 				return UnsafeMethods.LoadLibrary(fullName);
 			else
-				return UnsafeMethods.LoadLibrary(_libName);
+				return UnsafeMethods.LoadLibrary(aLibraryName);
 		}
 
 		private Delegate LoadExternalFunction<T>(string aFunctionName) where T: class
