@@ -1,6 +1,7 @@
 // Stand-in for the outside UnitConversion library: the unit names each UnitTypeEnum accepts and
 // their factors to one base unit per type. Names compare case-insensitively, ignoring spaces,
-// "°", "deg" and the superscripts ² and ³ (so "deg F", "° F" and "°F" are one unit).
+// "°" and "deg", and reading the superscripts ² and ³ as 2 and 3 (so "deg F", "° F" and "°F" are one unit,
+// and so are "ft³" and "ft3").
 using System;
 using System.Collections.Generic;
 using System.Text;
