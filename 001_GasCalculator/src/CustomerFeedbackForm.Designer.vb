@@ -41,7 +41,7 @@ Partial Class CustomerFeedbackForm
         Me.lblProductVersion = New System.Windows.Forms.Label()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.lblProduct = New System.Windows.Forms.Label()
-        Me.lblMinLoadFlowInc = New System.Windows.Forms.Label()
+        Me.lblProductCaption = New System.Windows.Forms.Label()
         Me.AciLogo = New System.Windows.Forms.PictureBox()
         Me.GroupBox1.SuspendLayout()
         CType(Me.AciLogo, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -262,15 +262,15 @@ Partial Class CustomerFeedbackForm
         '
         'lblMinLoadFlowInc
         '
-        Me.lblMinLoadFlowInc.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold)
-        Me.lblMinLoadFlowInc.ForeColor = System.Drawing.Color.Black
-        Me.lblMinLoadFlowInc.ImeMode = System.Windows.Forms.ImeMode.NoControl
-        Me.lblMinLoadFlowInc.Location = New System.Drawing.Point(13, 9)
-        Me.lblMinLoadFlowInc.Name = "lblMinLoadFlowInc"
-        Me.lblMinLoadFlowInc.Size = New System.Drawing.Size(70, 16)
-        Me.lblMinLoadFlowInc.TabIndex = 130
-        Me.lblMinLoadFlowInc.Text = "Product:"
-        Me.lblMinLoadFlowInc.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.lblProductCaption.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.lblProductCaption.ForeColor = System.Drawing.Color.Black
+        Me.lblProductCaption.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.lblProductCaption.Location = New System.Drawing.Point(13, 9)
+        Me.lblProductCaption.Name = "lblMinLoadFlowInc"
+        Me.lblProductCaption.Size = New System.Drawing.Size(70, 16)
+        Me.lblProductCaption.TabIndex = 130
+        Me.lblProductCaption.Text = "Product:"
+        Me.lblProductCaption.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'AciLogo
         '
@@ -304,7 +304,7 @@ Partial Class CustomerFeedbackForm
         Me.Controls.Add(Me.lblProductVersion)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.lblProduct)
-        Me.Controls.Add(Me.lblMinLoadFlowInc)
+        Me.Controls.Add(Me.lblProductCaption)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MaximizeBox = False
@@ -339,5 +339,5 @@ Partial Class CustomerFeedbackForm
     Friend WithEvents lblProductVersion As Label
     Friend WithEvents Label3 As Label
     Friend WithEvents lblProduct As Label
-    Friend WithEvents lblMinLoadFlowInc As Label
+    Friend WithEvents lblProductCaption As Label
 End Class
