@@ -32,7 +32,7 @@ Public Class AboutForm
 
     Private Sub pbProSim_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles pbProSim.Click
 
-        Dim x As New ACI_Message_Box.ACIMsgBox()
+        Dim infoBox As New ACI_Message_Box.ACIMsgBox()
 
         Dim txt As String = "Simulis Thermodynamics is a calculation server for" & vbCrLf
         txt += "thermophysical properties and phase equilibria" & vbCrLf
@@ -40,7 +40,7 @@ Public Class AboutForm
         txt += "Learn more at: http://www.prosim.net"
 
         ' Only a No result opens the web page. Any other result just closes the box.
-        If x.Display(txt, MsgBoxStyle.YesNo, "eRCM Thermo", "Ok", "Website", "", Nothing, Nothing) = MsgBoxResult.No Then
+        If infoBox.Display(txt, MsgBoxStyle.YesNo, "eRCM Thermo", "Ok", "Website", "", Nothing, Nothing) = MsgBoxResult.No Then
             System.Diagnostics.Process.Start("http://www.prosim.net")
         End If
 
