@@ -11,33 +11,33 @@ Public Class CustomerFeedbackForm
 
     Private Sub cmdSubmit_Click(sender As Object, e As EventArgs) Handles cmdSubmit.Click
         Try
-            Dim strendMessage As String = "mailto:feedback@vendor.example?"
-            strendMessage += "subject=Customer Feedback Submission for " & Me.lblProduct.Text
-            strendMessage += "&body=Product: " & Me.lblProduct.Text & "%0d%0A"
-            strendMessage += "Version: " & Me.lblProductVersion.Text & "%0d%0A"
-            strendMessage += "Date: " & Me.lblDate.Text & "%0d%0A"
+            Dim mailtoUri As String = "mailto:feedback@vendor.example?"
+            mailtoUri += "subject=Customer Feedback Submission for " & Me.lblProduct.Text
+            mailtoUri += "&body=Product: " & Me.lblProduct.Text & "%0d%0A"
+            mailtoUri += "Version: " & Me.lblProductVersion.Text & "%0d%0A"
+            mailtoUri += "Date: " & Me.lblDate.Text & "%0d%0A"
             If Me.optBug.Checked = True Then
-                strendMessage += "Category: Bug/Error%0d%0A"
+                mailtoUri += "Category: Bug/Error%0d%0A"
             ElseIf Me.optFeature.Checked = True Then
-                strendMessage += "Category: Feature%0d%0A"
+                mailtoUri += "Category: Feature%0d%0A"
             ElseIf Me.optHelp.Checked = True Then
-                strendMessage += "Category: Help%0d%0A"
+                mailtoUri += "Category: Help%0d%0A"
             Else
                 ' Reached for Other and also when no option is checked.
-                strendMessage += "Category: Other%0d%0A"
+                mailtoUri += "Category: Other%0d%0A"
             End If
 
-            strendMessage += "%0d%0A"
+            mailtoUri += "%0d%0A"
 
             ' The message is escaped for the mailto URI (line breaks become %0D%0A; &, # and %
             ' stay text), and the box keeps the text as typed.
             Dim message As String = Me.txtMessage.Text.Replace("""", "'") 'Replaces " with '
-            strendMessage += Uri.EscapeDataString(message)
-            strendMessage += "%0d%0A%0d%0A"
-            strendMessage += "Please feel free to attach any relevant pictures/files to this email."
+            mailtoUri += Uri.EscapeDataString(message)
+            mailtoUri += "%0d%0A%0d%0A"
+            mailtoUri += "Please feel free to attach any relevant pictures/files to this email."
             ' The mailto URI goes to the default mail handler; if none is registered this throws
             ' and the dialog stays open.
-            System.Diagnostics.Process.Start(strendMessage)
+            System.Diagnostics.Process.Start(mailtoUri)
             Me.Close()
         Catch ex As Exception
             Dim objMsgBox As New ACIMsgBox
