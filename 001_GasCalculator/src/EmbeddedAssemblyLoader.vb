@@ -13,7 +13,7 @@ Public Class EmbeddedAssemblyLoader
         If loadedAssemblies Is Nothing Then _
             loadedAssemblies = New Generic.Dictionary(Of String, Reflection.Assembly)
         Dim btAssembly() As Byte = Nothing
-        Dim assemblyHelper As Reflection.Assembly = Nothing
+        Dim loadedAssembly As Reflection.Assembly = Nothing
         Using streamAssembly As IO.Stream = Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream(resourceName)
             If streamAssembly Is Nothing Then Throw New Exception(resourceName & " is not found in Embedded Resources.")
             ReDim btAssembly(CType(streamAssembly.Length, Int32) - 1)
@@ -21,9 +21,9 @@ Public Class EmbeddedAssemblyLoader
             Try
                 ' Loading from bytes needs no file; any failure here falls through to the
                 ' temp-file path below.
-                assemblyHelper = Reflection.Assembly.Load(btAssembly)
+                loadedAssembly = Reflection.Assembly.Load(btAssembly)
                 ' Keyed by FullName, so Add throws if the same assembly is loaded twice.
-                loadedAssemblies.Add(assemblyHelper.FullName, assemblyHelper)
+                loadedAssemblies.Add(loadedAssembly.FullName, loadedAssembly)
                 Exit Sub
             Catch ex As Exception
             End Try
@@ -54,8 +54,8 @@ Public Class EmbeddedAssemblyLoader
         End Using
 
         If bExtracted = False Then IO.File.WriteAllBytes(fileCache, btAssembly)
-        assemblyHelper = Reflection.Assembly.LoadFile(fileCache)
-        loadedAssemblies.Add(assemblyHelper.FullName, assemblyHelper)
+        loadedAssembly = Reflection.Assembly.LoadFile(fileCache)
+        loadedAssemblies.Add(loadedAssembly.FullName, loadedAssembly)
     End Sub
 
     ''' <summary>
