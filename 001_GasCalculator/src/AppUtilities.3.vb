@@ -100,10 +100,8 @@ Partial Module AppUtilities
     Public Sub SuspendRedraw( _
         ByVal ctl As Control)
 
-        ' CInt(False) is 0 in Visual Basic, so this sends wParam 0 and painting stops until
-        ' EnableRedraw.
         SendMessage(ctl.Handle, _
-            WM_SETREDRAW, CInt(False), 0)
+            WM_SETREDRAW, 0, 0)
     End Sub
 
     Public Sub SaveSettings()
