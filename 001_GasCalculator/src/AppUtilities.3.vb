@@ -183,8 +183,7 @@ Partial Module AppUtilities
 	Public Function ParseFloatOrZero(ByVal text As String) As Single
 		Dim result As Single
 		If Not Single.TryParse(text, result) Then
-			result = 0F
-            Return result
+			Return 0F
 		End If
         Return result
 	End Function
