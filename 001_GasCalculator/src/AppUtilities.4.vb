@@ -37,7 +37,7 @@ Partial Module AppUtilities
         BitBlt(bufferDc, 0, 0, _
             area.Width, area.Height, _
             sourceDc, area.X, _
-            area.Y, 13369376)   '  SRCCOPY = 13369376 
+            area.Y, CopyPixelOperation.SourceCopy)
         ' The copy is cloned once the device contexts are released, which puts the copied pixels
         ' into the buffer bitmap.
         sourceGraphics.ReleaseHdc(sourceDc)
