@@ -77,12 +77,12 @@ Partial Public Class MainForm
             Next
 
             'Write the list of most recent files to the registry
-            c93893c25efb009e2d63354ecbb95634d()
+            SaveRecentFiles()
         End If
 
     End Sub
 
-    Private Sub c93893c25efb009e2d63354ecbb95634d()
+    Private Sub SaveRecentFiles()
         Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(AppUtilities.RegistryKeyPath)
             For i = 0 To 8
                 key.SetValue("RecentFile" & (i + 1), mnuRecentFiles.DropDownItems.Item(i).Text)
