@@ -89,7 +89,7 @@ Partial Public Class MainForm
 
         TryOpenCommandLineFile(".aptm", "eRCM Thermo")
 
-        _isInitialized2 = True
+        _isFormReady = True
         ApplyDisplayUnits()
     End Sub
 
@@ -100,7 +100,7 @@ Partial Public Class MainForm
     ''' or calculation errors are explained in the error box.
     ''' </summary>
     Private Sub Recalculate()
-        If Not _isInitialized2 Then Exit Sub
+        If Not _isFormReady Then Exit Sub
 
         Dim row, i As Integer
         Dim labels As New List(Of String)

@@ -3,7 +3,7 @@ Imports System.IO
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-    Dim _isInitialized2 As Boolean
+    Dim _isFormReady As Boolean
     Dim _selectedProcessIndex As Integer
     Dim _gasColumnWidths() As Integer
     Dim _resultColumnWidths() As Integer
@@ -258,7 +258,7 @@ Partial Public Class MainForm
 
         Try
 
-            _isInitialized2 = False
+            _isFormReady = False
 
             ' Fields are read strictly in sequence, so this order must match the writer exactly.
             ' One extra or missing read shifts every later field. Any read failure, including
@@ -368,7 +368,7 @@ Partial Public Class MainForm
                                 .SuctionTemperature = br.ReadSingle
                             End With
                         Next
-                        ' _isInitialized2 stays False from the start of the read until it
+                        ' _isFormReady stays False from the start of the read until it
                         ' succeeds, or until the form has been reset after a failure.
                         cmbProcessNum.SelectedIndex = 0
                         _selectedProcessIndex = 0
@@ -433,7 +433,7 @@ Partial Public Class MainForm
             AppUtilities.HasUnsavedChanges = False
 
             ResetForm()
-            _isInitialized2 = True
+            _isFormReady = True
             Exit Sub
         End Try
 
@@ -444,7 +444,7 @@ Partial Public Class MainForm
             Me.Text = Me.Text & "    [Licensed to " & AppUtilities.License.UserData & "]"
         End If
 
-        _isInitialized2 = True
+        _isFormReady = True
 
         ApplyDisplayUnits()
 

@@ -21,13 +21,13 @@ Partial Public Class MainForm
 
     ''' <summary>
     ''' Reapplies the saved display units to the unit-convert inputs and result grids, then
-    ''' recalculates. Code that checks _isInitialized2 sees it False while the units are assigned.
+    ''' recalculates. Code that checks _isFormReady sees it False while the units are assigned.
     ''' </summary>
     Private Sub ApplyDisplayUnits()
         ' The prior value is restored, not forced True, so a call made before initialization
         ' leaves the flag False.
-        Dim bWasInitialized As Boolean = _isInitialized2
-        _isInitialized2 = False
+        Dim wasFormReady As Boolean = _isFormReady
+        _isFormReady = False
 
         PressureUnit.DisplayUnit = AppUtilities.GaugePressureDisplayUnit
         DesignPressureUnit.DisplayUnit = AppUtilities.GaugePressureDisplayUnit
@@ -78,7 +78,7 @@ Partial Public Class MainForm
 
         AppUtilities.FlowGridVolumeUnit = AppUtilities.VolumeFlowDisplayUnit
         AppUtilities.FlowGridMassUnit = AppUtilities.MassFlowDisplayUnit
-        _isInitialized2 = bWasInitialized
+        _isFormReady = wasFormReady
 
         ' Recalculation errors are shown in a message box and not passed on to the caller.
         Try

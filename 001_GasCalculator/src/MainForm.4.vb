@@ -11,7 +11,7 @@ Partial Public Class MainForm
     ''' </summary>
     Public Function CalculateFlowDropout(suctionPressure As Double, dischargePressure As Double)
         ' Returns False until the form has finished setting up.
-        If Not _isInitialized2 Then Return False
+        If Not _isFormReady Then Return False
 
         Dim isBothStage As Boolean
 

@@ -83,10 +83,10 @@ Partial Public Class MainForm
             gridGases.Item(6, _currentAdSet).ReadOnly = False
             gridGases.Item(6, _currentAdSet).Style.BackColor = Color.White
         End If
-        ' The unsaved flag is only set once _isInitialized2 is True, so setting the combo during
+        ' The unsaved flag is only set once _isFormReady is True, so setting the combo during
         ' start-up does not mark the file as changed.
         Recalculate()
-        If _isInitialized2 Then
+        If _isFormReady Then
             AppUtilities.HasUnsavedChanges = True
         End If
     End Sub

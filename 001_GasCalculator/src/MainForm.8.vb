@@ -233,7 +233,7 @@ Partial Public Class MainForm
 
         chkLinkProcesses.Visible = cmbProcessNum.SelectedIndex > 0
 
-        If _isInitialized2 Then
+        If _isFormReady Then
             If Not AppUtilities.CheckLicense() And cmbProcessNum.SelectedIndex > 0 Then
                 Dim NORLETECMsgBox1 As New ACIMsgBox
                 NORLETECMsgBox1.Display("Multiple processes are disabled for non-licensed users. Please contact NORLETEC to enable this feature.", vbOKOnly, "NORLETEC", "", "Ok")
@@ -245,12 +245,12 @@ Partial Public Class MainForm
 
             ' Clearing the flag makes any re-entry into this handler skip the save and restore.
             ' The old process must be saved before _selectedProcessIndex is overwritten.
-            _isInitialized2 = False
+            _isFormReady = False
 
             SaveProcessState(_selectedProcessIndex)
             _selectedProcessIndex = cmbProcessNum.SelectedIndex
             RestoreProcessState(_selectedProcessIndex)
-            _isInitialized2 = True
+            _isFormReady = True
 
             Recalculate()
         End If

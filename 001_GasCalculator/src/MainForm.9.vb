@@ -226,7 +226,7 @@ Partial Public Class MainForm
     Private Sub MarkDirtyAndRefresh(sender As Object, e As EventArgs) Handles optLite.CheckedChanged
         ' Guarded so that a CheckedChanged raised during setup neither marks the file dirty
         ' nor recalculates.
-        If _isInitialized2 Then
+        If _isFormReady Then
             AppUtilities.HasUnsavedChanges = True
             Recalculate()
         End If
@@ -364,7 +364,7 @@ Partial Public Class MainForm
     Private Sub OnLinkProcessesChanged(sender As Object, e As EventArgs) Handles chkLinkProcesses.CheckedChanged
         ' Guarded so that changes made while initialising or restoring state do not rewrite
         ' IsLinked or reload values.
-        If _isInitialized2 AndAlso Not _isRestoringState Then
+        If _isFormReady AndAlso Not _isRestoringState Then
             AppUtilities.Processes(_currentProcessIndex).IsLinked = chkLinkProcesses.Checked
             If chkLinkProcesses.Checked Then
                 LoadProcess(_currentProcessIndex)
