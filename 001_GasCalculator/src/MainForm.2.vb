@@ -7,7 +7,6 @@ Partial Public Class MainForm
     Dim _selectedProcessIndex As Integer
     Dim _gasColumnWidths() As Integer
     Dim _resultColumnWidths() As Integer
-    Private _isInitialized As Boolean
 
     Friend WithEvents cmbRelHumidity As System.Windows.Forms.ComboBox
     Friend WithEvents gridResultsUnits As System.Windows.Forms.DataGridView
