@@ -70,18 +70,18 @@ Partial Public Class MainForm
     ''' </summary>
     Private Sub UpdateHumidityRow()
         If cmbRelHumidity.SelectedIndex <> cmbRelHumidity.Items.Count - 1 Then
-            gridGases.Item(3, _currentAdSet).Value = ""
-            gridGases.Item(3, _currentAdSet).ReadOnly = True
-            gridGases.Item(3, _currentAdSet).Style.BackColor = gridGases.Columns(0).DefaultCellStyle.BackColor
+            gridGases.Item(3, _waterRowIndex).Value = ""
+            gridGases.Item(3, _waterRowIndex).ReadOnly = True
+            gridGases.Item(3, _waterRowIndex).Style.BackColor = gridGases.Columns(0).DefaultCellStyle.BackColor
 
-            gridGases.Item(6, _currentAdSet).Value = ""
-            gridGases.Item(6, _currentAdSet).ReadOnly = True
-            gridGases.Item(6, _currentAdSet).Style.BackColor = gridGases.Columns(0).DefaultCellStyle.BackColor
+            gridGases.Item(6, _waterRowIndex).Value = ""
+            gridGases.Item(6, _waterRowIndex).ReadOnly = True
+            gridGases.Item(6, _waterRowIndex).Style.BackColor = gridGases.Columns(0).DefaultCellStyle.BackColor
         Else
-            gridGases.Item(3, _currentAdSet).ReadOnly = False
-            gridGases.Item(3, _currentAdSet).Style.BackColor = Color.White
-            gridGases.Item(6, _currentAdSet).ReadOnly = False
-            gridGases.Item(6, _currentAdSet).Style.BackColor = Color.White
+            gridGases.Item(3, _waterRowIndex).ReadOnly = False
+            gridGases.Item(3, _waterRowIndex).Style.BackColor = Color.White
+            gridGases.Item(6, _waterRowIndex).ReadOnly = False
+            gridGases.Item(6, _waterRowIndex).Style.BackColor = Color.White
         End If
         ' The unsaved flag is only set once _isFormReady is True, so setting the combo during
         ' start-up does not mark the file as changed.
@@ -140,7 +140,7 @@ Partial Public Class MainForm
         If cmbRelHumidity.SelectedIndex <> cmbRelHumidity.Items.Count - 1 Then
             If sender Is gridGases Then
                 If e.ColumnIndex = 6 Then
-                    gridGases.Item(6, _currentAdSet).Value = ""
+                    gridGases.Item(6, _waterRowIndex).Value = ""
                 End If
             End If
         End If
@@ -214,7 +214,7 @@ Partial Public Class MainForm
                         ElseIf grid.SelectedCells(idx).ColumnIndex = 6 Then
                             grid(6, grid.SelectedCells(idx).RowIndex).Value = ""
                             If cmbRelHumidity.SelectedIndex <> cmbRelHumidity.Items.Count - 1 Then
-                                gridGases.Item(6, _currentAdSet).Value = ""
+                                gridGases.Item(6, _waterRowIndex).Value = ""
                             End If
                         End If
                     End If
@@ -268,8 +268,8 @@ Partial Public Class MainForm
                         ' Pasting down a column can reach the humidity row, so its values are
                         ' cleared again when a preset is selected.
                         If cmbRelHumidity.SelectedIndex <> cmbRelHumidity.Items.Count - 1 Then
-                            If AppUtilities.ParseFloatOrZero(gridGases.Item(3, _currentAdSet).Value) > 0 Then gridGases.Item(3, _currentAdSet).Value = ""
-                            If AppUtilities.ParseFloatOrZero(gridGases.Item(6, _currentAdSet).Value) > 0 Then gridGases.Item(6, _currentAdSet).Value = ""
+                            If AppUtilities.ParseFloatOrZero(gridGases.Item(3, _waterRowIndex).Value) > 0 Then gridGases.Item(3, _waterRowIndex).Value = ""
+                            If AppUtilities.ParseFloatOrZero(gridGases.Item(6, _waterRowIndex).Value) > 0 Then gridGases.Item(6, _waterRowIndex).Value = ""
                         End If
                     End If
                 End If

@@ -369,12 +369,12 @@ Partial Public Class MainForm
                     .Item(.CurrentCell.ColumnIndex, i).Value = AppUtilities.ParseFloatOrZero(varLines(i))
                 End If
             Next
-            ' When the last humidity item is selected, the _currentAdSet row keeps its pasted
+            ' When the last humidity item is selected, the water row keeps its pasted
             ' values.
             If cmbRelHumidity.SelectedIndex <> cmbRelHumidity.Items.Count - 1 Then
-                If AppUtilities.ParseFloatOrZero(.Item(3, _currentAdSet).Value) > 0 Then .Item(3, _currentAdSet).Value = "" 'compensates for relative humidity impact
-                If AppUtilities.ParseFloatOrZero(.Item(6, _currentAdSet).Value) > 0 Then .Item(6, _currentAdSet).Value = "" 'compensates for relative humidity impact
-                ' This runs after the _currentAdSet row is cleared, so column 6 is rescaled to 100
+                If AppUtilities.ParseFloatOrZero(.Item(3, _waterRowIndex).Value) > 0 Then .Item(3, _waterRowIndex).Value = "" 'compensates for relative humidity impact
+                If AppUtilities.ParseFloatOrZero(.Item(6, _waterRowIndex).Value) > 0 Then .Item(6, _waterRowIndex).Value = "" 'compensates for relative humidity impact
+                ' This runs after the water row is cleared, so column 6 is rescaled to 100
                 ' without that row. A paste into column 3 is not normalized.
                 If gridGases.CurrentCell.ColumnIndex = 6 Then NormalizeGasPercentages() 'normalizes gas composition
             End If

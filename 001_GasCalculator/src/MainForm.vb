@@ -1,7 +1,7 @@
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-    Dim _currentAdSet As Integer = 0
+    Dim _waterRowIndex As Integer = 0
     Dim _fadeHighLimit As Single = 10000
     Dim _fadeLowLimit As Single = 0.1
     Dim _maxSumPd As Single = 20000
