@@ -103,12 +103,12 @@ Partial Public Class MainForm
     ''' moves to that value, so the bound stays in place on later edits.
     ''' </summary>
     Private Sub ClampPressureLimits()
-        If PressureUnit.ReturnValue + ucATMPress.ReturnValue > _fadeHighLimit Then
-            PressureUnit.ReturnValue = _fadeHighLimit - ucATMPress.ReturnValue
+        If PressureUnit.ReturnValue + ucATMPress.ReturnValue > _maxSumPs Then
+            PressureUnit.ReturnValue = _maxSumPs - ucATMPress.ReturnValue
             PressureUnit.Max = PressureUnit.ReturnValue
         End If
-        If PressureUnit.ReturnValue + ucATMPress.ReturnValue < _fadeLowLimit Then
-            PressureUnit.ReturnValue = _fadeLowLimit - ucATMPress.ReturnValue
+        If PressureUnit.ReturnValue + ucATMPress.ReturnValue < _minSumPs Then
+            PressureUnit.ReturnValue = _minSumPs - ucATMPress.ReturnValue
             PressureUnit.Min = PressureUnit.ReturnValue
         End If
         If DesignPressureUnit.ReturnValue + ucATMPress.ReturnValue > _maxSumPd Then

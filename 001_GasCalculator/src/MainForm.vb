@@ -2,8 +2,8 @@ Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
     Dim _waterRowIndex As Integer = 0
-    Dim _fadeHighLimit As Single = 10000
-    Dim _fadeLowLimit As Single = 0.1
+    Dim _maxSumPs As Single = 10000
+    Dim _minSumPs As Single = 0.1
     Dim _maxSumPd As Single = 20000
     Dim _minSumPd As Single = 0.1
 
