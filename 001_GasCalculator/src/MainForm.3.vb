@@ -99,7 +99,7 @@ Partial Public Class MainForm
             TextBoxSearch.Text = "Search..."
         End If
     End Sub
-    Private Sub SearchBoxKeyDown(sender As Object, e As KeyEventArgs) Handles TextBoxSearch.KeyUp
+    Private Sub SearchBoxKeyUp(sender As Object, e As KeyEventArgs) Handles TextBoxSearch.KeyUp
         FindGas()
     End Sub
     ''' <summary>

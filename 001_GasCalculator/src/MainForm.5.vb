@@ -125,7 +125,7 @@ Partial Public Class MainForm
     ''' Clamping runs every time one of these controls loses focus, but recalculation runs only when
     ''' _dataChanged is set, and that flag is then cleared.
     ''' </summary>
-    Private Sub HandleUnitConvertChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ucCooler.Leave, SideStreamSuctionTempConverter.Leave, TemperatureUnit.Leave, DesignPressureUnit.Leave, PressureUnit.Leave, ucATMPress.Leave
+    Private Sub HandleUnitConvertLeave(ByVal sender As Object, ByVal e As EventArgs) Handles ucCooler.Leave, SideStreamSuctionTempConverter.Leave, TemperatureUnit.Leave, DesignPressureUnit.Leave, PressureUnit.Leave, ucATMPress.Leave
         Dim unitControl As UnitConversion.UnitConvert
         unitControl = CType(sender, UnitConversion.UnitConvert)
         ClampPressureLimits()
@@ -135,7 +135,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub HandleGasCellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles gridGases.CellEndEdit, gridFlowDropout.CellEndEdit
+    Private Sub HandleGridCellEndEdit(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles gridGases.CellEndEdit, gridFlowDropout.CellEndEdit
         ' With a preset humidity, an edit to column 6 of the humidity row is discarded.
         If cmbRelHumidity.SelectedIndex <> cmbRelHumidity.Items.Count - 1 Then
             If sender Is gridGases Then
@@ -286,7 +286,7 @@ Partial Public Class MainForm
     ''' CheckedChanged, but that handler does nothing while its item is unchecked. Volume mode
     ''' unlocks row 1 and locks row 0.
     ''' </summary>
-    Private Sub HandleVolFlowModeClick(ByVal sender As Object, ByVal e As EventArgs) Handles mnuVolFlowMode.CheckedChanged
+    Private Sub HandleVolFlowModeCheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles mnuVolFlowMode.CheckedChanged
         If mnuVolFlowMode.Checked Then
             mnuMassFlowMode.Checked = False
             ' When the processes are linked, which cells are locked in the flow grid is left
@@ -308,7 +308,7 @@ Partial Public Class MainForm
     ''' <summary>
     ''' Mass mode is the reverse of volume mode: row 0 is editable and row 1 is locked.
     ''' </summary>
-    Private Sub HandleMassFlowModeClick(ByVal sender As Object, ByVal e As EventArgs) Handles mnuMassFlowMode.CheckedChanged
+    Private Sub HandleMassFlowModeCheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles mnuMassFlowMode.CheckedChanged
         If mnuMassFlowMode.Checked Then
             mnuVolFlowMode.Checked = False
             If Not chkLinkProcesses.Checked Then
@@ -335,7 +335,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub HandleLockTextClick(ByVal sender As Object, ByVal e As EventArgs) Handles Label6.DoubleClick
+    Private Sub ToggleEstTdLock(ByVal sender As Object, ByVal e As EventArgs) Handles Label6.DoubleClick
         ' A grey background shows that ucEstTd is locked, and white shows it can be edited.
         ucEstTd.LockText = Not ucEstTd.LockText
         If Not ucEstTd.LockText Then
@@ -345,7 +345,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub ShowCalculationDialog(ByVal sender As Object, ByVal e As EventArgs) Handles mnuProcDiagram.Click
+    Private Sub ShowProcessDiagram(ByVal sender As Object, ByVal e As EventArgs) Handles mnuProcDiagram.Click
         Dim diagramForm As New ProcessDiagramForm
         diagramForm.ShowDialog()
         diagramForm.Dispose()
@@ -366,7 +366,7 @@ Partial Public Class MainForm
         envelopeForm.Dispose()
     End Sub
 
-    Private Sub HandleCalculateClick(ByVal sender As Object, ByVal e As EventArgs) Handles mnuNew.Click
+    Private Sub HandleNewClick(ByVal sender As Object, ByVal e As EventArgs) Handles mnuNew.Click
         ResetForm()
     End Sub
 

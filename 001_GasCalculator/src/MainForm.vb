@@ -20,7 +20,7 @@ Partial Public Class MainForm
         InitializeComponent()
     End Sub
 
-    Private Sub ShowInfoDialog(sender As Object, e As EventArgs) Handles mnuDefineUnits.Click
+    Private Sub ShowUnitsDialog(sender As Object, e As EventArgs) Handles mnuDefineUnits.Click
         Dim frmU As UnitsOfMeasureForm = New UnitsOfMeasureForm
         ' The dialog result is ignored, so settings are saved and units reapplied however the
         ' dialog was closed.
@@ -63,7 +63,7 @@ Partial Public Class MainForm
 
     End Function
 
-    Private Sub OnAdClick(sender As Object, e As EventArgs) Handles AdPictureTwo.DoubleClick, AdPictureOne.DoubleClick
+    Private Sub OnAdDoubleClick(sender As Object, e As EventArgs) Handles AdPictureTwo.DoubleClick, AdPictureOne.DoubleClick
         Dim pb As PictureBox
 
         If sender Is AdPictureOne Then
@@ -140,7 +140,7 @@ Partial Public Class MainForm
 
         ' Unlicensed copies always show brand 9 in slot one and rotate brands 1 to 4 in slot two.
         If AppUtilities.CheckLicense() = False Then
-            ' The tag holds "brand,ad". OnAdClick splits it to pick a link, so it is kept in step
+            ' The tag holds "brand,ad". OnAdDoubleClick splits it to pick a link, so it is kept in step
             ' with the image shown.
             If AdPictureOne.Tag Is Nothing Then AdPictureOne.Tag = 9 & "," & 1
             Dim pb1Tag() As String = AdPictureOne.Tag.ToString.Split(",")
