@@ -267,8 +267,8 @@ Partial Public Class MainForm
     ''' spliced into the middle of another document. It returns "" when the file is missing or has
     ''' no "{\pict", because IndexOf gives -1 and Substring then throws.
     ''' </summary>
-    Private Function ConvertRTFToVB() As String
-        Dim cc As Integer
+    Private Function ReadLogoPicture() As String
+        Dim pictStart As Integer
         Dim rtf As String
         Dim subRTF As String
 
@@ -278,8 +278,8 @@ Partial Public Class MainForm
                 rtf = sr.ReadToEnd
             End Using
 
-            cc = rtf.IndexOf("{\pict")
-            subRTF = rtf.Substring(cc)
+            pictStart = rtf.IndexOf("{\pict")
+            subRTF = rtf.Substring(pictStart)
             subRTF = subRTF.Replace("\par}", "")
 
         Catch e As Exception
@@ -325,7 +325,7 @@ Partial Public Class MainForm
             End Using
 
 
-            RTFString = ConvertRTFToVB()
+            RTFString = ReadLogoPicture()
 
 
             'Insert Logo
