@@ -292,18 +292,18 @@ Partial Public Class MainForm
 
     Private Sub mnuPrintReport_Click(sender As System.Object, e As System.EventArgs) Handles mnuPrintReport.Click
 
-        Dim f As String
+        Dim placeholder As String
         Dim ACIRptLogoTemplate As String
         Dim ReportTemplate As String
         Dim RTFString As String
-        Dim start1 As String
-        Dim count As String
+        Dim convertedReport As String
+        Dim placeholderIndex As Integer
         Dim ReportString As String
 
 
         Rpn.RpsSetLicenseInfo("YOUR-LICENSE-KEY", "YOUR-LICENSE-ID", "Fabrikam Ltd.")
 
-        Dim rpWordToVB As New Rpn
+        Dim rtfToPdf As New Rpn
         Dim ReportFileSavePath As String
 
         Try
@@ -329,15 +329,15 @@ Partial Public Class MainForm
 
 
             'Insert Logo
-            f = "[ACILOGO]"
+            placeholder = "[ACILOGO]"
             ReportString = ReportTemplate
 
-            count = ReportString.IndexOf(f, 0)
+            placeholderIndex = ReportString.IndexOf(placeholder, 0)
             ' Only the first occurrence of the placeholder is replaced. A match at position 0 is
             ' ignored because the test is greater than 0.
-            If count > 0 Then
-                ReportString = ReportString.Remove(count, f.Length)
-                ReportString = ReportString.Insert(count, RTFString)
+            If placeholderIndex > 0 Then
+                ReportString = ReportString.Remove(placeholderIndex, placeholder.Length)
+                ReportString = ReportString.Insert(placeholderIndex, RTFString)
             End If
 
             RTFString = BuildReport("  ")
@@ -345,19 +345,19 @@ Partial Public Class MainForm
             RTFString = RTFString.Replace(vbCrLf, " \line ")
 
             'Insert Report
-            f = "[REPORT]"
-            count = ReportString.IndexOf(f, 0)
-            If count > 0 Then
-                ReportString = ReportString.Remove(count, f.Length)
-                ReportString = ReportString.Insert(count, RTFString)
+            placeholder = "[REPORT]"
+            placeholderIndex = ReportString.IndexOf(placeholder, 0)
+            If placeholderIndex > 0 Then
+                ReportString = ReportString.Remove(placeholderIndex, placeholder.Length)
+                ReportString = ReportString.Insert(placeholderIndex, RTFString)
             End If
 
-            start1 = rpWordToVB.RpsConvertBuffer(ReportString)
+            convertedReport = rtfToPdf.RpsConvertBuffer(ReportString)
 
-            'Write to .rtf file
-            rpWordToVB.RpsWriteToFile(ReportFileSavePath, start1)
+            'Write the PDF file
+            rtfToPdf.RpsWriteToFile(ReportFileSavePath, convertedReport)
 
-            'View .rtf file
+            'View the PDF file
             System.Diagnostics.Process.Start(ReportFileSavePath)
 
         Catch ex As Exception
