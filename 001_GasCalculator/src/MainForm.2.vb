@@ -405,7 +405,7 @@ Partial Public Class MainForm
                         Next
                     End If
 
-                    If .BaseStream.Position < .BaseStream.Length Then 'process active flags
+                    If .BaseStream.Position < .BaseStream.Length Then 'process link flags
                         For i = 0 To AppUtilities.Processes.Count - 1
                             AppUtilities.Processes(i).IsLinked = .ReadBoolean
                         Next

@@ -16,7 +16,7 @@ Partial Public Class MainForm
         Dim isBothStage As Boolean
 
         If AppUtilities.IsSideStreamValid Then isBothStage = True
-        ' Dry amounts are loaded when the data is not dirty, and wet amounts otherwise.
+        ' Dry amounts are loaded when the gas holds no water, and wet amounts otherwise.
         If Not AppUtilities.IsWetGas Then
             AppUtilities.PrimaryStreamCalculator.SetDryCompoundAmounts(AppUtilities.PrimaryValues)
         Else

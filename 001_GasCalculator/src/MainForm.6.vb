@@ -186,7 +186,7 @@ Partial Public Class MainForm
                     End With
                 Next
 
-                'Loop for selected row press ratios
+                'Process link flags
                 For i = 0 To AppUtilities.Processes.Count - 1
                     With AppUtilities.Processes(i)
                         writer.Write(.IsLinked)
@@ -229,7 +229,6 @@ Partial Public Class MainForm
         ' This assumes _compressorMain already holds a form. Toggling TopMost brings the form to
         ' the front without leaving it pinned above other windows.
         If _compressorMain.Visible = True Then
-            'Hide first then show forces form to top
             _compressorMain.TopMost = True
             _compressorMain.TopMost = False
             Exit Sub
