@@ -79,7 +79,7 @@ Partial Public Class MainForm
                 Array.Copy(compoundCasNumbers, AppUtilities.SecondaryLabels, compoundCasNumbers.Length)
 
                 ' Water is dropped from the labels only when its CAS number is first in the list.
-                If AppUtilities.SecondaryLabels(0) = "7732-18-5" Then 'remove water
+                If AppUtilities.SecondaryLabels(0) = WaterCAS Then 'remove water
                     For index As Integer = 1 To AppUtilities.SecondaryLabels.Count - 1
                         AppUtilities.SecondaryLabels(index - 1) = AppUtilities.SecondaryLabels(index)
                     Next
