@@ -495,7 +495,7 @@ Partial Public Class MainForm
                 Dim currentRow As String()
 
                 'Loop through all fields in the file. 
-                Dim cursor As Integer
+                Dim databaseRow As Integer
                 ' The first row is a header and is discarded.
                 currentRow = myReader.ReadFields() 'First row
 
@@ -509,7 +509,7 @@ Partial Public Class MainForm
                     currentRow(5) = currentRow(5).Replace(".", System.Threading.Thread.CurrentThread.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                     currentRow(6) = currentRow(6).Replace(".", System.Threading.Thread.CurrentThread.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                     ' A non-numeric row number throws. This lands in the Catch below.
-                    cursor = CInt(currentRow(0)) 'row number in database
+                    databaseRow = CInt(currentRow(0)) 'row number in database
 
                     'gridGases[0,i] is Name
                     'gridGases[1,i] is Short name
@@ -525,8 +525,8 @@ Partial Public Class MainForm
                     ' Coloring follows the database row number, not the grid position. Rows 1 to
                     ' 37 keep the default color, 38 to 49 are light steel blue, and all others are
                     ' thistle.
-                    If Not (cursor >= 1 And cursor <= 37) Then
-                        If cursor >= 38 And cursor <= 49 Then
+                    If Not (databaseRow >= 1 And databaseRow <= 37) Then
+                        If databaseRow >= 38 And databaseRow <= 49 Then
                             .Item(0, .RowCount - 1).Style.BackColor = Color.LightSteelBlue
                             .Item(1, .RowCount - 1).Style.BackColor = Color.LightSteelBlue
                             .Item(2, .RowCount - 1).Style.BackColor = Color.LightSteelBlue

@@ -104,16 +104,16 @@ Partial Public Class MainForm
             Dim liquidDropOut As Double = AppUtilities.PrimaryStreamCalculator.LiquidDropOut
             AppUtilities.PrimaryStreamCalculator.CalculationFlowrate = flowRate
 
-            Dim kv As Double
+            Dim pressureRatio As Double
             Dim suctionTempR, dischargeTempF As Double
             ' Pressures arrive as gauge, so atmospheric pressure is added to get an absolute
             ' ratio. Example: 50 and 150 psiG with 14.7 atmospheric gives 164.7 / 64.7 ≈ 2.55.
-            kv = (dischargePressure + ucATMPress.ReturnValue) / (suctionPressure + ucATMPress.ReturnValue)
+            pressureRatio = (dischargePressure + ucATMPress.ReturnValue) / (suctionPressure + ucATMPress.ReturnValue)
             suctionTempR = PressureUnit.Convert(TemperatureUnit.ReturnValue, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "R")
             ' Discharge temperature is T2 = T1 * ratio^(1 - 1/n), worked in Rankine and then
             ' shifted back to deg F. Example: 520 R, ratio 2.55, n 1.3 gives about 645 R, or about
             ' 186 deg F.
-            dischargeTempF = suctionTempR * kv ^ (1 - 1 / AppUtilities.PrimaryStreamCalculator.GasN(PressureUnit.Convert(dischargePressure, UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm"))) - 459.67
+            dischargeTempF = suctionTempR * pressureRatio ^ (1 - 1 / AppUtilities.PrimaryStreamCalculator.GasN(PressureUnit.Convert(dischargePressure, UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm"))) - 459.67
 
             AppUtilities.PrimaryStreamCalculator.CalculationTemperature = PressureUnit.Convert(dischargeTempF, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K")
             AppUtilities.PrimaryStreamCalculator.CalculationPressure = Math.Max(CDbl(PressureUnit.Convert(dischargePressure, UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm")), 0.1)
