@@ -126,8 +126,6 @@ Partial Public Class MainForm
     ''' _dataChanged is set, and that flag is then cleared.
     ''' </summary>
     Private Sub HandleUnitConvertLeave(ByVal sender As Object, ByVal e As EventArgs) Handles ucCooler.Leave, SideStreamSuctionTempConverter.Leave, TemperatureUnit.Leave, DesignPressureUnit.Leave, PressureUnit.Leave, ucATMPress.Leave
-        Dim unitControl As UnitConversion.UnitConvert
-        unitControl = CType(sender, UnitConversion.UnitConvert)
         ClampPressureLimits()
         If _dataChanged Then
             Recalculate()

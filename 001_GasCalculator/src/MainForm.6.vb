@@ -200,9 +200,7 @@ Partial Public Class MainForm
                 writer.Write(AppUtilities.PowerDisplayUnit)
             End Using
             If System.IO.File.Exists(AppUtilities.CurrentFilePath) Then
-                Dim saveMe As String
-                saveMe = AppUtilities.CurrentFilePath
-                File.Delete(saveMe)
+                File.Delete(AppUtilities.CurrentFilePath)
             End If
             File.Move(newFile, AppUtilities.CurrentFilePath)
 

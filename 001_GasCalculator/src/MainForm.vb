@@ -143,7 +143,6 @@ Partial Public Class MainForm
             ' The tag holds "brand,ad". OnAdDoubleClick splits it to pick a link, so it is kept in step
             ' with the image shown.
             If AdPictureOne.Tag Is Nothing Then AdPictureOne.Tag = 9 & "," & 1
-            Dim pb1Tag() As String = AdPictureOne.Tag.ToString.Split(",")
             ' Zero means rotation has not started. Random.Next(1, 4) returns 1 to 3 and the step
             ' below adds one, so the first ad shown is 2, 3 or 1.
             If _pbAd1Cycle = 0 Then
@@ -200,7 +199,6 @@ Partial Public Class MainForm
                     End If
                 Case Else
                     If AdPictureOne.Tag Is Nothing Then AdPictureOne.Tag = 9 & "," & 1
-                    Dim pb1Tag() As String = AdPictureOne.Tag.ToString.Split(",")
                     If _pbAd1Cycle = 0 Then
                         _pbAd1Cycle = _random.Next(1, 4)
                     End If
