@@ -212,7 +212,7 @@ Partial Public Class MainForm
                     ApplyAdImage(AdPictureOne, status, pbAd1AdNumber)
 
                     If AdPictureTwo.Tag Is Nothing Then AdPictureTwo.Tag = 9 & "," & 1
-                    Dim pb2Tag() As String = AdPictureOne.Tag.ToString.Split(",")
+                    Dim pb1Tag() As String = AdPictureOne.Tag.ToString.Split(",")
                     If _pbAd2Cycle = 0 Then
                         _pbAd2Cycle = _random.Next(1, 5)
                     End If
@@ -228,7 +228,7 @@ Partial Public Class MainForm
                         ElseIf _pbAd2Cycle = 5 Then
                             _pbAd2Cycle = 9
                         End If
-                    Loop Until _pbAd2Cycle <> pb2Tag(0) And _pbAd2Cycle <> pb1BrandID
+                    Loop Until _pbAd2Cycle <> pb1Tag(0) And _pbAd2Cycle <> pb1BrandID
 
                     Dim pbAd2BrandNumber As Integer = _pbAd2Cycle
                     If _pbAd2Variant = 0 And pbAd2BrandNumber <> 1 Then
