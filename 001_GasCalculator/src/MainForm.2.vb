@@ -304,7 +304,7 @@ Partial Public Class MainForm
                     AppUtilities.BasePressurePSIA = .ReadSingle 'basis pres
                     ' The base temperature is stored in deg F and converted to R here, for example
                     ' 60 F to 519.67 R. The base pressure is used as read.
-                    PressureUnit.BaseTemperatureR = CSng(PressureUnit.Convert(AppUtilities.BaseTemperatureF, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "R"))
+                    PressureUnit.BaseTemperatureR = PressureUnit.Convert(AppUtilities.BaseTemperatureF, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "R")
                     PressureUnit.BasePressurePSIA = AppUtilities.BasePressurePSIA
 
                     AppUtilities.VolumeFlowDisplayUnit = .ReadString 'labels

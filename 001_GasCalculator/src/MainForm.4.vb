@@ -25,7 +25,7 @@ Partial Public Class MainForm
 
         AppUtilities.PrimaryStreamCalculator.CalculationTemperature = PressureUnit.Convert(TemperatureUnit.ReturnValue, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K")
         ' Pressure is floored at 0.1 so the flash never gets a zero or negative value.
-        AppUtilities.PrimaryStreamCalculator.CalculationPressure = Math.Max(CDbl(PressureUnit.Convert(suctionPressure, UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm")), 0.1)
+        AppUtilities.PrimaryStreamCalculator.CalculationPressure = Math.Max(PressureUnit.Convert(suctionPressure, UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm"), 0.1)
         ' The first flash only sets the phase split. The real flow is assigned after the grid is
         ' read.
         AppUtilities.PrimaryStreamCalculator.CalculationFlowrate = 100
@@ -116,7 +116,7 @@ Partial Public Class MainForm
             dischargeTempF = suctionTempR * pressureRatio ^ (1 - 1 / AppUtilities.PrimaryStreamCalculator.GasN(PressureUnit.Convert(dischargePressure, UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm"))) - 459.67
 
             AppUtilities.PrimaryStreamCalculator.CalculationTemperature = PressureUnit.Convert(dischargeTempF, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K")
-            AppUtilities.PrimaryStreamCalculator.CalculationPressure = Math.Max(CDbl(PressureUnit.Convert(dischargePressure, UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm")), 0.1)
+            AppUtilities.PrimaryStreamCalculator.CalculationPressure = Math.Max(PressureUnit.Convert(dischargePressure, UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm"), 0.1)
 
             Try
                 ' The discharge flash is fed with the vapour amounts copied from the suction
