@@ -47,26 +47,26 @@ Partial Module AppUtilities
 	End Structure
 
 	Public Structure GridSnapshot
-		Public Indices(,) As UInteger
-		Public Weights(,) As Single
+		Public CompressibilityAndDropout(,) As UInteger
+		Public Entropies(,) As Single
 	End Structure
 
 	Public Structure ProfileConfig
-		Public OriginX As Single
-		Public OriginY As Single
-		Public CellWidth As Single
-		Public CellHeight As Single
-		Public Pitch As Single
-		Public Depth As Single
+		Public SuctionTemperatureMin As Single
+		Public SuctionTemperatureMax As Single
+		Public SuctionPressureMin As Single
+		Public SuctionPressureMax As Single
+		Public DischargePressureMax As Single
+		Public DischargeTemperatureMax As Single
 		Public RowCount As Integer
 		Public ColumnCount As Integer
-		Public Pressure As Single
-		Public Temperature As Single
-		Public Grids() As GridSnapshot
-		Public Profile() As Single
-		Public Flows() As Single
-		Public Enthalpies() As Single
-		Public Entropies() As Single
+		Public PressureStep As Single
+		Public TemperatureStep As Single
+		Public Tables() As GridSnapshot
+		Public CenterDropouts() As Single
+		Public CenterMolecularWeights() As Single
+		Public CenterTemperatures() As Single
+		Public CenterPressures() As Single
 	End Structure
 
 	''' <summary>

@@ -40,7 +40,7 @@ Partial Public Class ConversionSettingsForm
         ucStg3PsMax.AtmPressure = My.Forms.MainForm.ucATMPress.ReturnValue
         ucStg3PdMax.AtmPressure = My.Forms.MainForm.ucATMPress.ReturnValue
         ' Tables are numbered 1 to 9, and slot 0 is allocated but never filled.
-        ReDim _stageData.Grids(9)
+        ReDim _stageData.Tables(9)
         cmbNumStages.SelectedIndex = 0
         UpdateStageDerivedValues(1)
         UpdateEstimatedFileSize()
@@ -55,11 +55,7 @@ Partial Public Class ConversionSettingsForm
     End Sub
 
     ''' <summary>
-    ''' The ProfileConfig field names do not match what they hold, and the rest of the form relies
-    ''' on this mapping. CellWidth and CellHeight are suction pressure min and max, and Pitch is
-    ''' discharge pressure max. OriginX, OriginY and Depth are suction temperature min and max and
-    ''' discharge temperature max. Pressure and Temperature are the grid steps. Only the stage 1
-    ''' panel is read.
+    ''' Only the stage 1 panel is read.
     ''' </summary>
     Private Sub LoadStageInputs()
         Dim iCurStage As Integer
@@ -75,21 +71,21 @@ Partial Public Class ConversionSettingsForm
                     utTemp = CType(AppUtilities.FindControlByName(pnl, "ucStg" & iCurStage & "Rows"), UnitConvert)
                     .RowCount = CInt(utTemp.ReturnValue)
                     utTemp = CType(AppUtilities.FindControlByName(pnl, "ucStg" & iCurStage & "PdMax"), UnitConvert)
-                    .Pitch = utTemp.ReturnValue
+                    .DischargePressureMax = utTemp.ReturnValue
                     utTemp = CType(AppUtilities.FindControlByName(pnl, "ucStg" & iCurStage & "PsMax"), UnitConvert)
-                    .CellHeight = utTemp.ReturnValue
+                    .SuctionPressureMax = utTemp.ReturnValue
                     utTemp = CType(AppUtilities.FindControlByName(pnl, "ucStg" & iCurStage & "PsMin"), UnitConvert)
-                    .CellWidth = utTemp.ReturnValue
+                    .SuctionPressureMin = utTemp.ReturnValue
                     utTemp = CType(AppUtilities.FindControlByName(pnl, "ucStg" & iCurStage & "TdMax"), UnitConvert)
-                    .Depth = utTemp.ReturnValue
+                    .DischargeTemperatureMax = utTemp.ReturnValue
                     utTemp = CType(AppUtilities.FindControlByName(pnl, "ucStg" & iCurStage & "TsMax"), UnitConvert)
-                    .OriginY = utTemp.ReturnValue
+                    .SuctionTemperatureMax = utTemp.ReturnValue
                     utTemp = CType(AppUtilities.FindControlByName(pnl, "ucStg" & iCurStage & "TsMin"), UnitConvert)
-                    .OriginX = utTemp.ReturnValue
+                    .SuctionTemperatureMin = utTemp.ReturnValue
                     utTemp = CType(AppUtilities.FindControlByName(pnl, "ucStg" & iCurStage & "DeltaT"), UnitConvert)
-                    .Temperature = utTemp.ReturnValue
+                    .TemperatureStep = utTemp.ReturnValue
                     utTemp = CType(AppUtilities.FindControlByName(pnl, "ucStg" & iCurStage & "DeltaP"), UnitConvert)
-                    .Pressure = utTemp.ReturnValue
+                    .PressureStep = utTemp.ReturnValue
                 End With
             End If
 
@@ -132,22 +128,22 @@ Partial Public Class ConversionSettingsForm
                 'Populate the stage data structure with data from the stage controls, steps included
                 LoadStageInputs()
         With _stageData
-        For iCurGrid = 0 To .Grids.Count() - 1
-            ReDim .Grids(iCurGrid).Weights(.ColumnCount, .RowCount)
-            ReDim .Grids(iCurGrid).Indices(.ColumnCount, .RowCount)
+        For iCurGrid = 0 To .Tables.Count() - 1
+            ReDim .Tables(iCurGrid).Entropies(.ColumnCount, .RowCount)
+            ReDim .Tables(iCurGrid).CompressibilityAndDropout(.ColumnCount, .RowCount)
         Next iCurGrid
 
-        ReDim .Flows(9)
-        ReDim .Profile(9)
-        ReDim .Entropies(9)
-        ReDim .Enthalpies(9)
+        ReDim .CenterMolecularWeights(9)
+        ReDim .CenterDropouts(9)
+        ReDim .CenterPressures(9)
+        ReDim .CenterTemperatures(9)
 
         For iCurPres = 1 To 9
             ' The nine centre points form a 3×3 grid at 1/6, 1/2 and 5/6 of each range. Pressure
             ' falls with each group of three tables, and temperature rises within each group. With
             ' PsMin 10 and PsMax 70, tables 1-3 use 60, tables 4-6 use 40 and tables 7-9 use 20.
-            .Entropies(iCurPres) = CType(.CellWidth + ((5 - (2 * ((iCurPres - 1) \ 3))) / 6) * (.CellHeight - .CellWidth), Single)
-            .Enthalpies(iCurPres) = CType(.OriginX + ((1 + (2 * ((iCurPres - 1) Mod 3))) / 6) * (.OriginY - .OriginX), Single)
+            .CenterPressures(iCurPres) = CType(.SuctionPressureMin + ((5 - (2 * ((iCurPres - 1) \ 3))) / 6) * (.SuctionPressureMax - .SuctionPressureMin), Single)
+            .CenterTemperatures(iCurPres) = CType(.SuctionTemperatureMin + ((1 + (2 * ((iCurPres - 1) Mod 3))) / 6) * (.SuctionTemperatureMax - .SuctionTemperatureMin), Single)
         Next iCurPres
 
         ProgressBar1.Maximum = 9
@@ -162,8 +158,8 @@ Partial Public Class ConversionSettingsForm
                         Call cnCalc.SetDryCompoundAmounts(AppUtilities.PrimaryValues)
                     End If
                     ' Table inputs are taken as psiG and deg F, and the flash runs in atm and K.
-                    sTempPres = CDbl(ucStg1PsMax.Convert(CSng(.Entropies(iCurPres)), UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm"))
-        sTempTemp = CDbl(ucStg1PsMax.Convert(CSng(.Enthalpies(iCurPres)), UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K"))
+                    sTempPres = CDbl(ucStg1PsMax.Convert(CSng(.CenterPressures(iCurPres)), UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm"))
+        sTempTemp = CDbl(ucStg1PsMax.Convert(CSng(.CenterTemperatures(iCurPres)), UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K"))
         Try
 
           With cnCalc
@@ -197,10 +193,8 @@ Partial Public Class ConversionSettingsForm
                     cmbNumStages.Enabled = True
             Exit Sub
         Else
-          ' Profile holds the centre liquid dropout and Flows holds the centre gas molecular
-          ' weight.
-          .Profile(iCurPres) = CType(cnCalc.LiquidDropOut, Single)
-                    .Flows(iCurPres) = CType(cnCalc.GasMolecularWeight(), Single)
+          .CenterDropouts(iCurPres) = CType(cnCalc.LiquidDropOut, Single)
+                    .CenterMolecularWeights(iCurPres) = CType(cnCalc.GasMolecularWeight(), Single)
         End If
 
             ' There are RowCount pressure steps and ColumnCount temperature steps. The arrays are
@@ -217,8 +211,8 @@ Partial Public Class ConversionSettingsForm
                             ' Pressure steps by DeltaP from suction minimum and temperature steps
                             ' by DeltaT from suction minimum, so the last pressure step lands on
                             ' discharge maximum.
-                            sCurPres = _stageData.CellWidth + _stageData.Pressure * (iCurCol - 1)
-                            sCurTemp = _stageData.OriginX + _stageData.Temperature * (iCurRow - 1)
+                            sCurPres = _stageData.SuctionPressureMin + _stageData.PressureStep * (iCurCol - 1)
+                            sCurTemp = _stageData.SuctionTemperatureMin + _stageData.TemperatureStep * (iCurRow - 1)
 
                             sCurPres = CDbl(ucStg1PsMax.Convert(CSng(sCurPres), UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm"))
                             sCurTemp = CDbl(ucStg1PsMax.Convert(CSng(sCurTemp), UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K"))
@@ -238,20 +232,20 @@ Partial Public Class ConversionSettingsForm
                             Catch ex As Exception
                                 ' 99999 marks a point with no usable gas phase, and whatever reads
                                 ' the file must treat it as missing.
-                                _stageData.Grids(iCurPres).Weights(iCurRow, iCurCol) = 99999
-                                _stageData.Grids(iCurPres).Indices(iCurRow, iCurCol) = 99999
+                                _stageData.Tables(iCurPres).Entropies(iCurRow, iCurCol) = 99999
+                                _stageData.Tables(iCurPres).CompressibilityAndDropout(iCurRow, iCurCol) = 99999
                                 Continue For
                             End Try
 
                             If cnCalc.VaporRatio <= 0 Then
-                                _stageData.Grids(iCurPres).Weights(iCurRow, iCurCol) = 99999
-                                _stageData.Grids(iCurPres).Indices(iCurRow, iCurCol) = 99999
+                                _stageData.Tables(iCurPres).Entropies(iCurRow, iCurCol) = 99999
+                                _stageData.Tables(iCurPres).CompressibilityAndDropout(iCurRow, iCurCol) = 99999
                             Else
-                                _stageData.Grids(iCurPres).Weights(iCurRow, iCurCol) = CType(cnCalc.GasMassEntropy(), Single)
+                                _stageData.Tables(iCurPres).Entropies(iCurRow, iCurCol) = CType(cnCalc.GasMassEntropy(), Single)
 
                                 Dim dCompFact As Single = CType(cnCalc.GasCompressibilityFactor(), Single)
                                 Dim fLLVVal As Single = CType(cnCalc.LiquidDropOut, Single)
-                                _stageData.Grids(iCurPres).Indices(iCurRow, iCurCol) = EncodeCompressibilityAndLiquid(dCompFact, fLLVVal)
+                                _stageData.Tables(iCurPres).CompressibilityAndDropout(iCurRow, iCurCol) = EncodeCompressibilityAndLiquid(dCompFact, fLLVVal)
                                 ' Cancel is checked only after a point that has gas. Stopping
                                 ' skips the save, so a partial set of tables is never written.
                                 ' Pending messages are handled first, so Esc can set the flag.
@@ -306,28 +300,28 @@ Partial Public Class ConversionSettingsForm
             Using bw As New BinaryWriter(File.Open(SaveFileDialog1.FileName, FileMode.OpenOrCreate, FileAccess.Write))
                 bw.Write(cmbNumStages.SelectedIndex + 1)
                 With _stageData
-                    bw.Write(.OriginX)
-                    bw.Write(.OriginY)
-                    bw.Write(.CellWidth)
-                    bw.Write(.CellHeight)
-                    bw.Write(.Pitch)
-                    bw.Write(.Depth)
+                    bw.Write(.SuctionTemperatureMin)
+                    bw.Write(.SuctionTemperatureMax)
+                    bw.Write(.SuctionPressureMin)
+                    bw.Write(.SuctionPressureMax)
+                    bw.Write(.DischargePressureMax)
+                    bw.Write(.DischargeTemperatureMax)
                     bw.Write(.RowCount)
                     bw.Write(.ColumnCount)
-                    bw.Write(.Pressure)
-                    bw.Write(.Temperature)
+                    bw.Write(.PressureStep)
+                    bw.Write(.TemperatureStep)
                     For iCurStage = 1 To 9
-                        bw.Write(.Profile(iCurStage))
-                        bw.Write(.Flows(iCurStage))
-                        bw.Write(.Entropies(iCurStage))
-                        bw.Write(.Enthalpies(iCurStage))
+                        bw.Write(.CenterDropouts(iCurStage))
+                        bw.Write(.CenterMolecularWeights(iCurStage))
+                        bw.Write(.CenterPressures(iCurStage))
+                        bw.Write(.CenterTemperatures(iCurStage))
                     Next iCurStage
 
                     For iCurStage = 1 To 9
                         For iCurRow = 1 To CUInt(.ColumnCount)
                             For iCurCol = 1 To CUInt(.RowCount)
-                                bw.Write(.Grids(iCurStage).Weights(CInt(iCurRow), CInt(iCurCol)))
-                                bw.Write(.Grids(iCurStage).Indices(CInt(iCurRow), CInt(iCurCol)))
+                                bw.Write(.Tables(iCurStage).Entropies(CInt(iCurRow), CInt(iCurCol)))
+                                bw.Write(.Tables(iCurStage).CompressibilityAndDropout(CInt(iCurRow), CInt(iCurCol)))
                             Next iCurCol
                         Next iCurRow
                     Next iCurStage
