@@ -73,17 +73,17 @@ Partial Module AppUtilities
 	''' Holds the working matrices with their bounds and row and column counts.
 	''' </summary>
 	Public Structure MatrixBuffer
-		Public Top As Single
-		Public Bottom As Single
-		Public Left As Single
-		Public Right As Single
+		Public TemperatureMin As Single
+		Public TemperatureMax As Single
+		Public PressureMin As Single
+		Public PressureMax As Single
 		Public RowCount As Integer
 		Public ColumnCount As Integer
-		Public MinValue As Single
-		Public MaxValue As Single
-		Public Coefficients(,) As Single
-		Public Jacobian(,) As Single
-		Public Weights(,) As Single
+		Public TemperatureStep As Single
+		Public PressureStep As Single
+		Public Compressibility(,) As Single
+		Public DropoutFraction(,) As Single
+		Public Entropy(,) As Single
 	End Structure
 
 End Module

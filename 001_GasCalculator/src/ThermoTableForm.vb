@@ -30,14 +30,12 @@ Public Class ThermoTableForm
         Else
             Me.lblIdealDeltaPress.Text = "(Ideally from 5 to 150 kPa)"
         End If
-        ' Left and Right hold the pressure bounds, Top and Bottom the temperature bounds.
-        ' cmdPlot_Click writes them back the same way.
         With AppUtilities.CurrentMatrix
-            Me.ucPMin.ReturnValue = .Left
-            Me.ucPMax.ReturnValue = .Right
+            Me.ucPMin.ReturnValue = .PressureMin
+            Me.ucPMax.ReturnValue = .PressureMax
 
-            Me.ucTMin.ReturnValue = .Top
-            Me.ucTMax.ReturnValue = .Bottom
+            Me.ucTMin.ReturnValue = .TemperatureMin
+            Me.ucTMax.ReturnValue = .TemperatureMax
 
             Me.ucNumCols.ReturnValue = .ColumnCount
             Me.ucNumRows.ReturnValue = .RowCount
@@ -142,23 +140,22 @@ Public Class ThermoTableForm
         With AppUtilities.CurrentMatrix
             .ColumnCount = CInt(Me.ucNumCols.ReturnValue)
             .RowCount = CInt(Me.ucNumRows.ReturnValue)
-            .Right = Me.ucPMax.ReturnValue
-            .Left = Me.ucPMin.ReturnValue
-            .Bottom = Me.ucTMax.ReturnValue
-            .Top = Me.ucTMin.ReturnValue
-            If .Right < .Left Or .Bottom < .Top Then
+            .PressureMax = Me.ucPMax.ReturnValue
+            .PressureMin = Me.ucPMin.ReturnValue
+            .TemperatureMax = Me.ucTMax.ReturnValue
+            .TemperatureMin = Me.ucTMin.ReturnValue
+            If .PressureMax < .PressureMin Or .TemperatureMax < .TemperatureMin Then
                 msgDialog.Display("Invalid ranges! Maximum must be greater than minimum.", MsgBoxStyle.OkOnly, "eRCM Thermo", "", "Ok")
                 Exit Sub
             End If
             ' Arrays are indexed (temperature column, pressure row), each from 0 to count - 1.
             ' ReDim fills them with zeros, so cells skipped by cancelling are written as 0.
-            ReDim .Coefficients(CInt(Me.ucNumCols.ReturnValue - 1), CInt(Me.ucNumRows.ReturnValue - 1))
-            ReDim .Jacobian(CInt(Me.ucNumCols.ReturnValue - 1), CInt(Me.ucNumRows.ReturnValue - 1))
-            ReDim .Weights(CInt(Me.ucNumCols.ReturnValue - 1), CInt(Me.ucNumRows.ReturnValue - 1))
-            ' MinValue holds the temperature step and MaxValue the pressure step, using the same
-            ' formula as UpdateDeltas.
-            .MinValue = (.Bottom - .Top) / (.ColumnCount - 1)
-            .MaxValue = (.Right - .Left) / (.RowCount - 1)
+            ReDim .Compressibility(CInt(Me.ucNumCols.ReturnValue - 1), CInt(Me.ucNumRows.ReturnValue - 1))
+            ReDim .DropoutFraction(CInt(Me.ucNumCols.ReturnValue - 1), CInt(Me.ucNumRows.ReturnValue - 1))
+            ReDim .Entropy(CInt(Me.ucNumCols.ReturnValue - 1), CInt(Me.ucNumRows.ReturnValue - 1))
+            ' The steps use the same formula as UpdateDeltas.
+            .TemperatureStep = (.TemperatureMax - .TemperatureMin) / (.ColumnCount - 1)
+            .PressureStep = (.PressureMax - .PressureMin) / (.RowCount - 1)
             Me.ProgressBar1.Minimum = 0
             Me.ProgressBar1.Maximum = 10
             Me.ProgressBar1.Value = 0
@@ -185,7 +182,7 @@ Public Class ThermoTableForm
             End Select
             cancelRequested = False
             For x = 0 To CInt(Me.ucNumCols.ReturnValue - 1)
-                TIter = .Top + .MinValue * x
+                TIter = .TemperatureMin + .TemperatureStep * x
                 For y = 0 To CInt(Me.ucNumRows.ReturnValue - 1)
                     Select Case AppUtilities.ThermoTableStream
                         Case 0
@@ -200,7 +197,7 @@ Public Class ThermoTableForm
                             SFAThermoCalcTPEP1.SetDryCompoundIDs(AppUtilities.QuaternaryLabels)
                             SFAThermoCalcTPEP1.SetWetCompoundAmounts(AppUtilities.QuaternaryValues)
                     End Select
-                    PIter = .Left + .MaxValue * y
+                    PIter = .PressureMin + .PressureStep * y
                     ' Grid values are in the controls' return units (°F and psiG) and are
                     ' converted to K and atm for the calculator.
                     SFAThermoCalcTPEP1.CalculationTemperature = Me.ucPMin.Convert(TIter, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K") 'K
@@ -212,9 +209,9 @@ Public Class ThermoTableForm
                         SFAThermoCalcTPEP1.TPFlash()
                         ' Scaled by 0.01 so the written table holds fractions, matching its
                         ' "Dropout Fraction Table" title.
-                        .Jacobian(x, y) = SFAThermoCalcTPEP1.LiquidDropOut * 0.01
-                        .Coefficients(x, y) = SFAThermoCalcTPEP1.GasCompressibilityFactor
-                        .Weights(x, y) = SFAThermoCalcTPEP1.GasMassEntropy
+                        .DropoutFraction(x, y) = SFAThermoCalcTPEP1.LiquidDropOut * 0.01
+                        .Compressibility(x, y) = SFAThermoCalcTPEP1.GasCompressibilityFactor
+                        .Entropy(x, y) = SFAThermoCalcTPEP1.GasMassEntropy
                         ' With 1000 cells the bar advances every 102 cells, so it stays below its
                         ' maximum of 10 until it is filled after the loop.
                         If (count > total / 10) Then
@@ -229,9 +226,9 @@ Public Class ThermoTableForm
                         If cancelRequested Then Exit For
                     Catch ex As Exception
                         ' A failed flash stores zeros so every cell still has a value.
-                        .Jacobian(x, y) = 0
-                        .Coefficients(x, y) = 0
-                        .Weights(x, y) = 0
+                        .DropoutFraction(x, y) = 0
+                        .Compressibility(x, y) = 0
+                        .Entropy(x, y) = 0
                         If (count > total / 10) Then
                             count = 0
                             Me.ProgressBar1.Value = Me.ProgressBar1.Value + 1
@@ -294,17 +291,17 @@ Public Class ThermoTableForm
             output &= "Pressure Units:" & vbTab & AppUtilities.GaugePressureDisplayUnit & vbCrLf
             output &= "Temperature Units:" & vbTab & AppUtilities.TemperatureDisplayUnit & vbCrLf
 
-            output &= "T Min:" & vbTab & Format(CType(Me.ucPMin.Convert(.Top, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", AppUtilities.TemperatureDisplayUnit), Object), "#####0.0") & vbCrLf
-            output &= "T Max:" & vbTab & Format(CType(Me.ucPMin.Convert(.Bottom, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", AppUtilities.TemperatureDisplayUnit), Object), "#####0.0") & vbCrLf
-            output &= "P Min:" & vbTab & Format(CType(Me.ucPMin.Convert(.Left, UnitConversion.UnitTypeEnum.TypePressure, "psiG", AppUtilities.GaugePressureDisplayUnit), Object), "########0.0000") & vbCrLf
-            output &= "P Max:" & vbTab & Format(CType(Me.ucPMin.Convert(.Right, UnitConversion.UnitTypeEnum.TypePressure, "psiG", AppUtilities.GaugePressureDisplayUnit), Object), "########0.0000") & vbCrLf
+            output &= "T Min:" & vbTab & Format(CType(Me.ucPMin.Convert(.TemperatureMin, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", AppUtilities.TemperatureDisplayUnit), Object), "#####0.0") & vbCrLf
+            output &= "T Max:" & vbTab & Format(CType(Me.ucPMin.Convert(.TemperatureMax, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", AppUtilities.TemperatureDisplayUnit), Object), "#####0.0") & vbCrLf
+            output &= "P Min:" & vbTab & Format(CType(Me.ucPMin.Convert(.PressureMin, UnitConversion.UnitTypeEnum.TypePressure, "psiG", AppUtilities.GaugePressureDisplayUnit), Object), "########0.0000") & vbCrLf
+            output &= "P Max:" & vbTab & Format(CType(Me.ucPMin.Convert(.PressureMax, UnitConversion.UnitTypeEnum.TypePressure, "psiG", AppUtilities.GaugePressureDisplayUnit), Object), "########0.0000") & vbCrLf
             output &= "Rows:" & vbTab & .RowCount & vbCrLf
             output &= "Cols:" & vbTab & .ColumnCount & vbCrLf & vbCrLf
             For x = -1 To .ColumnCount - 1
                 If x = -1 Then
                     output &= "P / T" & vbTab
                 Else
-                    PTemp = .Top + .MinValue * x
+                    PTemp = .TemperatureMin + .TemperatureStep * x
                     ' PTemp is a Single, so the formatted text is parsed back to a number and
                     ' written without the format's trailing zeros. For example, 50.0 is written as
                     ' 50.
@@ -317,13 +314,13 @@ Public Class ThermoTableForm
             For y = 0 To .RowCount - 1
                 For x = -1 To .ColumnCount - 1
                     If x = -1 Then
-                        PTemp = .Left + .MaxValue * y
+                        PTemp = .PressureMin + .PressureStep * y
                         PTemp = Format(CType(Me.ucPMin.Convert(PTemp, UnitConversion.UnitTypeEnum.TypePressure, "psiG", AppUtilities.GaugePressureDisplayUnit), Object), "########0.0000")
                         output &= PTemp & vbTab
                     Else
-                        If tableIndex = 0 Then output &= CSng(.Coefficients(x, y)) & vbTab
-                        If tableIndex = 1 Then output &= CSng(.Weights(x, y)) & vbTab
-                        If tableIndex = 2 Then output &= CSng(.Jacobian(x, y)) & vbTab
+                        If tableIndex = 0 Then output &= CSng(.Compressibility(x, y)) & vbTab
+                        If tableIndex = 1 Then output &= CSng(.Entropy(x, y)) & vbTab
+                        If tableIndex = 2 Then output &= CSng(.DropoutFraction(x, y)) & vbTab
                     End If
                 Next
                 writer.WriteLine(output)
