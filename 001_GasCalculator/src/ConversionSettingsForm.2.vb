@@ -46,14 +46,14 @@ Partial Public Class ConversionSettingsForm
         lblEstimatedFileSize.Text = "Estimated File Size: " & Format(fileSize, "#############0") & " Kb"
     End Sub
 
-    Private Sub HandleStage1Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+    Private Sub HandleStage1Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
     ucStg1TsMin.Leave, ucStg1PsMin.Leave, ucStg1TsMax.Leave, ucStg1PsMax.Leave, ucStg1PdMax.Leave, ucStg1Cols.Leave, ucStg1Rows.Leave, ucStg1TdMax.Leave
 
         UpdateStageDerivedValues(1)
         UpdateEstimatedFileSize()
     End Sub
 
-    Private Sub HandleStage2Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+    Private Sub HandleStage2Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
     ucStg2TsMax.Leave, ucStg2TsMin.Leave, ucStg2TdMax.Leave, ucStg2Cols.Leave, ucStg2PsMin.Leave, ucStg2Rows.Leave, ucStg2PdMax.Leave, ucStg2PsMax.Leave
 
         UpdateStageDerivedValues(2)
@@ -63,7 +63,7 @@ Partial Public Class ConversionSettingsForm
         ucStg2PsMax.ReturnValue = ucStg1PdMax.ReturnValue
     End Sub
 
-    Private Sub HandleStage3Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+    Private Sub HandleStage3Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
     ucStg3TdMax.Leave, ucStg3TsMax.Leave, ucStg3TsMin.Leave, ucStg3Cols.Leave, ucStg3PsMin.Leave, ucStg3Rows.Leave, ucStg3PdMax.Leave, ucStg3PsMax.Leave
 
         UpdateStageDerivedValues(3)

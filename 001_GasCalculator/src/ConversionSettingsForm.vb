@@ -371,7 +371,7 @@ Partial Public Class ConversionSettingsForm
 
     End Function
 
-    Private Sub OnStageRowsChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lblStg1PInc.DoubleClick, lblStg2PInc.DoubleClick, lblStg3PInc.DoubleClick
+    Private Sub RecalculateRows(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lblStg1PInc.DoubleClick, lblStg2PInc.DoubleClick, lblStg3PInc.DoubleClick
         Dim lbl As Label = CType(eventSender, Label)
         ' Character 6 of names like lblStg2PInc is the stage digit.
         Dim stg As Integer = CInt(lbl.Name.Substring(6, 1))
