@@ -145,7 +145,7 @@ Public Class CopyDataForm
         Close()
     End Sub
 
-    Private Sub frmTablesCopyData_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub CopyDataForm_Load(sender As Object, e As EventArgs) Handles Me.Load
 
     End Sub
 End Class
