@@ -95,8 +95,8 @@ Partial Public Class ConversionSettingsForm
 
 
     Private Sub OnPlotClicked(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdPlot.Click
-        Dim iCurStage, iCurCol As Integer
-        Dim iCurRow, iCurPres As Integer
+        Dim iCurStage, iCurPres As Integer
+        Dim iCurTemp, iCurTable As Integer
         Dim iCurGrid As Integer
         Dim sTempPres, sTempTemp As Double
         Dim sCurPres, sCurTemp As Double
@@ -138,17 +138,17 @@ Partial Public Class ConversionSettingsForm
         ReDim .CenterPressures(9)
         ReDim .CenterTemperatures(9)
 
-        For iCurPres = 1 To 9
+        For iCurTable = 1 To 9
             ' The nine centre points form a 3×3 grid at 1/6, 1/2 and 5/6 of each range. Pressure
             ' falls with each group of three tables, and temperature rises within each group. With
             ' PsMin 10 and PsMax 70, tables 1-3 use 60, tables 4-6 use 40 and tables 7-9 use 20.
-            .CenterPressures(iCurPres) = CType(.SuctionPressureMin + ((5 - (2 * ((iCurPres - 1) \ 3))) / 6) * (.SuctionPressureMax - .SuctionPressureMin), Single)
-            .CenterTemperatures(iCurPres) = CType(.SuctionTemperatureMin + ((1 + (2 * ((iCurPres - 1) Mod 3))) / 6) * (.SuctionTemperatureMax - .SuctionTemperatureMin), Single)
-        Next iCurPres
+            .CenterPressures(iCurTable) = CType(.SuctionPressureMin + ((5 - (2 * ((iCurTable - 1) \ 3))) / 6) * (.SuctionPressureMax - .SuctionPressureMin), Single)
+            .CenterTemperatures(iCurTable) = CType(.SuctionTemperatureMin + ((1 + (2 * ((iCurTable - 1) Mod 3))) / 6) * (.SuctionTemperatureMax - .SuctionTemperatureMin), Single)
+        Next iCurTable
 
         ProgressBar1.Maximum = 9
 
-        For iCurPres = 1 To 9
+        For iCurTable = 1 To 9
                     ' Compounds are reset from the main feed before every table, so each centre
                     ' point starts from the full mixture and not from the last grid gas.
                     Call cnCalc.SetDryCompoundIDs(AppUtilities.PrimaryLabels)
@@ -158,8 +158,8 @@ Partial Public Class ConversionSettingsForm
                         Call cnCalc.SetDryCompoundAmounts(AppUtilities.PrimaryValues)
                     End If
                     ' Table inputs are taken as psiG and deg F, and the flash runs in atm and K.
-                    sTempPres = CDbl(ucStg1PsMax.Convert(CSng(.CenterPressures(iCurPres)), UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm"))
-        sTempTemp = CDbl(ucStg1PsMax.Convert(CSng(.CenterTemperatures(iCurPres)), UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K"))
+                    sTempPres = CDbl(ucStg1PsMax.Convert(CSng(.CenterPressures(iCurTable)), UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm"))
+        sTempTemp = CDbl(ucStg1PsMax.Convert(CSng(.CenterTemperatures(iCurTable)), UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K"))
         Try
 
           With cnCalc
@@ -171,7 +171,7 @@ Partial Public Class ConversionSettingsForm
           End With
 
         Catch ex As Exception
-          MsgBox("Failed to flash Stage 1 Table " & iCurPres & " center point!")
+          MsgBox("Failed to flash Stage 1 Table " & iCurTable & " center point!")
                     lblStatus.Visible = False
                     pnlStg1.Enabled = True
                     pnlStg2.Enabled = True
@@ -184,7 +184,7 @@ Partial Public Class ConversionSettingsForm
         ' An all-liquid or failed centre point stops the whole run, while a grid point that fails
         ' only gets the 99999 marker.
         If cnCalc.VaporRatio <= 0 Then
-          MsgBox("Stage 1 Table " & iCurPres & " center point is all liquids!")
+          MsgBox("Stage 1 Table " & iCurTable & " center point is all liquids!")
            lblStatus.Visible = False
                     pnlStg1.Enabled = True
                     pnlStg2.Enabled = True
@@ -193,8 +193,8 @@ Partial Public Class ConversionSettingsForm
                     cmbNumStages.Enabled = True
             Exit Sub
         Else
-          .CenterDropouts(iCurPres) = CType(cnCalc.LiquidDropOut, Single)
-                    .CenterMolecularWeights(iCurPres) = CType(cnCalc.GasMolecularWeight(), Single)
+          .CenterDropouts(iCurTable) = CType(cnCalc.LiquidDropOut, Single)
+                    .CenterMolecularWeights(iCurTable) = CType(cnCalc.GasMolecularWeight(), Single)
         End If
 
             ' There are RowCount pressure steps and ColumnCount temperature steps. The arrays are
@@ -203,16 +203,16 @@ Partial Public Class ConversionSettingsForm
             Dim iRowMain As Integer = .ColumnCount
 
             nCurPoint = 0UL
-            For iCurCol = 1 To iColMain
-                        For iCurRow = 1 To iRowMain
+            For iCurPres = 1 To iColMain
+                        For iCurTemp = 1 To iRowMain
 
                             nCurPoint += 1UL
 
                             ' Pressure steps by DeltaP from suction minimum and temperature steps
                             ' by DeltaT from suction minimum, so the last pressure step lands on
                             ' discharge maximum.
-                            sCurPres = _stageData.SuctionPressureMin + _stageData.PressureStep * (iCurCol - 1)
-                            sCurTemp = _stageData.SuctionTemperatureMin + _stageData.TemperatureStep * (iCurRow - 1)
+                            sCurPres = _stageData.SuctionPressureMin + _stageData.PressureStep * (iCurPres - 1)
+                            sCurTemp = _stageData.SuctionTemperatureMin + _stageData.TemperatureStep * (iCurTemp - 1)
 
                             sCurPres = CDbl(ucStg1PsMax.Convert(CSng(sCurPres), UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm"))
                             sCurTemp = CDbl(ucStg1PsMax.Convert(CSng(sCurTemp), UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K"))
@@ -232,29 +232,29 @@ Partial Public Class ConversionSettingsForm
                             Catch ex As Exception
                                 ' 99999 marks a point with no usable gas phase, and whatever reads
                                 ' the file must treat it as missing.
-                                _stageData.Tables(iCurPres).Entropies(iCurRow, iCurCol) = 99999
-                                _stageData.Tables(iCurPres).CompressibilityAndDropout(iCurRow, iCurCol) = 99999
+                                _stageData.Tables(iCurTable).Entropies(iCurTemp, iCurPres) = 99999
+                                _stageData.Tables(iCurTable).CompressibilityAndDropout(iCurTemp, iCurPres) = 99999
                                 Continue For
                             End Try
 
                             If cnCalc.VaporRatio <= 0 Then
-                                _stageData.Tables(iCurPres).Entropies(iCurRow, iCurCol) = 99999
-                                _stageData.Tables(iCurPres).CompressibilityAndDropout(iCurRow, iCurCol) = 99999
+                                _stageData.Tables(iCurTable).Entropies(iCurTemp, iCurPres) = 99999
+                                _stageData.Tables(iCurTable).CompressibilityAndDropout(iCurTemp, iCurPres) = 99999
                             Else
-                                _stageData.Tables(iCurPres).Entropies(iCurRow, iCurCol) = CType(cnCalc.GasMassEntropy(), Single)
+                                _stageData.Tables(iCurTable).Entropies(iCurTemp, iCurPres) = CType(cnCalc.GasMassEntropy(), Single)
 
                                 Dim dCompFact As Single = CType(cnCalc.GasCompressibilityFactor(), Single)
                                 Dim fLLVVal As Single = CType(cnCalc.LiquidDropOut, Single)
-                                _stageData.Tables(iCurPres).CompressibilityAndDropout(iCurRow, iCurCol) = EncodeCompressibilityAndLiquid(dCompFact, fLLVVal)
+                                _stageData.Tables(iCurTable).CompressibilityAndDropout(iCurTemp, iCurPres) = EncodeCompressibilityAndLiquid(dCompFact, fLLVVal)
                                 ' Cancel is checked only after a point that has gas. Stopping
                                 ' skips the save, so a partial set of tables is never written.
                                 ' Pending messages are handled first, so Esc can set the flag.
                                 Application.DoEvents()
                                 If _cancelRequested Then Exit For
                             End If
-                        Next iCurRow
+                        Next iCurTemp
                         If _cancelRequested Then Exit For
-                    Next iCurCol
+                    Next iCurPres
 
         If _cancelRequested Then Exit For
             ' The bar advances by one per table and is capped at Maximum.
@@ -265,7 +265,7 @@ Partial Public Class ConversionSettingsForm
             Else
                 ProgressBar1.Value = ProgressBar1.Maximum
             End If
-        Next iCurPres
+        Next iCurTable
         If Not _cancelRequested Then
             Call SaveStageData()
         End If
@@ -291,8 +291,8 @@ Partial Public Class ConversionSettingsForm
             ' OpenOrCreate does not truncate, so the old file is deleted first; otherwise a
             ' shorter save would leave stale trailing bytes.
             If IO.File.Exists(SaveFileDialog1.FileName) Then IO.File.Delete(SaveFileDialog1.FileName)
-            Dim iCurStage As Integer
-            Dim iCurRow, iCurCol As UInt32
+            Dim iCurTable As Integer
+            Dim iCurTemp, iCurPres As UInt32
             ' The file layout is: stage count, then the ten settings, then nine records of
             ' dropout, molecular weight, centre pressure and centre temperature. After that, each
             ' table holds entropy and encoded value for every (temperature, pressure) pair, with
@@ -310,21 +310,21 @@ Partial Public Class ConversionSettingsForm
                     bw.Write(.ColumnCount)
                     bw.Write(.PressureStep)
                     bw.Write(.TemperatureStep)
-                    For iCurStage = 1 To 9
-                        bw.Write(.CenterDropouts(iCurStage))
-                        bw.Write(.CenterMolecularWeights(iCurStage))
-                        bw.Write(.CenterPressures(iCurStage))
-                        bw.Write(.CenterTemperatures(iCurStage))
-                    Next iCurStage
+                    For iCurTable = 1 To 9
+                        bw.Write(.CenterDropouts(iCurTable))
+                        bw.Write(.CenterMolecularWeights(iCurTable))
+                        bw.Write(.CenterPressures(iCurTable))
+                        bw.Write(.CenterTemperatures(iCurTable))
+                    Next iCurTable
 
-                    For iCurStage = 1 To 9
-                        For iCurRow = 1 To CUInt(.ColumnCount)
-                            For iCurCol = 1 To CUInt(.RowCount)
-                                bw.Write(.Tables(iCurStage).Entropies(CInt(iCurRow), CInt(iCurCol)))
-                                bw.Write(.Tables(iCurStage).CompressibilityAndDropout(CInt(iCurRow), CInt(iCurCol)))
-                            Next iCurCol
-                        Next iCurRow
-                    Next iCurStage
+                    For iCurTable = 1 To 9
+                        For iCurTemp = 1 To CUInt(.ColumnCount)
+                            For iCurPres = 1 To CUInt(.RowCount)
+                                bw.Write(.Tables(iCurTable).Entropies(CInt(iCurTemp), CInt(iCurPres)))
+                                bw.Write(.Tables(iCurTable).CompressibilityAndDropout(CInt(iCurTemp), CInt(iCurPres)))
+                            Next iCurPres
+                        Next iCurTemp
+                    Next iCurTable
                 End With
             End Using
         Catch ex As Exception
