@@ -199,12 +199,10 @@ Partial Public Class ConversionSettingsForm
 
             ' There are RowCount pressure steps and ColumnCount temperature steps. The arrays are
             ' indexed (temperature, pressure) and are 1-based, with index 0 unused.
-            Dim iColMain As Integer = .RowCount
-            Dim iRowMain As Integer = .ColumnCount
 
             nCurPoint = 0UL
-            For iCurPres = 1 To iColMain
-                        For iCurTemp = 1 To iRowMain
+            For iCurPres = 1 To .RowCount
+                        For iCurTemp = 1 To .ColumnCount
 
                             nCurPoint += 1UL
 
