@@ -282,7 +282,7 @@ Public Class ThermoTableForm
     Private Sub WriteTable(ByVal writer As System.IO.StreamWriter, ByVal tableIndex As Integer)
         Dim output As String
         Dim x, y As Integer
-        Dim PTemp As Single
+        Dim axisValue As Single
         With AppUtilities.CurrentMatrix
             If tableIndex = 0 Then output = "Z Table" & vbCrLf
             If tableIndex = 1 Then output = "Entropy Table" & vbCrLf
@@ -301,12 +301,12 @@ Public Class ThermoTableForm
                 If x = -1 Then
                     output &= "P / T" & vbTab
                 Else
-                    PTemp = .TemperatureMin + .TemperatureStep * x
-                    ' PTemp is a Single, so the formatted text is parsed back to a number and
+                    axisValue = .TemperatureMin + .TemperatureStep * x
+                    ' axisValue is a Single, so the formatted text is parsed back to a number and
                     ' written without the format's trailing zeros. For example, 50.0 is written as
                     ' 50.
-                    PTemp = Format(CType(Me.ucPMin.Convert(PTemp, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", AppUtilities.TemperatureDisplayUnit), Object), "#####0.0")
-                    output &= PTemp & vbTab
+                    axisValue = Format(CType(Me.ucPMin.Convert(axisValue, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", AppUtilities.TemperatureDisplayUnit), Object), "#####0.0")
+                    output &= axisValue & vbTab
                 End If
             Next
             writer.WriteLine(output)
@@ -314,9 +314,9 @@ Public Class ThermoTableForm
             For y = 0 To .RowCount - 1
                 For x = -1 To .ColumnCount - 1
                     If x = -1 Then
-                        PTemp = .PressureMin + .PressureStep * y
-                        PTemp = Format(CType(Me.ucPMin.Convert(PTemp, UnitConversion.UnitTypeEnum.TypePressure, "psiG", AppUtilities.GaugePressureDisplayUnit), Object), "########0.0000")
-                        output &= PTemp & vbTab
+                        axisValue = .PressureMin + .PressureStep * y
+                        axisValue = Format(CType(Me.ucPMin.Convert(axisValue, UnitConversion.UnitTypeEnum.TypePressure, "psiG", AppUtilities.GaugePressureDisplayUnit), Object), "########0.0000")
+                        output &= axisValue & vbTab
                     Else
                         If tableIndex = 0 Then output &= CSng(.Compressibility(x, y)) & vbTab
                         If tableIndex = 1 Then output &= CSng(.Entropy(x, y)) & vbTab
