@@ -291,10 +291,10 @@ Public Class ThermoTableForm
             output &= "Pressure Units:" & vbTab & AppUtilities.GaugePressureDisplayUnit & vbCrLf
             output &= "Temperature Units:" & vbTab & AppUtilities.TemperatureDisplayUnit & vbCrLf
 
-            output &= "T Min:" & vbTab & Format(CType(Me.ucPMin.Convert(.TemperatureMin, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", AppUtilities.TemperatureDisplayUnit), Object), "#####0.0") & vbCrLf
-            output &= "T Max:" & vbTab & Format(CType(Me.ucPMin.Convert(.TemperatureMax, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", AppUtilities.TemperatureDisplayUnit), Object), "#####0.0") & vbCrLf
-            output &= "P Min:" & vbTab & Format(CType(Me.ucPMin.Convert(.PressureMin, UnitConversion.UnitTypeEnum.TypePressure, "psiG", AppUtilities.GaugePressureDisplayUnit), Object), "########0.0000") & vbCrLf
-            output &= "P Max:" & vbTab & Format(CType(Me.ucPMin.Convert(.PressureMax, UnitConversion.UnitTypeEnum.TypePressure, "psiG", AppUtilities.GaugePressureDisplayUnit), Object), "########0.0000") & vbCrLf
+            output &= "T Min:" & vbTab & Format(Me.ucPMin.Convert(.TemperatureMin, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", AppUtilities.TemperatureDisplayUnit), "#####0.0") & vbCrLf
+            output &= "T Max:" & vbTab & Format(Me.ucPMin.Convert(.TemperatureMax, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", AppUtilities.TemperatureDisplayUnit), "#####0.0") & vbCrLf
+            output &= "P Min:" & vbTab & Format(Me.ucPMin.Convert(.PressureMin, UnitConversion.UnitTypeEnum.TypePressure, "psiG", AppUtilities.GaugePressureDisplayUnit), "########0.0000") & vbCrLf
+            output &= "P Max:" & vbTab & Format(Me.ucPMin.Convert(.PressureMax, UnitConversion.UnitTypeEnum.TypePressure, "psiG", AppUtilities.GaugePressureDisplayUnit), "########0.0000") & vbCrLf
             output &= "Rows:" & vbTab & .RowCount & vbCrLf
             output &= "Cols:" & vbTab & .ColumnCount & vbCrLf & vbCrLf
             For x = -1 To .ColumnCount - 1
@@ -305,7 +305,7 @@ Public Class ThermoTableForm
                     ' axisValue is a Single, so the formatted text is parsed back to a number and
                     ' written without the format's trailing zeros. For example, 50.0 is written as
                     ' 50.
-                    axisValue = Format(CType(Me.ucPMin.Convert(axisValue, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", AppUtilities.TemperatureDisplayUnit), Object), "#####0.0")
+                    axisValue = Format(Me.ucPMin.Convert(axisValue, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", AppUtilities.TemperatureDisplayUnit), "#####0.0")
                     output &= axisValue & vbTab
                 End If
             Next
@@ -315,12 +315,12 @@ Public Class ThermoTableForm
                 For x = -1 To .ColumnCount - 1
                     If x = -1 Then
                         axisValue = .PressureMin + .PressureStep * y
-                        axisValue = Format(CType(Me.ucPMin.Convert(axisValue, UnitConversion.UnitTypeEnum.TypePressure, "psiG", AppUtilities.GaugePressureDisplayUnit), Object), "########0.0000")
+                        axisValue = Format(Me.ucPMin.Convert(axisValue, UnitConversion.UnitTypeEnum.TypePressure, "psiG", AppUtilities.GaugePressureDisplayUnit), "########0.0000")
                         output &= axisValue & vbTab
                     Else
-                        If tableIndex = 0 Then output &= CSng(.Compressibility(x, y)) & vbTab
-                        If tableIndex = 1 Then output &= CSng(.Entropy(x, y)) & vbTab
-                        If tableIndex = 2 Then output &= CSng(.DropoutFraction(x, y)) & vbTab
+                        If tableIndex = 0 Then output &= .Compressibility(x, y) & vbTab
+                        If tableIndex = 1 Then output &= .Entropy(x, y) & vbTab
+                        If tableIndex = 2 Then output &= .DropoutFraction(x, y) & vbTab
                     End If
                 Next
                 writer.WriteLine(output)
