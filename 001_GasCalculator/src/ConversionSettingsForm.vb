@@ -158,8 +158,8 @@ Partial Public Class ConversionSettingsForm
                         Call cnCalc.SetDryCompoundAmounts(AppUtilities.PrimaryValues)
                     End If
                     ' Table inputs are taken as psiG and deg F, and the flash runs in atm and K.
-                    sTempPres = CDbl(ucStg1PsMax.Convert(CSng(.CenterPressures(iCurTable)), UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm"))
-        sTempTemp = CDbl(ucStg1PsMax.Convert(CSng(.CenterTemperatures(iCurTable)), UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K"))
+                    sTempPres = CDbl(ucStg1PsMax.Convert(.CenterPressures(iCurTable), UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm"))
+        sTempTemp = CDbl(ucStg1PsMax.Convert(.CenterTemperatures(iCurTable), UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K"))
         Try
 
           With cnCalc
