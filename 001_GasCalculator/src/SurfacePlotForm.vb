@@ -288,7 +288,7 @@ Public Class SurfacePlotForm
     Private Sub FillSurfaceData()
         'Computes the NChart Surface Series Data from the grid values
 
-        Dim rowIndex, columnIndex, timeFrame As Integer
+        Dim rowIndex, columnIndex, halfLastIndex As Integer
         Dim minRange As Single
         Dim maxRange As Single
         Dim minimum As Single
@@ -313,10 +313,10 @@ Public Class SurfacePlotForm
         End If
 
         ' 2 * 20 = 40 is the last index of GridValues in both dimensions.
-        timeFrame = 20
+        halfLastIndex = 20
 
-        For rowIndex = 0 To 2 * timeFrame 'Surface height/ Vertex Elevation
-            For columnIndex = 0 To 2 * timeFrame 'Surface width/ Vertex Position
+        For rowIndex = 0 To 2 * halfLastIndex 'Surface height/ Vertex Elevation
+            For columnIndex = 0 To 2 * halfLastIndex 'Surface width/ Vertex Position
                 If GridValues(rowIndex, columnIndex) >= minRange And GridValues(rowIndex, columnIndex) <= maxRange Then
                     surface.Data.SetValue(rowIndex, columnIndex, CDbl(GridValues(rowIndex, columnIndex)))
                     If GridValues(rowIndex, columnIndex) > maximum Then maximum = GridValues(rowIndex, columnIndex)
