@@ -270,7 +270,8 @@ Public Class ThermoTableForm
                 Me.lblEstimatedFileSize.Visible = True
             End Try
             Application.DoEvents()
-            ' Enabled only after a full run. TextAltered disables it again when any input changes.
+            ' Enabled once the tables are written, also after Esc stops a run. TextAltered disables
+            ' it again when any input changes.
             Me.Panel1.Enabled = True
             msgDialog.Display("Tables generated:" & vbCrLf & vbCrLf & Me.SaveFileDialog1.FileName, MsgBoxStyle.OkOnly, "eRCM Thermo", "", "Ok")
         End With
