@@ -13,13 +13,13 @@ Partial Public Class ConversionSettingsForm
         Dim maxTemp As UnitConvert = CType(AppUtilities.FindControlByName(stagePanel, "ucStg" & stage & "TdMax"), UnitConvert)
         Dim colsControl As UnitConvert = CType(AppUtilities.FindControlByName(stagePanel, "ucStg" & stage & "Cols"), UnitConvert)
 
-        ' The step is a quarter of the suction-min to discharge-max span, or 1/99 of it if that
+        ' The count is a quarter of the suction-min to discharge-max span, or 1/99 of it if that
         ' exceeds 100. For example, 50 to 350 gives 75, and 50 to 850 gives 200, so it becomes
         ' about 8.08.
-        Dim stepSize As Single = (maxTemp.ReturnValue - minTemp.ReturnValue) / 4
-        If stepSize > 100 Then stepSize = (maxTemp.ReturnValue - minTemp.ReturnValue) / 99
+        Dim columnCount As Single = (maxTemp.ReturnValue - minTemp.ReturnValue) / 4
+        If columnCount > 100 Then columnCount = (maxTemp.ReturnValue - minTemp.ReturnValue) / 99
         ' A column count is a whole number, as the grid and DeltaT both take it.
-        colsControl.ReturnValue = CInt(stepSize)
+        colsControl.ReturnValue = CInt(columnCount)
         UpdateStageDerivedValues(stage)
     End Sub
 
