@@ -377,16 +377,16 @@ Partial Public Class ConversionSettingsForm
         Dim ucPsMin As UnitConvert = CType(AppUtilities.FindControlByName(pnl, "ucStg" & stg & "PsMin"), UnitConvert)
         Dim ucPdMax As UnitConvert = CType(AppUtilities.FindControlByName(pnl, "ucStg" & stg & "PdMax"), UnitConvert)
         Dim ucRows As UnitConvert = CType(AppUtilities.FindControlByName(pnl, "ucStg" & stg & "Rows"), UnitConvert)
-        Dim sVal As Single
+        Dim rowCount As Single
 
         ' Rows gets the pressure span divided by 19, or divided by 299 when that result exceeds
         ' 300. A span of 90 gives about 4.74.
-        sVal = (ucPdMax.ReturnValue - ucPsMin.ReturnValue) / 19
-        If sVal > 300 Then
-            sVal = (ucPdMax.ReturnValue - ucPsMin.ReturnValue) / 299
+        rowCount = (ucPdMax.ReturnValue - ucPsMin.ReturnValue) / 19
+        If rowCount > 300 Then
+            rowCount = (ucPdMax.ReturnValue - ucPsMin.ReturnValue) / 299
         End If
         ' A row count is a whole number, as the grid and DeltaP both take it.
-        ucRows.ReturnValue = CInt(sVal)
+        ucRows.ReturnValue = CInt(rowCount)
         UpdateStageDerivedValues(stg)
     End Sub
 
