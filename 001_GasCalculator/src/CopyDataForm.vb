@@ -10,7 +10,6 @@ Public Class CopyDataForm
 
     Private Sub cmdTableAsIs_Click(sender As Object, e As EventArgs) Handles pbTableAsIs.Click, cmdTableAsIs.Click
         Dim grid As DataGridView = _tableGrid
-        Dim unusedBox As New ACI_Message_Box.ACIMsgBox
         Dim col As Integer
         Dim row As Integer
         Dim result As String = ""
@@ -66,7 +65,6 @@ Public Class CopyDataForm
 
     Private Sub cmdTransposed_Click(sender As Object, e As EventArgs) Handles pbTransposed.Click, cmdTransposed.Click
         Dim grid As DataGridView = _tableGrid
-        Dim unusedBox As New ACI_Message_Box.ACIMsgBox
         Dim col As Integer
         Dim row As Integer
         Dim result As String = ""
@@ -102,7 +100,6 @@ Public Class CopyDataForm
 
     Private Sub cmdCols_Click(sender As Object, e As EventArgs) Handles pbCols.Click, cmdCols.Click
         Dim grid As DataGridView = _tableGrid
-        Dim unusedBox As New ACI_Message_Box.ACIMsgBox
         Dim col As Integer
         Dim row As Integer
         Dim result As String
