@@ -623,7 +623,6 @@ Public Class SurfacePlotForm
 
     Private Sub cmbAxis2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbAxis2.SelectedIndexChanged
         Dim chart As NChart = NChartControl1.Charts(0)
-        Dim scaleConfigurator As NLinearScaleConfigurator = TryCast(chart.Axis(S.StandardAxis.PrimaryY).ScaleConfigurator, NLinearScaleConfigurator)
 
         Select Case cmbAxis2.SelectedIndex
             Case 0
