@@ -416,7 +416,7 @@ Public Class SurfacePlotForm
         End If
 
         lblViewingAngleX.Text = Format(iVA, "###0")
-        scrollViewingAngleX.Value = CInt(iVA)
+        scrollViewingAngleX.Value = iVA
         chart.Projection.Rotation = CSng(iVA)
 
         'Control the y rotation
@@ -431,7 +431,7 @@ Public Class SurfacePlotForm
         End If
 
         lblViewingAngleY.Text = Format(iVA, "###0")
-        scrollViewingAngleY.Value = CInt(iVA)
+        scrollViewingAngleY.Value = iVA
         chart.Projection.Elevation = CSng(iVA)
 
         'Control the Zoom
@@ -450,7 +450,7 @@ Public Class SurfacePlotForm
         End If
 
         lblZoom.Text = Format(iVA, "###0")
-        scrollZoom.Value = CInt(iVA)
+        scrollZoom.Value = iVA
 
         AddHandler scrollViewingAngleX.Scroll, AddressOf scrollViewingAngleX_Scroll
         AddHandler scrollViewingAngleY.Scroll, AddressOf scrollViewingAngleY_Scroll
