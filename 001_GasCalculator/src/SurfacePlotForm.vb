@@ -237,8 +237,7 @@ Public Class SurfacePlotForm
         If chkTranslucency.Checked = True Then
             ' The scroll bar has Maximum 109 and default LargeChange 10, so the user can reach
             ' only 0..100 (109 - 10 + 1). This matches a percentage.
-            Dim level As Single = scrollTranslucency.Value
-            fillStyle.SetTransparencyPercent(level)
+            fillStyle.SetTransparencyPercent(scrollTranslucency.Value)
         Else
             fillStyle.SetTransparencyPercent(0)
         End If
@@ -254,8 +253,7 @@ Public Class SurfacePlotForm
         If chkTranslucency.Checked = True Then
             ' Value is not yet updated when Scroll fires, so the incoming position comes from
             ' NewValue.
-            Dim level As Single = e.NewValue
-            fillStyle.SetTransparencyPercent(level)
+            fillStyle.SetTransparencyPercent(e.NewValue)
             surface.FillStyle = fillStyle
             NChartControl1.Refresh()
         End If
