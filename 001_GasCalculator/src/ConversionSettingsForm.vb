@@ -98,7 +98,7 @@ Partial Public Class ConversionSettingsForm
         Dim iCurStage, iCurPres As Integer
         Dim iCurTemp, iCurTable As Integer
         Dim iCurGrid As Integer
-        Dim sTempPres, sTempTemp As Double
+        Dim sCenterPres, sCenterTemp As Double
         Dim sCurPres, sCurTemp As Double
         Dim cnCalc As New SFAStreamCalculator.SFAStreamCalculator
         Dim MoleFraction() As Double
@@ -158,13 +158,13 @@ Partial Public Class ConversionSettingsForm
                         Call cnCalc.SetDryCompoundAmounts(AppUtilities.PrimaryValues)
                     End If
                     ' Table inputs are taken as psiG and deg F, and the flash runs in atm and K.
-                    sTempPres = CDbl(ucStg1PsMax.Convert(.CenterPressures(iCurTable), UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm"))
-        sTempTemp = CDbl(ucStg1PsMax.Convert(.CenterTemperatures(iCurTable), UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K"))
+                    sCenterPres = CDbl(ucStg1PsMax.Convert(.CenterPressures(iCurTable), UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm"))
+        sCenterTemp = CDbl(ucStg1PsMax.Convert(.CenterTemperatures(iCurTable), UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K"))
         Try
 
           With cnCalc
-            .CalculationPressure = sTempPres
-            .CalculationTemperature = sTempTemp
+            .CalculationPressure = sCenterPres
+            .CalculationTemperature = sCenterTemp
             .CalculationFlowrate = 100 ' nominal value
             .TPFlash()
             MoleFraction = .GasAmounts
