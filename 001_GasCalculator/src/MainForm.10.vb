@@ -97,7 +97,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub LoadPresetA(ByVal sender As Object, ByVal e As EventArgs) Handles mnuQuickNatGas.Click
+    Private Sub LoadNaturalGasPreset(ByVal sender As Object, ByVal e As EventArgs) Handles mnuQuickNatGas.Click
         Dim i As Integer
         ' Presets fill column 3 or 6, whichever is current. Any other column falls back to 3.
         Dim j As Integer = gridGases.CurrentCell.ColumnIndex
@@ -127,7 +127,7 @@ Partial Public Class MainForm
         AppUtilities.HasUnsavedChanges = True
     End Sub
 
-    Private Sub LoadPresetB(ByVal sender As Object, ByVal e As EventArgs) Handles mnuQuickBioGas.Click
+    Private Sub LoadBioGasPreset(ByVal sender As Object, ByVal e As EventArgs) Handles mnuQuickBioGas.Click
         Dim i As Integer
         Dim j As Integer = gridGases.CurrentCell.ColumnIndex
         If j <> 3 And j <> 6 Then
@@ -148,7 +148,7 @@ Partial Public Class MainForm
         AppUtilities.HasUnsavedChanges = True
     End Sub
 
-    Private Sub LoadPresetC(ByVal sender As Object, ByVal e As EventArgs) Handles mnuQuickCO2Injection.Click
+    Private Sub LoadCO2InjectionPreset(ByVal sender As Object, ByVal e As EventArgs) Handles mnuQuickCO2Injection.Click
         Dim i As Integer
         Dim j As Integer = gridGases.CurrentCell.ColumnIndex
         If j <> 3 And j <> 6 Then
@@ -176,7 +176,7 @@ Partial Public Class MainForm
         AppUtilities.HasUnsavedChanges = True
     End Sub
 
-    Private Sub LoadPresetD(ByVal sender As Object, ByVal e As EventArgs) Handles mnuQuickDryCO2.Click
+    Private Sub LoadDryCO2Preset(ByVal sender As Object, ByVal e As EventArgs) Handles mnuQuickDryCO2.Click
         Dim i As Integer
         Dim j As Integer = gridGases.CurrentCell.ColumnIndex
         If j <> 3 And j <> 6 Then
@@ -193,7 +193,7 @@ Partial Public Class MainForm
         AppUtilities.HasUnsavedChanges = True
     End Sub
 
-    Private Sub LoadPresetE(ByVal sender As Object, ByVal e As EventArgs) Handles mnuQuickDryH2.Click
+    Private Sub LoadDryH2Preset(ByVal sender As Object, ByVal e As EventArgs) Handles mnuQuickDryH2.Click
         Dim i As Integer
         Dim j As Integer = gridGases.CurrentCell.ColumnIndex
         If j <> 3 And j <> 6 Then
@@ -209,7 +209,7 @@ Partial Public Class MainForm
         AppUtilities.HasUnsavedChanges = True
     End Sub
 
-    Private Sub LoadPresetF(ByVal sender As Object, ByVal e As EventArgs) Handles mnuQuickAir.Click
+    Private Sub LoadAirPreset(ByVal sender As Object, ByVal e As EventArgs) Handles mnuQuickAir.Click
         Dim i As Integer
         Dim j As Integer = gridGases.CurrentCell.ColumnIndex
         If j <> 3 And j <> 6 Then
