@@ -333,7 +333,7 @@ Partial Public Class MainForm
         Call Recalculate()
     End Sub
 
-    Private Sub RecalculateGases(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick
+    Private Sub OnAdTimerTick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick
         RotateAds()
     End Sub
 

@@ -262,7 +262,7 @@ Partial Public Class MainForm
     ''' <summary>
     ''' This runs on the Normalize menu click. It then refreshes the results table.
     ''' </summary>
-    Private Sub OnGasGridCellValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNormalize.Click
+    Private Sub OnNormalizeClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNormalize.Click
         NormalizeGasPercentages()
         Recalculate()
     End Sub
@@ -382,7 +382,7 @@ Partial Public Class MainForm
         End With
     End Sub
 
-    Private Sub OnGasTableMouseClick(sender As Object, e As EventArgs) Handles mnuGasTableOpts.Click
+    Private Sub OnGasTableOptionsClick(sender As Object, e As EventArgs) Handles mnuGasTableOpts.Click
         ' Cursor.Position is in screen coordinates, which is what ContextMenuStrip.Show(Point)
         ' expects.
         mnuGasTableStuff.Show(Cursor.Position)

@@ -20,7 +20,7 @@ Partial Public Class MainForm
 
 #Region "Flash Side Stream Inputs"
 
-    Private Sub OnFlashButtonClick(sender As Object, e As EventArgs) Handles mnuFlashSideStreamInput.Click
+    Private Sub OnFlashSideStreamClick(sender As Object, e As EventArgs) Handles mnuFlashSideStreamInput.Click
 
         FlashSideStream()
 
@@ -423,7 +423,7 @@ Partial Public Class MainForm
     ''' <summary>
     ''' Only acts when the current cell is in column 3 or 6, and then blanks that whole column.
     ''' </summary>
-    Private Sub OnGasGridCellClick(sender As Object, e As EventArgs) Handles mnuClear.Click
+    Private Sub OnClearColumnClick(sender As Object, e As EventArgs) Handles mnuClear.Click
         If Not (gridGases.CurrentCell.ColumnIndex <> 3 And _
                 gridGases.CurrentCell.ColumnIndex <> 6) Then
             Dim count As Integer
@@ -434,11 +434,11 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub OnWebsiteLinkClicked(sender As Object, e As EventArgs) Handles PictureBox2.DoubleClick
+    Private Sub OpenCompanyWebsite(sender As Object, e As EventArgs) Handles PictureBox2.DoubleClick
         Process.Start("https://www.compressor-services.example/")
     End Sub
 
-    Private Sub OnAboutClick(sender As Object, e As EventArgs) Handles PictureBox1.Click
+    Private Sub ShowThermoServerInfo(sender As Object, e As EventArgs) Handles PictureBox1.Click
         Dim NORLETECMsgBox1 As New ACIMsgBox
         Dim sMsg As String = "Simulis Thermodynamics is a calculation server for" & ControlChars.NewLine
         sMsg = sMsg & "thermophysical properties and phase equilibria" & ControlChars.NewLine
@@ -450,11 +450,11 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub OnRecalculateClick(sender As Object, e As EventArgs) Handles mnuFlashSSInput_TableMenu.Click
+    Private Sub OnFlashSideStreamTableMenuClick(sender As Object, e As EventArgs) Handles mnuFlashSSInput_TableMenu.Click
         FlashSideStream()
     End Sub
 
-    Private Sub OnOptionsClick(sender As Object, e As EventArgs) Handles mnuPsvsPdTable.Click
+    Private Sub OnPsVsPdTableClick(sender As Object, e As EventArgs) Handles mnuPsvsPdTable.Click
         'Opens pressure table menu
 
         Dim PsvsPdTable_i As New ConversionSettingsForm

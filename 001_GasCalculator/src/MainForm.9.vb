@@ -25,7 +25,7 @@ Partial Public Class MainForm
 
 #Region ".................... Other Procedures ......"
 
-    Private Sub OpenLicenseDialog(sender As Object, e As EventArgs) Handles mnuRegisterSoftware.Click
+    Private Sub OpenRegisterSoftwareDialog(sender As Object, e As EventArgs) Handles mnuRegisterSoftware.Click
         Dim frm As New RegisterSoftwareForm
         frm.ShowDialog(Me)
         ' Re-checked after the dialog, so a registration made there hides the demo label at
@@ -34,7 +34,7 @@ Partial Public Class MainForm
         RotateAds()
     End Sub
 
-    Private Sub ShowAbout(sender As Object, e As EventArgs) Handles cmdLiteVsDetailed.Click
+    Private Sub ShowLiteVsDetailed(sender As Object, e As EventArgs) Handles cmdLiteVsDetailed.Click
         Dim msg As New ACI_Message_Box.ACIMsgBox
         Dim info As String
         info = "ProSim-Lite:" & vbCrLf
@@ -50,10 +50,10 @@ Partial Public Class MainForm
         msg.Display(info, MsgBoxStyle.OkOnly, "eRCM Thermo", "", "Ok", "")
     End Sub
 
-    Private Sub OpenCompositionDialog(sender As Object, e As EventArgs)
+    Private Sub OpenPsVsPdTable(sender As Object, e As EventArgs)
         Dim frm As New ConversionSettingsForm
         Dim msg As New ACI_Message_Box.ACIMsgBox
-        ' Here the licence is checked before input validity. OpenCalculationDialog checks them
+        ' Here the licence is checked before input validity. OpenThermoPropertyTable checks them
         ' in the reverse order.
         If Not AppUtilities.CheckLicense() Then
             msg.Display("This feature is only available to licensed users.", MsgBoxStyle.OkOnly, "eRCM Thermo", "", "Ok", "")
@@ -66,7 +66,7 @@ Partial Public Class MainForm
         frm.ShowDialog(Me)
     End Sub
 
-    Private Sub OpenCalculationDialog(sender As Object, e As EventArgs) Handles mnuThermoPropTable.Click
+    Private Sub OpenThermoPropertyTable(sender As Object, e As EventArgs) Handles mnuThermoPropTable.Click
         Dim msg As New ACI_Message_Box.ACIMsgBox
         Dim frm As New ThermoTableForm
         If Not AppUtilities.IsMainGasValid Then
@@ -157,7 +157,7 @@ Partial Public Class MainForm
 
 #Region ".............. Frequently Asked Questions - Customer Service .............."
 
-    Private Sub OpenHelpDialog(sender As Object, e As EventArgs) Handles mnuCustomerFeedback.Click
+    Private Sub OpenCustomerFeedback(sender As Object, e As EventArgs) Handles mnuCustomerFeedback.Click
         Dim frm As New CustomerFeedbackForm
         frm.ShowDialog()
     End Sub
@@ -166,7 +166,7 @@ Partial Public Class MainForm
 
 #Region "........ Patch Note Procedures .............."
 
-    Private Sub OpenOptionsDialog(sender As Object, e As EventArgs) Handles mnuPatchNotes.Click
+    Private Sub OpenPatchNotes(sender As Object, e As EventArgs) Handles mnuPatchNotes.Click
         Dim frm As New PatchNotesForm
         frm.ShowDialog(Me)
     End Sub
@@ -213,13 +213,13 @@ Partial Public Class MainForm
 
 #Region "................... Call to Recalculate Procedure .................."
 
-    Private Sub OnGridEdited(sender As Object) Handles ucCooler.TextAltered, SideStreamSuctionTempConverter.TextAltered, TemperatureUnit.TextAltered, DesignPressureUnit.TextAltered, PressureUnit.TextAltered, ucATMPress.TextAltered
+    Private Sub OnConditionTextAltered(sender As Object) Handles ucCooler.TextAltered, SideStreamSuctionTempConverter.TextAltered, TemperatureUnit.TextAltered, DesignPressureUnit.TextAltered, PressureUnit.TextAltered, ucATMPress.TextAltered
         ' Text edits only set _dataChanged. Slider moves recalculate at once through
-        ' RefreshAll.
+        ' OnSliderbarAdjusted.
         _dataChanged = True
     End Sub
 
-    Private Sub RefreshAll(sender As Object) Handles ucEstTd.SliderbarAdjusted, ucCooler.SliderbarAdjusted, SideStreamSuctionTempConverter.SliderbarAdjusted, TemperatureUnit.SliderbarAdjusted, DesignPressureUnit.SliderbarAdjusted, PressureUnit.SliderbarAdjusted, ucATMPress.SliderbarAdjusted
+    Private Sub OnSliderbarAdjusted(sender As Object) Handles ucEstTd.SliderbarAdjusted, ucCooler.SliderbarAdjusted, SideStreamSuctionTempConverter.SliderbarAdjusted, TemperatureUnit.SliderbarAdjusted, DesignPressureUnit.SliderbarAdjusted, PressureUnit.SliderbarAdjusted, ucATMPress.SliderbarAdjusted
         Recalculate()
     End Sub
 
