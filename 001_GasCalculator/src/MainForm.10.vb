@@ -9,7 +9,7 @@ Partial Public Class MainForm
 
     Private Sub SaveGasSetClick(ByVal sender As Object, ByVal e As EventArgs) Handles mnuExporteRCMProGasSet.Click
         Dim i As Integer, j As Integer
-        Dim j0 As Integer = 0
+        Dim nextRow As Integer = 0
         Try
             If SaveFileDialog3.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
             Dim found As Boolean
@@ -27,9 +27,9 @@ Partial Public Class MainForm
                 ' 31st are not written.
                 For i = 0 To 30
                     found = False 'Init
-                    ' Scanning resumes after the last row written (j0), so each row is written at
+                    ' Scanning resumes after the last row written (nextRow), so each row is written at
                     ' most once.
-                    For j = j0 To gridGases.Rows.Count - 1
+                    For j = nextRow To gridGases.Rows.Count - 1
                         If AppUtilities.ParseFloatOrZero(gridGases(3, j).Value) > 0 Then
                             writer.Write(gridGases(0, j).Value.ToString) 'Name
                             writer.Write(AppUtilities.ParseFloatOrZero(gridGases(3, j).Value)) '% composition
@@ -39,7 +39,7 @@ Partial Public Class MainForm
                             ' and the last column must be the same column.
                             writer.Write(CInt(AppUtilities.ParseFloatOrZero(gridGases(10, j).Value))) 'id
 
-                            j0 = j + 1
+                            nextRow = j + 1
                             found = True
                             Exit For
                         End If
@@ -227,7 +227,7 @@ Partial Public Class MainForm
 
     Private Sub ImportGasSetClick(ByVal sender As Object, ByVal e As EventArgs) Handles mnuImporteRCMProGasSet.Click
         Dim i As Integer, j As Integer
-        Dim gasTmp As Single
+        Dim gasShare As Single
         Dim gasID As Integer
         ' The presets set HasUnsavedChanges, and here it triggers a prompt before a file overwrites
         ' the grid. It is cleared only once a gas set file is being read.
@@ -257,7 +257,7 @@ Partial Public Class MainForm
                     ' Each record must be read in the saved order: string, single, string, single,
                     ' Int32. Name, formula and weight are read only to skip past them.
                     reader.ReadString() 'Name
-                    gasTmp = reader.ReadSingle() '% composition
+                    gasShare = reader.ReadSingle() '% composition
                     reader.ReadString() 'formula
                     reader.ReadSingle() 'mole weight
                     gasID = reader.ReadInt32() '#Gas Table Reference
@@ -265,7 +265,7 @@ Partial Public Class MainForm
                         ' A padding record has id 0, so it puts a zero share on any row whose id
                         ' is 0.
                         If gridGases(gridGases.Columns.Count - 1, i).Value = gasID Then
-                            gridGases(3, i).Value = gasTmp
+                            gridGases(3, i).Value = gasShare
                             Exit For
                         End If
                     Next

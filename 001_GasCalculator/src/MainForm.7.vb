@@ -15,7 +15,7 @@ Partial Public Class MainForm
         ' this function, so whatever that call leaves in column 6 is replaced with these values
         ' once the report is built. The array has RowCount + 1 slots because VB array bounds are
         ' inclusive.
-        Dim TempSpawnEquilibrium(gridGases.RowCount) As String
+        Dim savedSideStream(gridGases.RowCount) As String
 
         strReport = "Created with Version: " & My.Application.Info.Version.ToString & vbNewLine
         ' With no process selected, SelectedIndex is -1, so the report shows "Gas Process #0".
@@ -76,10 +76,10 @@ Partial Public Class MainForm
         strReport = strReport & vbNewLine
 
 
-        'SAVE OFF SPAWN EQUILIBRIUM GAS COMPOSITION
+        'SAVE OFF SIDE STREAM GAS COMPOSITION
         With gridGases
             For i = 0 To .RowCount - 1
-                TempSpawnEquilibrium(i) = .Item(6, i).Value
+                savedSideStream(i) = .Item(6, i).Value
             Next
         End With
         ' Order matters: the input section above is written before this call and the vapor section
@@ -205,12 +205,12 @@ Partial Public Class MainForm
         strReport &= Microsoft.VisualBasic.Right(Space(30) & "Cooler Temperature:", 30) & Delim & ucCooler.DisplayValue & Delim & ucCooler.DisplayUnit & vbNewLine
         strReport &= Microsoft.VisualBasic.Right(Space(30) & "Suction Temp. Side Stream:", 30) & Delim & SideStreamSuctionTempConverter.DisplayValue & Delim & SideStreamSuctionTempConverter.DisplayUnit & vbNewLine & vbNewLine
 
-        'RE-POPULATE EQULILBRIUM COMPOSITION
+        'RE-POPULATE SIDE STREAM COMPOSITION
         With gridGases
             For i = 0 To .RowCount - 1
                 ' Puts the saved column 6 values back, undoing any change made to that column
                 ' while the report was built.
-                .Item(6, i).Value = TempSpawnEquilibrium(i)
+                .Item(6, i).Value = savedSideStream(i)
             Next
         End With
 
@@ -231,7 +231,7 @@ Partial Public Class MainForm
             Dim OutLook_App As Outlook.Application
             Dim OutLook_Mail As Outlook.MailItem
 
-            Dim ProSimAddr As Object
+            Dim recipients As Object
 
             Try
                 OutLook_App = New Outlook.Application
@@ -239,7 +239,7 @@ Partial Public Class MainForm
 
                 OutLook_Mail = CType(OutLook_App.CreateItem(Outlook.OlItemType.olMailItem), Outlook.MailItem)
                 With OutLook_Mail
-                    ProSimAddr = .Recipients
+                    recipients = .Recipients
                     .Subject = "NORLETEC ProSim Thermodynamic Modeling Software File"
                     .BodyFormat = Outlook.OlBodyFormat.olFormatHTML
                     .Display(False)

@@ -28,7 +28,7 @@ Partial Public Class MainForm
 
     Private Sub FlashSideStream(Optional silent As Boolean = False)
         Dim Count As Integer
-        Dim RTNVal As Single
+        Dim sideStreamTotal As Single
         Dim gasCount As Integer
 
         Dim NORLETECMsgBox1 As New ACIMsgBox
@@ -55,14 +55,14 @@ Partial Public Class MainForm
         SFAStreamDll.FlashIsLLV = True
 
         'Check that total mole% from input cell is 100%
-        ' RTNVal, which is the sum of all input mole%'s, must not exceed limits
+        ' sideStreamTotal, which is the sum of all input mole%'s, must not exceed limits
         For Count = 0 To gridGases.RowCount - 1
-            RTNVal = RTNVal + AppUtilities.ParseFloatOrZero(gridGases.Item(6, Count).Value)
+            sideStreamTotal = sideStreamTotal + AppUtilities.ParseFloatOrZero(gridGases.Item(6, Count).Value)
         Next
 
         ' Sums from 98 to 101 are accepted and later scaled to 100. In silent mode this check does
         ' not stop the flash.
-        If (RTNVal > 101 Or RTNVal < 98) And Not silent Then
+        If (sideStreamTotal > 101 Or sideStreamTotal < 98) And Not silent Then
             NORLETECMsgBox1 = New ACIMsgBox
             NORLETECMsgBox1.Display("Side Stream input not close enough to 100%.", vbOKOnly, "eRCM Thermo", "", "Ok")
             Exit Sub
@@ -122,13 +122,13 @@ Partial Public Class MainForm
 
         'If not 100, then assume the possible flow sum has been added up, thus
         'normalize each value
-        If RTNVal <> 100 Then
+        If sideStreamTotal <> 100 Then
             ' Normalizes to 100%, water amount included. For example, with a sum of 99.0, an
-            ' amount of 49.5 becomes 50.0. RTNVal is a Single, so a sum near 100 may still pass
+            ' amount of 49.5 becomes 50.0. sideStreamTotal is a Single, so a sum near 100 may still pass
             ' through here with a factor of about 1.
             For Count = 0 To INAmt.Length - 1
                 If INAmt(Count) > 0 Then
-                    INAmt(Count) = INAmt(Count) / RTNVal * 100
+                    INAmt(Count) = INAmt(Count) / sideStreamTotal * 100
                 End If
             Next Count
         End If

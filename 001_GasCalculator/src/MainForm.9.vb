@@ -102,15 +102,15 @@ Partial Public Class MainForm
     Private Sub SyncHorizontalScroll(sender As Object, e As ScrollEventArgs) Handles gridGases.Scroll, gridFlowDropout.Scroll
         ' Setting the other grid's offset raises that grid's Scroll event and re-enters here.
         ' The static flag turns that echo into a no-op.
-        Static _isInitialized As Boolean = False
-        If Not _isInitialized Then
-            _isInitialized = True
+        Static _scrollSyncing As Boolean = False
+        If Not _scrollSyncing Then
+            _scrollSyncing = True
             If sender Is gridGases Then
                 gridFlowDropout.HorizontalScrollingOffset = gridGases.HorizontalScrollingOffset
             Else
                 gridGases.HorizontalScrollingOffset = gridFlowDropout.HorizontalScrollingOffset
             End If
-            _isInitialized = False
+            _scrollSyncing = False
         End If
     End Sub
 
@@ -449,7 +449,7 @@ Partial Public Class MainForm
 
 #Region "................ Check Side Stream Mixing Density Buffs Once Per Iteration .............."
 
-    Private Function TryMixStreams(unused As Single, primaryFlow As Single, secondaryFlow As Single) As Boolean
+    Private Function TryMixStreams(dischargePressure As Single, primaryFlow As Single, secondaryFlow As Single) As Boolean
         Dim result As Boolean
         Try
             Dim mixTemperature As Double
