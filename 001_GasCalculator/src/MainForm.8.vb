@@ -361,13 +361,13 @@ Partial Public Class MainForm
             cmbRelHumidity.SelectedIndex = .HumidityIndex
 
             chkLinkProcesses.Checked = .IsLinked
-            ' A linked process other than 0 gets column 3 from LoadProcess rather than from its
+            ' A linked process other than 0 gets column 3 from LoadFromPreviousProcess rather than from its
             ' own saved values.
             If .IsLinked And processIndex <> 0 Then
                 For count = 0 To gridGases.RowCount - 1
                     gridGases.Item(3, count).Value = ""
                 Next
-                LoadProcess(processIndex)
+                LoadFromPreviousProcess(processIndex)
             Else
                 PressureUnit.LockText = False
                 PressureUnit.TextBackColor = Color.White
@@ -393,7 +393,7 @@ Partial Public Class MainForm
                     gridFlowDropout(3, 1).Style.BackColor = Color.White
                 End If
             End If
-            ' Linked processes keep the column 3 flows set by LoadProcess.
+            ' Linked processes keep the column 3 flows set by LoadFromPreviousProcess.
             If Not .IsLinked Then
                 gridFlowDropout(3, 0).Value = Format(PressureUnit.Convert(.CompressorMassFlow, UnitTypeEnum.TypeFlowRate, "lb/hr", AppUtilities.MassFlowDisplayUnit), "###########0.00")
                 gridFlowDropout(3, 1).Value = Format(PressureUnit.Convert(.CompressorVolumeFlow, UnitTypeEnum.TypeFlowRate, "MMscfd", AppUtilities.VolumeFlowDisplayUnit), "###########0.00")

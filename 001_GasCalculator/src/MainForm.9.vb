@@ -367,7 +367,7 @@ Partial Public Class MainForm
         If _isFormReady AndAlso Not _isRestoringState Then
             AppUtilities.Processes(_currentProcessIndex).IsLinked = chkLinkProcesses.Checked
             If chkLinkProcesses.Checked Then
-                LoadProcess(_currentProcessIndex)
+                LoadFromPreviousProcess(_currentProcessIndex)
                 Recalculate()
             Else
                 PressureUnit.LockText = False
@@ -396,7 +396,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub LoadProcess(processIndex As Integer)
+    Private Sub LoadFromPreviousProcess(processIndex As Integer)
         ' Process 0 has no predecessor, so nothing is linked for it.
         If processIndex - 1 >= 0 Then
             Dim i, j As Integer
