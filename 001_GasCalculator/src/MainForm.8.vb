@@ -103,7 +103,7 @@ Partial Public Class MainForm
         ' Water listed first means the amounts are wet: the water ID is dropped from the ID list
         ' but its amount is kept. So INAmt ends one entry longer than INComp; for example, water 2
         ' and methane 98 give IDs {methane} and amounts {2, 98}.
-        If INComp(0) = "7732-18-5" Then
+        If INComp(0) = WaterCAS Then
 
             hasWater = True
 
