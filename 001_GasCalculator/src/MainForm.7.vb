@@ -188,7 +188,7 @@ Partial Public Class MainForm
                     Else
                         ' Blank, non-numeric or non-positive cells are shown as 0 with the row's
                         ' suffix.
-                        strReport = strReport & Microsoft.VisualBasic.Right(Space(15) & CDbl(0) & TempString, 15) & Delim
+                        strReport = strReport & Microsoft.VisualBasic.Right(Space(15) & 0 & TempString, 15) & Delim
                     End If
                 Next
                 strReport = strReport & vbNewLine

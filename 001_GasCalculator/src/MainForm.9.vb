@@ -244,8 +244,8 @@ Partial Public Class MainForm
         Else
             ' The calculator takes pressure in atm and temperature in K, while the inputs are
             ' psig and °F.
-            Dim pressureAtm As Double = CDbl(PressureUnit.Convert(pressure, UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm"))
-            Dim temperatureK As Double = CDbl(PressureUnit.Convert(temperature, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K"))
+            Dim pressureAtm As Double = PressureUnit.Convert(pressure, UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm")
+            Dim temperatureK As Double = PressureUnit.Convert(temperature, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K")
             Dim amounts() As Double = calculator.WetCompoundAmounts
             Try
                 ' Current amounts are written back before humidity is set. An exception from
@@ -287,8 +287,8 @@ Partial Public Class MainForm
             If waterPct = 0 Then
                 Try
                     calculator.SetWetCompoundAmounts(originalAmounts)
-                    pressureAtm = CDbl(PressureUnit.Convert(pressure, UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm"))
-                    temperatureK = CDbl(PressureUnit.Convert(temperature, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K"))
+                    pressureAtm = PressureUnit.Convert(pressure, UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm")
+                    temperatureK = PressureUnit.Convert(temperature, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K")
                     calculator.SetRelativeHumidity(temperatureK, pressureAtm, relHumidity * 100)
                     result = True
                 Catch ex As Exception
@@ -313,8 +313,8 @@ Partial Public Class MainForm
                 ' settings.
                 oldPressure = calculator.CalculationPressure
                 oldTemperature = calculator.CalculationTemperature
-                pressureAtm = CDbl(PressureUnit.Convert(pressure, UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm"))
-                temperatureK = CDbl(PressureUnit.Convert(temperature, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K"))
+                pressureAtm = PressureUnit.Convert(pressure, UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm")
+                temperatureK = PressureUnit.Convert(temperature, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K")
                 calculator.CalculationPressure = pressureAtm
                 calculator.CalculationTemperature = temperatureK
                 Try
