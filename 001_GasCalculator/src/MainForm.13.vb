@@ -249,8 +249,7 @@ Partial Public Class MainForm
             ShowEntropyExponents(3, final, dischargeAtm)
 
             ' The final gas, labelled as the compressor gas is.
-            Dim finalAmounts() As Double = final.GasAmounts
-            AppUtilities.QuaternaryValues = finalAmounts
+            AppUtilities.QuaternaryValues = final.GasAmounts
             AppUtilities.QuaternaryLabels = New String(final.Compounds.Count - 2) {}
             For i = 1 To final.Compounds.Count - 1
                 AppUtilities.QuaternaryLabels(i - 1) = final.Compounds(i).CASRegistryNumber
