@@ -224,8 +224,8 @@ Partial Public Class MainForm
         objMessageBox.Display("Report copied to Windows Clipboard.", MsgBoxStyle.OkOnly, "eRCM Thermo", "", "Ok", "", Nothing, Nothing)
     End Sub
 
-    Private Sub OnEmailReportClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEmailFile.Click
-        ' With no saved report file, nothing happens and no message is shown.
+    Private Sub OnEmailFileClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEmailFile.Click
+        ' With no saved file, nothing happens and no message is shown.
         If AppUtilities.CurrentFilePath <> "" Then
             Dim strFileName As String
             Dim OutLook_App As Outlook.Application
