@@ -234,7 +234,7 @@ Partial Public Class MainForm
 
 #End Region
 
-#Region "................. Return Calculation Temperature - Pressure Functions .............."
+#Region "................. Relative Humidity Functions .............."
 
     Public Function TrySetRelativeHumidity(calculator As SFAStreamCalculator.SFAStreamCalculator, temperature As Single, pressure As Single, relHumidity As Single) As Object
         Dim result As Object
@@ -359,7 +359,7 @@ Partial Public Class MainForm
 
 #End Region
 
-#Region ".................. Sliderbar Adjustment Link Feature ........................"
+#Region ".................. Process Link Feature ........................"
 
     Private Sub OnLinkProcessesChanged(sender As Object, e As EventArgs) Handles chkLinkProcesses.CheckedChanged
         ' Guarded so that changes made while initialising or restoring state do not rewrite
@@ -447,7 +447,7 @@ Partial Public Class MainForm
 
 #End Region
 
-#Region "................ Check Side Stream Mixing Density Buffs Once Per Iteration .............."
+#Region "................ Side Stream Mixing .............."
 
     Private Function TryMixStreams(dischargePressure As Single, primaryFlow As Single, secondaryFlow As Single) As Boolean
         Dim result As Boolean
