@@ -83,7 +83,7 @@ Partial Public Class MainForm
     Private Sub SelectPreviousProcess(sender As Object, e As EventArgs) Handles cmdPrevProcess.Click
         Dim index As Integer = _currentProcessIndex - 1
         If index >= 0 Then
-            ' Only the combo selection changes here; _currentProcessIndex is not changed.
+            ' OnProcessNumChanged, raised by this change, updates _currentProcessIndex.
             cmbProcessNum.SelectedIndex = index
         End If
     End Sub
