@@ -34,8 +34,8 @@ Partial Public Class MainForm
         ' ApplyDisplayUnits converts from.
         AppUtilities.FlowGridVolumeUnit = AppUtilities.VolumeFlowDisplayUnit
         AppUtilities.FlowGridMassUnit = AppUtilities.MassFlowDisplayUnit
-        PressureUnit.BaseTemperatureR = PressureUnit.Convert(AppUtilities.BaseTemperatureF, UnitTypeEnum.TypeTemperature, "deg F", "R")
-        PressureUnit.BasePressurePSIA = AppUtilities.BasePressurePSIA
+        ucPs.BaseTemperatureR = ucPs.Convert(AppUtilities.BaseTemperatureF, UnitTypeEnum.TypeTemperature, "deg F", "R")
+        ucPs.BasePressurePSIA = AppUtilities.BasePressurePSIA
         If AppUtilities.BaseTemperatureF = 60 And AppUtilities.BasePressurePSIA = 14.696F Then
             mnuBase0.Checked = True
         Else
@@ -161,10 +161,10 @@ Partial Public Class MainForm
         AppUtilities.TertiaryValues = sideAmounts.ToArray()
 
         ' The calculators take psiG through the main screen's atmospheric pressure.
-        PressureUnit.AtmPressure = ucATMPress.ReturnValue
-        DesignPressureUnit.AtmPressure = ucATMPress.ReturnValue
-        Dim suctionAtm As Double = Math.Max(CDbl(PressureUnit.Convert(PressureUnit.ReturnValue, UnitTypeEnum.TypePressure, "psiG", "atm")), 0.1)
-        Dim dischargeAtm As Double = Math.Max(CDbl(PressureUnit.Convert(DesignPressureUnit.ReturnValue, UnitTypeEnum.TypePressure, "psiG", "atm")), 0.1)
+        ucPs.AtmPressure = ucATMPress.ReturnValue
+        ucPd.AtmPressure = ucATMPress.ReturnValue
+        Dim suctionAtm As Double = Math.Max(CDbl(ucPs.Convert(ucPs.ReturnValue, UnitTypeEnum.TypePressure, "psiG", "atm")), 0.1)
+        Dim dischargeAtm As Double = Math.Max(CDbl(ucPs.Convert(ucPd.ReturnValue, UnitTypeEnum.TypePressure, "psiG", "atm")), 0.1)
 
         Try
             ' Suction scrubber: the inlet gas, humidified as chosen, flashed at suction conditions.
@@ -175,14 +175,14 @@ Partial Public Class MainForm
             Else
                 suction.SetDryCompoundAmounts(AppUtilities.PrimaryValues)
             End If
-            suction.CalculationTemperature = PressureUnit.Convert(TemperatureUnit.ReturnValue, UnitTypeEnum.TypeTemperature, "deg F", "K")
+            suction.CalculationTemperature = ucPs.Convert(ucTs.ReturnValue, UnitTypeEnum.TypeTemperature, "deg F", "K")
             suction.CalculationPressure = suctionAtm
             If cmbRelHumidity.SelectedIndex <> cmbRelHumidity.Items.Count - 1 AndAlso Val(cmbRelHumidity.Text) > 0 Then
                 If optDetailed.Checked Then
-                    If Not TrySetRelativeHumidity(suction, TemperatureUnit.ReturnValue, PressureUnit.ReturnValue, Val(cmbRelHumidity.Text)) Then
+                    If Not TrySetRelativeHumidity(suction, ucTs.ReturnValue, ucPs.ReturnValue, Val(cmbRelHumidity.Text)) Then
                         ShowError("[WARN] Failed to set relative humidity @ suction conditions; input gas may already contain liquid. " & vbCrLf)
                     End If
-                ElseIf Not TrySetHumidityAmounts(suction, Val(cmbRelHumidity.Text) * 0.01, TemperatureUnit.ReturnValue, PressureUnit.ReturnValue) Then
+                ElseIf Not TrySetHumidityAmounts(suction, Val(cmbRelHumidity.Text) * 0.01, ucTs.ReturnValue, ucPs.ReturnValue) Then
                     ShowError("[WARN] Failed to set relative humidity @ suction conditions; input gas may already contain liquid. " & vbCrLf)
                 End If
             End If
@@ -203,18 +203,18 @@ Partial Public Class MainForm
             ' the compressor gas along that path, unless the user has unlocked the temperature to
             ' enter his own.
             Dim n As Double = suction.GasN(dischargeAtm)
-            Dim ratio As Double = (DesignPressureUnit.ReturnValue + ucATMPress.ReturnValue) / (PressureUnit.ReturnValue + ucATMPress.ReturnValue)
+            Dim ratio As Double = (ucPd.ReturnValue + ucATMPress.ReturnValue) / (ucPs.ReturnValue + ucATMPress.ReturnValue)
             Dim suctionK As Double = suction.CalculationTemperature
             If ucEstTd.LockText Then
-                ucEstTd.ReturnValue = PressureUnit.Convert(suctionK * ratio ^ (1 - 1 / n), UnitTypeEnum.TypeTemperature, "K", "deg F")
+                ucEstTd.ReturnValue = ucPs.Convert(suctionK * ratio ^ (1 - 1 / n), UnitTypeEnum.TypeTemperature, "K", "deg F")
             End If
 
             ' Flows, side stream mixing and the final scrubber.
             AppUtilities.PrimaryStreamCalculator.SetDryCompoundIDs(AppUtilities.PrimaryLabels)
             AppUtilities.SecondaryStreamCalculator.SetDryCompoundIDs(AppUtilities.TertiaryLabels)
-            Dim finalOK As Boolean = CalculateFlowDropout(PressureUnit.ReturnValue, DesignPressureUnit.ReturnValue)
+            Dim finalOK As Boolean = CalculateFlowDropout(ucPs.ReturnValue, ucPd.ReturnValue)
 
-            Dim compressorLbHr As Double = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(3, 0).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, "lb/hr")
+            Dim compressorLbHr As Double = ucPs.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(3, 0).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, "lb/hr")
             Dim compressorKmol As Double = compressorLbHr / suctionGasMW / 2.20462
             ucEstHP.ReturnValue = compressorKmol / 3600 * suction.GasCompressibilityFactor * 8.31446 * suctionK * n / (n - 1) * (ratio ^ ((n - 1) / n) - 1) / 0.7457
             ShowFlow(1, compressorKmol / suctionVaporRatio, feedMW)
@@ -224,7 +224,7 @@ Partial Public Class MainForm
             ' Discharge: the compressor gas at the estimated discharge temperature and pressure.
             suction.SetDryCompoundIDs(AppUtilities.PrimaryLabels)
             suction.SetWetCompoundAmounts(AppUtilities.SecondaryValues)
-            suction.CalculationTemperature = PressureUnit.Convert(ucEstTd.ReturnValue, UnitTypeEnum.TypeTemperature, "deg F", "K")
+            suction.CalculationTemperature = ucPs.Convert(ucEstTd.ReturnValue, UnitTypeEnum.TypeTemperature, "deg F", "K")
             suction.CalculationPressure = dischargeAtm
             suction.TPFlash()
             DisplayStreamProperties(2, suction)
@@ -238,7 +238,7 @@ Partial Public Class MainForm
             Dim final As SFAStreamCalculator.SFAStreamCalculator = AppUtilities.PrimaryStreamCalculator
             Dim sideKmol As Double
             If AppUtilities.IsSideStreamValid Then
-                sideKmol = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(4, 0).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, "lb/hr") / AppUtilities.SecondaryStreamCalculator.GlobalMolecularWeight / 2.20462
+                sideKmol = ucPs.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(4, 0).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, "lb/hr") / AppUtilities.SecondaryStreamCalculator.GlobalMolecularWeight / 2.20462
                 ShowFlow(4, sideKmol, AppUtilities.SecondaryStreamCalculator.GlobalMolecularWeight)
             End If
             Dim totalKmol As Double = compressorKmol + sideKmol
@@ -294,10 +294,10 @@ Partial Public Class MainForm
     ''' weight (row 2).
     ''' </summary>
     Private Sub ShowFlow(column As Integer, kmolPerHour As Double, moleWeight As Double)
-        PressureUnit.MoleWeight = moleWeight
-        Dim mass As Single = PressureUnit.Convert(kmolPerHour * moleWeight * 2.20462, UnitTypeEnum.TypeFlowRate, "lb/hr", AppUtilities.MassFlowDisplayUnit)
+        ucPs.MoleWeight = moleWeight
+        Dim mass As Single = ucPs.Convert(kmolPerHour * moleWeight * 2.20462, UnitTypeEnum.TypeFlowRate, "lb/hr", AppUtilities.MassFlowDisplayUnit)
         gridFlowDropout.Item(column, 0).Value = Format(mass, "###########0.00")
-        gridFlowDropout.Item(column, 1).Value = Format(PressureUnit.Convert(mass, UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, AppUtilities.VolumeFlowDisplayUnit), "###########0.00")
+        gridFlowDropout.Item(column, 1).Value = Format(ucPs.Convert(mass, UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, AppUtilities.VolumeFlowDisplayUnit), "###########0.00")
         gridFlowDropout.Item(column, 2).Value = Format(moleWeight, "###0.000")
     End Sub
 
@@ -307,11 +307,11 @@ Partial Public Class MainForm
     ''' </summary>
     Private Sub ShowDropout(column As Integer, kgPerHour As Double, kmolPerHour As Double)
         If kgPerHour <= 0 Then kgPerHour = 0
-        gridFlowDropout.Item(column, 0).Value = Format(PressureUnit.Convert(kgPerHour * 2.20462, UnitTypeEnum.TypeFlowRate, "lb/hr", AppUtilities.MassFlowDisplayUnit), "###########0.00")
+        gridFlowDropout.Item(column, 0).Value = Format(ucPs.Convert(kgPerHour * 2.20462, UnitTypeEnum.TypeFlowRate, "lb/hr", AppUtilities.MassFlowDisplayUnit), "###########0.00")
         If AppUtilities.MassFlowDisplayUnit.Contains("lb") Then
-            gridFlowDropout.Item(column, 1).Value = Format(kgPerHour * 2.20462 / 60 / (8.345404 * PressureUnit.Density_g_cm3), "###########0.00")
+            gridFlowDropout.Item(column, 1).Value = Format(kgPerHour * 2.20462 / 60 / (8.345404 * ucPs.Density_g_cm3), "###########0.00")
         Else
-            gridFlowDropout.Item(column, 1).Value = Format(kgPerHour / 60 / PressureUnit.Density_g_cm3, "###########0.00")
+            gridFlowDropout.Item(column, 1).Value = Format(kgPerHour / 60 / ucPs.Density_g_cm3, "###########0.00")
         End If
         If kmolPerHour > 0 Then gridFlowDropout.Item(column, 2).Value = Format(kgPerHour / kmolPerHour, "###0.000")
     End Sub

@@ -15,10 +15,10 @@ Partial Public Class MainForm
     Friend WithEvents txtErrors As System.Windows.Forms.TextBox
     Friend WithEvents ucEstTd As UnitConversion.UnitConvert
     Friend WithEvents ucCooler As UnitConversion.UnitConvert
-    Friend WithEvents SideStreamSuctionTempConverter As UnitConversion.UnitConvert
-    Friend WithEvents TemperatureUnit As UnitConversion.UnitConvert
-    Friend WithEvents DesignPressureUnit As UnitConversion.UnitConvert
-    Friend WithEvents PressureUnit As UnitConversion.UnitConvert
+    Friend WithEvents ucSSTs As UnitConversion.UnitConvert
+    Friend WithEvents ucTs As UnitConversion.UnitConvert
+    Friend WithEvents ucPd As UnitConversion.UnitConvert
+    Friend WithEvents ucPs As UnitConversion.UnitConvert
     Friend WithEvents ucATMPress As UnitConversion.UnitConvert
     Friend WithEvents gridFlowDropout As System.Windows.Forms.DataGridView
     Friend WithEvents mnuVolFlowMode As System.Windows.Forms.ToolStripMenuItem
@@ -214,10 +214,10 @@ Partial Public Class MainForm
         txtErrors.Visible = False 'error log
 
         ucATMPress.ReturnValue = 14.7  'UCs
-        PressureUnit.ReturnValue = 100
-        DesignPressureUnit.ReturnValue = 300
-        TemperatureUnit.ReturnValue = 80
-        SideStreamSuctionTempConverter.ReturnValue = 120
+        ucPs.ReturnValue = 100
+        ucPd.ReturnValue = 300
+        ucTs.ReturnValue = 80
+        ucSSTs.ReturnValue = 120
         ucCooler.ReturnValue = 120
 
         For i = 0 To AppUtilities.Processes.Count - 1
@@ -304,8 +304,8 @@ Partial Public Class MainForm
                     AppUtilities.BasePressurePSIA = .ReadSingle 'basis pres
                     ' The base temperature is stored in deg F and converted to R here, for example
                     ' 60 F to 519.67 R. The base pressure is used as read.
-                    PressureUnit.BaseTemperatureR = PressureUnit.Convert(AppUtilities.BaseTemperatureF, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "R")
-                    PressureUnit.BasePressurePSIA = AppUtilities.BasePressurePSIA
+                    ucPs.BaseTemperatureR = ucPs.Convert(AppUtilities.BaseTemperatureF, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "R")
+                    ucPs.BasePressurePSIA = AppUtilities.BasePressurePSIA
 
                     AppUtilities.VolumeFlowDisplayUnit = .ReadString 'labels
                     AppUtilities.MassFlowDisplayUnit = .ReadString

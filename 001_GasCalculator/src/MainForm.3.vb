@@ -29,10 +29,10 @@ Partial Public Class MainForm
         Dim wasFormReady As Boolean = _isFormReady
         _isFormReady = False
 
-        PressureUnit.DisplayUnit = AppUtilities.GaugePressureDisplayUnit
-        DesignPressureUnit.DisplayUnit = AppUtilities.GaugePressureDisplayUnit
-        TemperatureUnit.DisplayUnit = AppUtilities.TemperatureDisplayUnit
-        SideStreamSuctionTempConverter.DisplayUnit = AppUtilities.TemperatureDisplayUnit
+        ucPs.DisplayUnit = AppUtilities.GaugePressureDisplayUnit
+        ucPd.DisplayUnit = AppUtilities.GaugePressureDisplayUnit
+        ucTs.DisplayUnit = AppUtilities.TemperatureDisplayUnit
+        ucSSTs.DisplayUnit = AppUtilities.TemperatureDisplayUnit
         ucCooler.DisplayUnit = AppUtilities.TemperatureDisplayUnit
         ucEstTd.DisplayUnit = AppUtilities.TemperatureDisplayUnit
         ucATMPress.DisplayUnit = AppUtilities.AbsPressureDisplayUnit
@@ -62,10 +62,10 @@ Partial Public Class MainForm
             .Columns(5).HeaderText = "Dropout"
             .Columns(6).HeaderText = "Final" & vbCrLf & "Flow"
             ' Blank or non-numeric flow text parses as zero and is written back as "0.0000".
-            .Item(3, 0).Value = Format(PressureUnit.Convert(AppUtilities.ParseFloatOrZero(CStr(.Item(3, 0).Value)), UnitTypeEnum.TypeFlowRate, AppUtilities.FlowGridMassUnit, AppUtilities.MassFlowDisplayUnit), "#######0.0000")
-            .Item(4, 0).Value = Format(PressureUnit.Convert(AppUtilities.ParseFloatOrZero(CStr(.Item(4, 0).Value)), UnitTypeEnum.TypeFlowRate, AppUtilities.FlowGridMassUnit, AppUtilities.MassFlowDisplayUnit), "#######0.0000")
-            .Item(3, 1).Value = Format(PressureUnit.Convert(AppUtilities.ParseFloatOrZero(CStr(.Item(3, 1).Value)), UnitTypeEnum.TypeFlowRate, AppUtilities.FlowGridVolumeUnit, AppUtilities.VolumeFlowDisplayUnit), "#######0.0000")
-            .Item(4, 1).Value = Format(PressureUnit.Convert(AppUtilities.ParseFloatOrZero(CStr(.Item(4, 1).Value)), UnitTypeEnum.TypeFlowRate, AppUtilities.FlowGridVolumeUnit, AppUtilities.VolumeFlowDisplayUnit), "#######0.0000")
+            .Item(3, 0).Value = Format(ucPs.Convert(AppUtilities.ParseFloatOrZero(CStr(.Item(3, 0).Value)), UnitTypeEnum.TypeFlowRate, AppUtilities.FlowGridMassUnit, AppUtilities.MassFlowDisplayUnit), "#######0.0000")
+            .Item(4, 0).Value = Format(ucPs.Convert(AppUtilities.ParseFloatOrZero(CStr(.Item(4, 0).Value)), UnitTypeEnum.TypeFlowRate, AppUtilities.FlowGridMassUnit, AppUtilities.MassFlowDisplayUnit), "#######0.0000")
+            .Item(3, 1).Value = Format(ucPs.Convert(AppUtilities.ParseFloatOrZero(CStr(.Item(3, 1).Value)), UnitTypeEnum.TypeFlowRate, AppUtilities.FlowGridVolumeUnit, AppUtilities.VolumeFlowDisplayUnit), "#######0.0000")
+            .Item(4, 1).Value = Format(ucPs.Convert(AppUtilities.ParseFloatOrZero(CStr(.Item(4, 1).Value)), UnitTypeEnum.TypeFlowRate, AppUtilities.FlowGridVolumeUnit, AppUtilities.VolumeFlowDisplayUnit), "#######0.0000")
             .Item(0, 0).Value = "Mass Flow (" & AppUtilities.MassFlowDisplayUnit & "):"
             .Item(0, 1).Value = "Flow (Vapor " & AppUtilities.VolumeFlowDisplayUnit & ", Liquid "
             ' Liquid flow is labelled GPM when the mass unit contains "lb", otherwise LPM.
@@ -204,7 +204,7 @@ Partial Public Class MainForm
                 If Not AppUtilities.CustomBaseCancelled Or iChecked = 0 Then
                     ' The stored values are in deg F and psiA and are shown in the saved
                     ' temperature and pressure display units.
-                    menuSelected.Text = "Custom: Base Temperature: " & Format(PressureUnit.Convert(AppUtilities.BaseTemperatureF, UnitTypeEnum.TypeTemperature, "deg F", AppUtilities.TemperatureDisplayUnit), "########0.00") & " " & AppUtilities.TemperatureDisplayUnit & ", Base Pressure: " & Format(PressureUnit.Convert(AppUtilities.BasePressurePSIA, UnitTypeEnum.TypeAbsPressure, "psiA", AppUtilities.AbsPressureDisplayUnit), "########0.00") & " " & AppUtilities.AbsPressureDisplayUnit
+                    menuSelected.Text = "Custom: Base Temperature: " & Format(ucPs.Convert(AppUtilities.BaseTemperatureF, UnitTypeEnum.TypeTemperature, "deg F", AppUtilities.TemperatureDisplayUnit), "########0.00") & " " & AppUtilities.TemperatureDisplayUnit & ", Base Pressure: " & Format(ucPs.Convert(AppUtilities.BasePressurePSIA, UnitTypeEnum.TypeAbsPressure, "psiA", AppUtilities.AbsPressureDisplayUnit), "########0.00") & " " & AppUtilities.AbsPressureDisplayUnit
                 Else
                     CType(mnuTempPressBase.DropDownItems(iChecked), ToolStripMenuItem).Checked = True
                     CType(mnuTempPressBase.DropDownItems(0), ToolStripMenuItem).Checked = False
@@ -212,9 +212,9 @@ Partial Public Class MainForm
         End Select
 
         ' The base temperature is kept in Rankine. For example, 60 deg F gives 519.67 R.
-        PressureUnit.BaseTemperatureR = PressureUnit.Convert(AppUtilities.BaseTemperatureF, UnitTypeEnum.TypeTemperature, "deg F", "R")
+        ucPs.BaseTemperatureR = ucPs.Convert(AppUtilities.BaseTemperatureF, UnitTypeEnum.TypeTemperature, "deg F", "R")
         ' BasePressurePSIA is already in psiA, so this conversion keeps the value as it is.
-        PressureUnit.BasePressurePSIA = PressureUnit.Convert(AppUtilities.BasePressurePSIA, UnitTypeEnum.TypeAbsPressure, "psiA", "psiA")
+        ucPs.BasePressurePSIA = ucPs.Convert(AppUtilities.BasePressurePSIA, UnitTypeEnum.TypeAbsPressure, "psiA", "psiA")
 
         ' Settings are saved before the recalculation, so a calculation error does not lose the
         ' new base.

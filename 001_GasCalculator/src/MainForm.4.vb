@@ -23,24 +23,24 @@ Partial Public Class MainForm
             AppUtilities.PrimaryStreamCalculator.SetWetCompoundAmounts(AppUtilities.PrimaryValues)
         End If
 
-        AppUtilities.PrimaryStreamCalculator.CalculationTemperature = PressureUnit.Convert(TemperatureUnit.ReturnValue, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K")
+        AppUtilities.PrimaryStreamCalculator.CalculationTemperature = ucPs.Convert(ucTs.ReturnValue, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K")
         ' Pressure is floored at 0.1 so the flash never gets a zero or negative value.
-        AppUtilities.PrimaryStreamCalculator.CalculationPressure = Math.Max(PressureUnit.Convert(suctionPressure, UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm"), 0.1)
+        AppUtilities.PrimaryStreamCalculator.CalculationPressure = Math.Max(ucPs.Convert(suctionPressure, UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm"), 0.1)
         ' The first flash only sets the phase split. The real flow is assigned after the grid is
         ' read.
         AppUtilities.PrimaryStreamCalculator.CalculationFlowrate = 100
 
-        PressureUnit.MoleWeight = AppUtilities.PrimaryStreamCalculator.GlobalMolecularWeight
+        ucPs.MoleWeight = AppUtilities.PrimaryStreamCalculator.GlobalMolecularWeight
         ' The last list item means dry gas. Humidity is applied only for another item whose text
         ' parses above zero.
         If cmbRelHumidity.SelectedIndex <> cmbRelHumidity.Items.Count - 1 Then 'wet gas
             If Val(cmbRelHumidity.Text) > 0 Then
                 If optDetailed.Checked Then
-                    If Not TrySetRelativeHumidity(AppUtilities.PrimaryStreamCalculator, TemperatureUnit.ReturnValue, PressureUnit.ReturnValue, Val(cmbRelHumidity.Text)) Then
+                    If Not TrySetRelativeHumidity(AppUtilities.PrimaryStreamCalculator, ucTs.ReturnValue, ucPs.ReturnValue, Val(cmbRelHumidity.Text)) Then
                     End If
                 Else
                     ' The percentage is passed as a fraction, so 60 becomes 0.6.
-                    TrySetHumidityAmounts(AppUtilities.PrimaryStreamCalculator, Val(cmbRelHumidity.Text) * 0.01, TemperatureUnit.ReturnValue, PressureUnit.ReturnValue)
+                    TrySetHumidityAmounts(AppUtilities.PrimaryStreamCalculator, Val(cmbRelHumidity.Text) * 0.01, ucTs.ReturnValue, ucPs.ReturnValue)
                 End If
             End If
         End If
@@ -55,10 +55,10 @@ Partial Public Class MainForm
         End If
         ' The molecular weight switches to the vapour phase, so flow conversions use the gas
         ' leaving the knockout.
-        PressureUnit.MoleWeight = AppUtilities.PrimaryStreamCalculator.GasMolecularWeight
+        ucPs.MoleWeight = AppUtilities.PrimaryStreamCalculator.GasMolecularWeight
 
         If AppUtilities.PrimaryStreamCalculator.VaporRatio > 0 Then
-            PressureUnit.MoleWeight = AppUtilities.PrimaryStreamCalculator.GasMolecularWeight
+            ucPs.MoleWeight = AppUtilities.PrimaryStreamCalculator.GasMolecularWeight
             Dim errorCount As Integer
             Dim compoundCasNumbers() As String
             Dim gasAmounts() As Double
@@ -86,21 +86,21 @@ Partial Public Class MainForm
                     ReDim Preserve AppUtilities.SecondaryLabels(AppUtilities.SecondaryLabels.Length - 2)
                 End If
             End If
-            PressureUnit.BaseZ = 1
+            ucPs.BaseZ = 1
 
             ' Column 3 is the first stage and column 4 the second. In mass-flow mode row 0 is the
             ' entered value and row 1 is derived; otherwise row 1 is entered and row 0 is derived.
             If mnuMassFlowMode.Checked Then
-                gridFlowDropout.Item(3, 1).Value = Format(PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(3, 0).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, AppUtilities.VolumeFlowDisplayUnit), "###########0.00")
+                gridFlowDropout.Item(3, 1).Value = Format(ucPs.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(3, 0).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, AppUtilities.VolumeFlowDisplayUnit), "###########0.00")
             Else
-                gridFlowDropout.Item(3, 0).Value = Format(PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(3, 1).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, AppUtilities.VolumeFlowDisplayUnit, AppUtilities.MassFlowDisplayUnit), "###########0.00")
+                gridFlowDropout.Item(3, 0).Value = Format(ucPs.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(3, 1).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, AppUtilities.VolumeFlowDisplayUnit, AppUtilities.MassFlowDisplayUnit), "###########0.00")
             End If
             Dim flowRate As Double
-            flowRate = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(3, 0).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, "lb/hr")
+            flowRate = ucPs.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(3, 0).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, "lb/hr")
             ' Dividing lb/hr by the molecular weight gives lbmol/hr, and dividing by 2.20462 lb/kg
             ' gives kgmol/hr. Example: 10000 lb/hr at MW 20 gives 500 lbmol/hr, or about 226.8
             ' kgmol/hr.
-            flowRate = flowRate / PressureUnit.MoleWeight / 2.20462 'kgmol/hr
+            flowRate = flowRate / ucPs.MoleWeight / 2.20462 'kgmol/hr
             Dim liquidDropOut As Double = AppUtilities.PrimaryStreamCalculator.LiquidDropOut
             AppUtilities.PrimaryStreamCalculator.CalculationFlowrate = flowRate
 
@@ -109,14 +109,14 @@ Partial Public Class MainForm
             ' Pressures arrive as gauge, so atmospheric pressure is added to get an absolute
             ' ratio. Example: 50 and 150 psiG with 14.7 atmospheric gives 164.7 / 64.7 ≈ 2.55.
             pressureRatio = (dischargePressure + ucATMPress.ReturnValue) / (suctionPressure + ucATMPress.ReturnValue)
-            suctionTempR = PressureUnit.Convert(TemperatureUnit.ReturnValue, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "R")
+            suctionTempR = ucPs.Convert(ucTs.ReturnValue, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "R")
             ' Discharge temperature is T2 = T1 * ratio^(1 - 1/n), worked in Rankine and then
             ' shifted back to deg F. Example: 520 R, ratio 2.55, n 1.3 gives about 645 R, or about
             ' 186 deg F.
-            dischargeTempF = suctionTempR * pressureRatio ^ (1 - 1 / AppUtilities.PrimaryStreamCalculator.GasN(PressureUnit.Convert(dischargePressure, UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm"))) - 459.67
+            dischargeTempF = suctionTempR * pressureRatio ^ (1 - 1 / AppUtilities.PrimaryStreamCalculator.GasN(ucPs.Convert(dischargePressure, UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm"))) - 459.67
 
-            AppUtilities.PrimaryStreamCalculator.CalculationTemperature = PressureUnit.Convert(dischargeTempF, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K")
-            AppUtilities.PrimaryStreamCalculator.CalculationPressure = Math.Max(PressureUnit.Convert(dischargePressure, UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm"), 0.1)
+            AppUtilities.PrimaryStreamCalculator.CalculationTemperature = ucPs.Convert(dischargeTempF, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K")
+            AppUtilities.PrimaryStreamCalculator.CalculationPressure = Math.Max(ucPs.Convert(dischargePressure, UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm"), 0.1)
 
             Try
                 ' The discharge flash is fed with the vapour amounts copied from the suction
@@ -130,7 +130,7 @@ Partial Public Class MainForm
             If AppUtilities.PrimaryStreamCalculator.VaporRatio <= 0 Then
                 Return False
             End If
-            PressureUnit.MoleWeight = AppUtilities.PrimaryStreamCalculator.GasMolecularWeight
+            ucPs.MoleWeight = AppUtilities.PrimaryStreamCalculator.GasMolecularWeight
             ' isBothStage comes from IsSideStreamValid, so both tests follow the same flag.
             If (isBothStage) And AppUtilities.IsSideStreamValid Then
 
@@ -138,17 +138,17 @@ Partial Public Class MainForm
                 AppUtilities.SecondaryStreamCalculator.SetWetCompoundAmounts(AppUtilities.TertiaryValues)
                 ' The side stream is flashed at the first stage's discharge pressure.
                 AppUtilities.SecondaryStreamCalculator.CalculationPressure = Math.Max(AppUtilities.PrimaryStreamCalculator.CalculationPressure, 0.1)
-                AppUtilities.SecondaryStreamCalculator.CalculationTemperature = PressureUnit.Convert(SideStreamSuctionTempConverter.ReturnValue, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K")
+                AppUtilities.SecondaryStreamCalculator.CalculationTemperature = ucPs.Convert(ucSSTs.ReturnValue, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K")
 
                 ' Humidity is not applied to the side stream while AppUtilities.IsCalculating is
                 ' set.
                 If Not (cmbRelHumidity.SelectedIndex = cmbRelHumidity.Items.Count - 1) And Not AppUtilities.IsCalculating Then 'wet gas
                     If Val(cmbRelHumidity.Text) > 0 Then
                         If optDetailed.Checked Then
-                            If Not TrySetRelativeHumidity(AppUtilities.SecondaryStreamCalculator, SideStreamSuctionTempConverter.ReturnValue, DesignPressureUnit.ReturnValue, Val(cmbRelHumidity.Text)) Then
+                            If Not TrySetRelativeHumidity(AppUtilities.SecondaryStreamCalculator, ucSSTs.ReturnValue, ucPd.ReturnValue, Val(cmbRelHumidity.Text)) Then
                             End If
                         Else
-                            TrySetHumidityAmounts(AppUtilities.SecondaryStreamCalculator, Val(cmbRelHumidity.Text) * 0.01, SideStreamSuctionTempConverter.ReturnValue, DesignPressureUnit.ReturnValue)
+                            TrySetHumidityAmounts(AppUtilities.SecondaryStreamCalculator, Val(cmbRelHumidity.Text) * 0.01, ucSSTs.ReturnValue, ucPd.ReturnValue)
                         End If
                     End If
                 End If
@@ -165,17 +165,17 @@ Partial Public Class MainForm
                 AppUtilities.SecondaryStreamCalculator.SetWetCompoundAmounts(AppUtilities.TertiaryValues)
 
                 ' The side stream uses the whole-stream molecular weight, not the gas-phase value.
-                PressureUnit.MoleWeight = AppUtilities.SecondaryStreamCalculator.GlobalMolecularWeight
-                PressureUnit.BaseZ = 1
+                ucPs.MoleWeight = AppUtilities.SecondaryStreamCalculator.GlobalMolecularWeight
+                ucPs.BaseZ = 1
                 If mnuMassFlowMode.Checked Then
-                    gridFlowDropout.Item(4, 1).Value = Format(PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(4, 0).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, AppUtilities.VolumeFlowDisplayUnit), "###########0.00")
+                    gridFlowDropout.Item(4, 1).Value = Format(ucPs.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(4, 0).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, AppUtilities.VolumeFlowDisplayUnit), "###########0.00")
                 Else
-                    gridFlowDropout.Item(4, 0).Value = Format(PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(4, 1).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, AppUtilities.VolumeFlowDisplayUnit, AppUtilities.MassFlowDisplayUnit), "###########0.00")
+                    gridFlowDropout.Item(4, 0).Value = Format(ucPs.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(4, 1).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, AppUtilities.VolumeFlowDisplayUnit, AppUtilities.MassFlowDisplayUnit), "###########0.00")
                 End If
 
                 Dim secondStageFlowRate As Double
-                secondStageFlowRate = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(4, 0).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, "lb/hr")
-                secondStageFlowRate = secondStageFlowRate / PressureUnit.MoleWeight / 2.20462 'kgmol/hr
+                secondStageFlowRate = ucPs.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(4, 0).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, "lb/hr")
+                secondStageFlowRate = secondStageFlowRate / ucPs.MoleWeight / 2.20462 'kgmol/hr
                 AppUtilities.SecondaryStreamCalculator.CalculationFlowrate = secondStageFlowRate
 
                 flowRate = flowRate + secondStageFlowRate
@@ -183,7 +183,7 @@ Partial Public Class MainForm
 
             ' The cooler outlet temperature is set before mixing, so the final flash runs at
             ' cooler conditions.
-            AppUtilities.PrimaryStreamCalculator.CalculationTemperature = PressureUnit.Convert(ucCooler.ReturnValue, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K")
+            AppUtilities.PrimaryStreamCalculator.CalculationTemperature = ucPs.Convert(ucCooler.ReturnValue, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K")
 
             'Only re-evaluate if there is a liquid dropout
             If (isBothStage) AndAlso Not ((AppUtilities.PrimaryStreamCalculator.CalculationFlowrate <= 0) Or (AppUtilities.SecondaryStreamCalculator.CalculationFlowrate <= 0)) Then
@@ -191,7 +191,7 @@ Partial Public Class MainForm
                 ' mixes the two calculators at the primary pressure.
                 If optLite.Checked Then
 
-                    If Not TryMixStreams(DesignPressureUnit.ReturnValue, PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(3, 1).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, AppUtilities.VolumeFlowDisplayUnit, "MMscfd"), PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(4, 1).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, AppUtilities.VolumeFlowDisplayUnit, "MMscfd")) Then
+                    If Not TryMixStreams(ucPd.ReturnValue, ucPs.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(3, 1).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, AppUtilities.VolumeFlowDisplayUnit, "MMscfd"), ucPs.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(4, 1).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, AppUtilities.VolumeFlowDisplayUnit, "MMscfd")) Then
                         Return False
                     End If
                 Else

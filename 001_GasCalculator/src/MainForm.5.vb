@@ -37,14 +37,14 @@ Partial Public Class MainForm
             gridResults.Item(column, 0).Value = Format(calc.GasCompressibilityFactor(), "########0.0000")
             gridResults.Item(column, 1).Value = Format(calc.GasSpecificGravity(), "########0.0000")
             gridResults.Item(column, 2).Value = Format(calc.GasCpCvRatio(), "########0.0000")
-            gridResults.Item(column, 5).Value = Format(PressureUnit.Convert(calc.GasIsobaricSpecificHeat(), UnitConversion.UnitTypeEnum.TypeEntropy, "CAL/G-K", AppUtilities.EntropyDisplayUnit), "########0.0000")
-            gridResults.Item(column, 6).Value = Format(PressureUnit.Convert(calc.GasIsochoricSpecificHeat(), UnitConversion.UnitTypeEnum.TypeEntropy, "CAL/G-K", AppUtilities.EntropyDisplayUnit), "########0.0000")
-            gridResults.Item(column, 7).Value = Format(PressureUnit.Convert(calc.GasDensity(), UnitConversion.UnitTypeEnum.TypeDensity, "g/cm³", AppUtilities.DensityDisplayUnit), "########0.0000")
-            gridResults.Item(column, 8).Value = Format(PressureUnit.Convert(calc.GasSoundSpeed(), UnitConversion.UnitTypeEnum.TypeSpeedOfSound, "M/S", AppUtilities.SoundSpeedDisplayUnit), "########0.0")
-            gridResults.Item(column, 9).Value = Format(PressureUnit.Convert(calc.GasMassEnthalpy(), UnitConversion.UnitTypeEnum.TypeEnthalpy, "CAL/G", AppUtilities.EnthalpyDisplayUnit), "########0.0000")
-            gridResults.Item(column, 10).Value = Format(PressureUnit.Convert(calc.GasMassEntropy(), UnitConversion.UnitTypeEnum.TypeEntropy, "CAL/G-K", AppUtilities.EntropyDisplayUnit), "########0.0000")
-            gridResults.Item(column, 11).Value = Format(PressureUnit.Convert(calc.GasDynamicViscosity(), UnitConversion.UnitTypeEnum.TypeViscosity, "PA-S", AppUtilities.ViscosityDisplayUnit), "Scientific")
-            gridResults.Item(column, 12).Value = Format(PressureUnit.Convert(calc.GasThermalConductivity(), UnitConversion.UnitTypeEnum.TypeThermalConductivity, "W/m-K", AppUtilities.ConductivityDisplayUnit), "Scientific")
+            gridResults.Item(column, 5).Value = Format(ucPs.Convert(calc.GasIsobaricSpecificHeat(), UnitConversion.UnitTypeEnum.TypeEntropy, "CAL/G-K", AppUtilities.EntropyDisplayUnit), "########0.0000")
+            gridResults.Item(column, 6).Value = Format(ucPs.Convert(calc.GasIsochoricSpecificHeat(), UnitConversion.UnitTypeEnum.TypeEntropy, "CAL/G-K", AppUtilities.EntropyDisplayUnit), "########0.0000")
+            gridResults.Item(column, 7).Value = Format(ucPs.Convert(calc.GasDensity(), UnitConversion.UnitTypeEnum.TypeDensity, "g/cm³", AppUtilities.DensityDisplayUnit), "########0.0000")
+            gridResults.Item(column, 8).Value = Format(ucPs.Convert(calc.GasSoundSpeed(), UnitConversion.UnitTypeEnum.TypeSpeedOfSound, "M/S", AppUtilities.SoundSpeedDisplayUnit), "########0.0")
+            gridResults.Item(column, 9).Value = Format(ucPs.Convert(calc.GasMassEnthalpy(), UnitConversion.UnitTypeEnum.TypeEnthalpy, "CAL/G", AppUtilities.EnthalpyDisplayUnit), "########0.0000")
+            gridResults.Item(column, 10).Value = Format(ucPs.Convert(calc.GasMassEntropy(), UnitConversion.UnitTypeEnum.TypeEntropy, "CAL/G-K", AppUtilities.EntropyDisplayUnit), "########0.0000")
+            gridResults.Item(column, 11).Value = Format(ucPs.Convert(calc.GasDynamicViscosity(), UnitConversion.UnitTypeEnum.TypeViscosity, "PA-S", AppUtilities.ViscosityDisplayUnit), "Scientific")
+            gridResults.Item(column, 12).Value = Format(ucPs.Convert(calc.GasThermalConductivity(), UnitConversion.UnitTypeEnum.TypeThermalConductivity, "W/m-K", AppUtilities.ConductivityDisplayUnit), "Scientific")
         End If
         calc = Nothing
     End Sub
@@ -91,7 +91,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub HandleEnterKeyPress(ByVal sender As Object) Handles ucCooler.EnterKeyPressed, SideStreamSuctionTempConverter.EnterKeyPressed, TemperatureUnit.EnterKeyPressed, DesignPressureUnit.EnterKeyPressed, PressureUnit.EnterKeyPressed, ucATMPress.EnterKeyPressed
+    Private Sub HandleEnterKeyPress(ByVal sender As Object) Handles ucCooler.EnterKeyPressed, ucSSTs.EnterKeyPressed, ucTs.EnterKeyPressed, ucPd.EnterKeyPressed, ucPs.EnterKeyPressed, ucATMPress.EnterKeyPressed
         ' Enter moves focus forward through tab stops, into nested controls, and wraps back to the
         ' first control after the last.
         Me.SelectNextControl(sender, True, True, True, True)
@@ -103,21 +103,21 @@ Partial Public Class MainForm
     ''' moves to that value, so the bound stays in place on later edits.
     ''' </summary>
     Private Sub ClampPressureLimits()
-        If PressureUnit.ReturnValue + ucATMPress.ReturnValue > _maxSumPs Then
-            PressureUnit.ReturnValue = _maxSumPs - ucATMPress.ReturnValue
-            PressureUnit.Max = PressureUnit.ReturnValue
+        If ucPs.ReturnValue + ucATMPress.ReturnValue > _maxSumPs Then
+            ucPs.ReturnValue = _maxSumPs - ucATMPress.ReturnValue
+            ucPs.Max = ucPs.ReturnValue
         End If
-        If PressureUnit.ReturnValue + ucATMPress.ReturnValue < _minSumPs Then
-            PressureUnit.ReturnValue = _minSumPs - ucATMPress.ReturnValue
-            PressureUnit.Min = PressureUnit.ReturnValue
+        If ucPs.ReturnValue + ucATMPress.ReturnValue < _minSumPs Then
+            ucPs.ReturnValue = _minSumPs - ucATMPress.ReturnValue
+            ucPs.Min = ucPs.ReturnValue
         End If
-        If DesignPressureUnit.ReturnValue + ucATMPress.ReturnValue > _maxSumPd Then
-            DesignPressureUnit.ReturnValue = _maxSumPd - ucATMPress.ReturnValue
-            DesignPressureUnit.Max = DesignPressureUnit.ReturnValue
+        If ucPd.ReturnValue + ucATMPress.ReturnValue > _maxSumPd Then
+            ucPd.ReturnValue = _maxSumPd - ucATMPress.ReturnValue
+            ucPd.Max = ucPd.ReturnValue
         End If
-        If DesignPressureUnit.ReturnValue + ucATMPress.ReturnValue < _minSumPd Then
-            DesignPressureUnit.ReturnValue = _minSumPd - ucATMPress.ReturnValue
-            DesignPressureUnit.Min = DesignPressureUnit.ReturnValue
+        If ucPd.ReturnValue + ucATMPress.ReturnValue < _minSumPd Then
+            ucPd.ReturnValue = _minSumPd - ucATMPress.ReturnValue
+            ucPd.Min = ucPd.ReturnValue
         End If
     End Sub
 
@@ -125,7 +125,7 @@ Partial Public Class MainForm
     ''' Clamping runs every time one of these controls loses focus, but recalculation runs only when
     ''' _dataChanged is set, and that flag is then cleared.
     ''' </summary>
-    Private Sub HandleUnitConvertLeave(ByVal sender As Object, ByVal e As EventArgs) Handles ucCooler.Leave, SideStreamSuctionTempConverter.Leave, TemperatureUnit.Leave, DesignPressureUnit.Leave, PressureUnit.Leave, ucATMPress.Leave
+    Private Sub HandleUnitConvertLeave(ByVal sender As Object, ByVal e As EventArgs) Handles ucCooler.Leave, ucSSTs.Leave, ucTs.Leave, ucPd.Leave, ucPs.Leave, ucATMPress.Leave
         ClampPressureLimits()
         If _dataChanged Then
             Recalculate()

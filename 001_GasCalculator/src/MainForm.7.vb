@@ -199,11 +199,11 @@ Partial Public Class MainForm
         strReport &= "Gas Conditions:" & vbNewLine
         strReport &= "===============" & vbNewLine
         strReport &= Microsoft.VisualBasic.Right(Space(30) & "Atmospheric Pressure:", 30) & Delim & ucATMPress.DisplayValue & Delim & ucATMPress.DisplayUnit & vbNewLine
-        strReport &= Microsoft.VisualBasic.Right(Space(30) & "Suction Pressure:", 30) & Delim & PressureUnit.DisplayValue & Delim & PressureUnit.DisplayUnit & vbNewLine
-        strReport &= Microsoft.VisualBasic.Right(Space(30) & "Discharge Pressure:", 30) & Delim & DesignPressureUnit.DisplayValue & Delim & DesignPressureUnit.DisplayUnit & vbNewLine
-        strReport &= Microsoft.VisualBasic.Right(Space(30) & "Suction Temp. Inlet Gas:", 30) & Delim & TemperatureUnit.DisplayValue & Delim & TemperatureUnit.DisplayUnit & vbNewLine
+        strReport &= Microsoft.VisualBasic.Right(Space(30) & "Suction Pressure:", 30) & Delim & ucPs.DisplayValue & Delim & ucPs.DisplayUnit & vbNewLine
+        strReport &= Microsoft.VisualBasic.Right(Space(30) & "Discharge Pressure:", 30) & Delim & ucPd.DisplayValue & Delim & ucPd.DisplayUnit & vbNewLine
+        strReport &= Microsoft.VisualBasic.Right(Space(30) & "Suction Temp. Inlet Gas:", 30) & Delim & ucTs.DisplayValue & Delim & ucTs.DisplayUnit & vbNewLine
         strReport &= Microsoft.VisualBasic.Right(Space(30) & "Cooler Temperature:", 30) & Delim & ucCooler.DisplayValue & Delim & ucCooler.DisplayUnit & vbNewLine
-        strReport &= Microsoft.VisualBasic.Right(Space(30) & "Suction Temp. Side Stream:", 30) & Delim & SideStreamSuctionTempConverter.DisplayValue & Delim & SideStreamSuctionTempConverter.DisplayUnit & vbNewLine & vbNewLine
+        strReport &= Microsoft.VisualBasic.Right(Space(30) & "Suction Temp. Side Stream:", 30) & Delim & ucSSTs.DisplayValue & Delim & ucSSTs.DisplayUnit & vbNewLine & vbNewLine
 
         'RE-POPULATE SIDE STREAM COMPOSITION
         With gridGases

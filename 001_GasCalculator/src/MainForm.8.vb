@@ -143,21 +143,21 @@ Partial Public Class MainForm
         End If
 
         'Set property inputs (units are assumed according to default unit selection from SFA Interface)
-        SFAStreamDll.CalculationTemperature = PressureUnit.Convert(SideStreamSuctionTempConverter.ReturnValue, UnitTypeEnum.TypeTemperature, "deg F", "K")
+        SFAStreamDll.CalculationTemperature = ucPs.Convert(ucSSTs.ReturnValue, UnitTypeEnum.TypeTemperature, "deg F", "K")
         ' Flash pressure has a floor of 0.1 atm, so a zero or negative converted pressure never
         ' reaches the calculator.
-        SFAStreamDll.CalculationPressure = Math.Max(CDbl(PressureUnit.Convert(DesignPressureUnit.ReturnValue, UnitTypeEnum.TypePressure, "psiG", "atm")), 0.1)
+        SFAStreamDll.CalculationPressure = Math.Max(CDbl(ucPs.Convert(ucPd.ReturnValue, UnitTypeEnum.TypePressure, "psiG", "atm")), 0.1)
 
         'Set relative humidity if selected
         If cmbRelHumidity.SelectedIndex <> cmbRelHumidity.Items.Count - 1 AndAlso Val(cmbRelHumidity.Text) > 0 Then
             If optDetailed.Checked Then
-                If Not TrySetRelativeHumidity(SFAStreamDll, SideStreamSuctionTempConverter.ReturnValue, DesignPressureUnit.ReturnValue, Val(cmbRelHumidity.Text)) Then
+                If Not TrySetRelativeHumidity(SFAStreamDll, ucSSTs.ReturnValue, ucPd.ReturnValue, Val(cmbRelHumidity.Text)) Then
                     ShowError("[WARN] Failed to set relative humidity @ side stream conditions; input gas may already contain liquid. ")
                 End If
             Else
                 ' This path takes a fraction, for example 60 becomes 0.6. The detailed path takes
                 ' the percent as entered. A failure only warns, and the flash still runs.
-                If Not TrySetHumidityAmounts(SFAStreamDll, Val(cmbRelHumidity.Text) * 0.01, SideStreamSuctionTempConverter.ReturnValue, DesignPressureUnit.ReturnValue) Then
+                If Not TrySetHumidityAmounts(SFAStreamDll, Val(cmbRelHumidity.Text) * 0.01, ucSSTs.ReturnValue, ucPd.ReturnValue) Then
                     ShowError("[WARN] Failed to set relative humidity @ side stream conditions; input gas may already contain liquid. ")
                 End If
             End If
@@ -309,19 +309,19 @@ Partial Public Class MainForm
 
             ' Flows are stored in fixed units: row 0 in lb/hr and row 1 in MMscfd.
             ' RestoreProcessState converts them back to the current display units.
-            .CompressorMassFlow = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(3, 0).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, "lb/hr")
-            .CompressorVolumeFlow = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(3, 1).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.VolumeFlowDisplayUnit, "MMscfd")
-            .FinalMassFlow = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(6, 0).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, "lb/hr")
-            .FinalVolumeFlow = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(6, 1).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.VolumeFlowDisplayUnit, "MMscfd")
-            .SideStreamMassFlow = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(4, 0).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, "lb/hr")
-            .SideStreamVolumeFlow = PressureUnit.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(4, 1).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.VolumeFlowDisplayUnit, "MMscfd")
+            .CompressorMassFlow = ucPs.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(3, 0).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, "lb/hr")
+            .CompressorVolumeFlow = ucPs.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(3, 1).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.VolumeFlowDisplayUnit, "MMscfd")
+            .FinalMassFlow = ucPs.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(6, 0).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, "lb/hr")
+            .FinalVolumeFlow = ucPs.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(6, 1).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.VolumeFlowDisplayUnit, "MMscfd")
+            .SideStreamMassFlow = ucPs.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(4, 0).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, "lb/hr")
+            .SideStreamVolumeFlow = ucPs.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout(4, 1).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.VolumeFlowDisplayUnit, "MMscfd")
 
             .AtmPressure = ucATMPress.ReturnValue
-            .SuctionPressure = PressureUnit.ReturnValue
-            .DischargePressure = DesignPressureUnit.ReturnValue
-            .SuctionTemperature = TemperatureUnit.ReturnValue
+            .SuctionPressure = ucPs.ReturnValue
+            .DischargePressure = ucPd.ReturnValue
+            .SuctionTemperature = ucTs.ReturnValue
             .CoolerTemperature = ucCooler.ReturnValue
-            .SideStreamTemperature = SideStreamSuctionTempConverter.ReturnValue
+            .SideStreamTemperature = ucSSTs.ReturnValue
         End With
     End Sub
     ''' <summary>
@@ -369,10 +369,10 @@ Partial Public Class MainForm
                 Next
                 LoadFromPreviousProcess(processIndex)
             Else
-                PressureUnit.LockText = False
-                PressureUnit.TextBackColor = Color.White
-                TemperatureUnit.LockText = False
-                TemperatureUnit.TextBackColor = Color.White
+                ucPs.LockText = False
+                ucPs.TextBackColor = Color.White
+                ucTs.LockText = False
+                ucTs.TextBackColor = Color.White
                 gridGases.Columns(3).ReadOnly = False
                 For count = 0 To gridGases.Rows.Count - 1
                     gridGases(3, count).Style.BackColor = Color.White
@@ -395,26 +395,26 @@ Partial Public Class MainForm
             End If
             ' Linked processes keep the column 3 flows set by LoadFromPreviousProcess.
             If Not .IsLinked Then
-                gridFlowDropout(3, 0).Value = Format(PressureUnit.Convert(.CompressorMassFlow, UnitTypeEnum.TypeFlowRate, "lb/hr", AppUtilities.MassFlowDisplayUnit), "###########0.00")
-                gridFlowDropout(3, 1).Value = Format(PressureUnit.Convert(.CompressorVolumeFlow, UnitTypeEnum.TypeFlowRate, "MMscfd", AppUtilities.VolumeFlowDisplayUnit), "###########0.00")
+                gridFlowDropout(3, 0).Value = Format(ucPs.Convert(.CompressorMassFlow, UnitTypeEnum.TypeFlowRate, "lb/hr", AppUtilities.MassFlowDisplayUnit), "###########0.00")
+                gridFlowDropout(3, 1).Value = Format(ucPs.Convert(.CompressorVolumeFlow, UnitTypeEnum.TypeFlowRate, "MMscfd", AppUtilities.VolumeFlowDisplayUnit), "###########0.00")
             End If
-            gridFlowDropout(4, 0).Value = Format(PressureUnit.Convert(.SideStreamMassFlow, UnitTypeEnum.TypeFlowRate, "lb/hr", AppUtilities.MassFlowDisplayUnit), "###########0.00")
-            gridFlowDropout(4, 1).Value = Format(PressureUnit.Convert(.SideStreamVolumeFlow, UnitTypeEnum.TypeFlowRate, "MMscfd", AppUtilities.VolumeFlowDisplayUnit), "###########0.00")
+            gridFlowDropout(4, 0).Value = Format(ucPs.Convert(.SideStreamMassFlow, UnitTypeEnum.TypeFlowRate, "lb/hr", AppUtilities.MassFlowDisplayUnit), "###########0.00")
+            gridFlowDropout(4, 1).Value = Format(ucPs.Convert(.SideStreamVolumeFlow, UnitTypeEnum.TypeFlowRate, "MMscfd", AppUtilities.VolumeFlowDisplayUnit), "###########0.00")
 
             ' The converter's range is widened first so the stored value lies within it when
             ' assigned.
-            If .SuctionPressure < PressureUnit.Min Then PressureUnit.Min = .SuctionPressure
-            If .SuctionPressure > PressureUnit.Max Then PressureUnit.Max = .SuctionPressure
-            PressureUnit.ReturnValue = .SuctionPressure
+            If .SuctionPressure < ucPs.Min Then ucPs.Min = .SuctionPressure
+            If .SuctionPressure > ucPs.Max Then ucPs.Max = .SuctionPressure
+            ucPs.ReturnValue = .SuctionPressure
 
-            If .DischargePressure < DesignPressureUnit.Min Then DesignPressureUnit.Min = .DischargePressure
-            If .DischargePressure > DesignPressureUnit.Max Then DesignPressureUnit.Max = .DischargePressure
-            DesignPressureUnit.ReturnValue = .DischargePressure
+            If .DischargePressure < ucPd.Min Then ucPd.Min = .DischargePressure
+            If .DischargePressure > ucPd.Max Then ucPd.Max = .DischargePressure
+            ucPd.ReturnValue = .DischargePressure
 
-            TemperatureUnit.ReturnValue = .SuctionTemperature
+            ucTs.ReturnValue = .SuctionTemperature
             ucCooler.ReturnValue = .CoolerTemperature
 
-            SideStreamSuctionTempConverter.ReturnValue = .SideStreamTemperature
+            ucSSTs.ReturnValue = .SideStreamTemperature
 
             _isRestoringState = False
 

@@ -11,13 +11,13 @@ Partial Public Class MainForm
 #Region ".................. Assign Pressure Range Constraints to Unit Conversion Boxes ......."
 
     Private Sub ApplyDefaultLimits(sender As Object, e As EventArgs) Handles mnuResetPressureRanges.Click
-        PressureUnit.Min = 50
-        PressureUnit.Max = 300
+        ucPs.Min = 50
+        ucPs.Max = 300
         ' Each ReturnValue lies inside its new Min and Max.
-        PressureUnit.ReturnValue = 100
-        DesignPressureUnit.Min = 100
-        DesignPressureUnit.Max = 600
-        DesignPressureUnit.ReturnValue = 300
+        ucPs.ReturnValue = 100
+        ucPd.Min = 100
+        ucPd.Max = 600
+        ucPd.ReturnValue = 300
         Recalculate()
     End Sub
 
@@ -213,13 +213,13 @@ Partial Public Class MainForm
 
 #Region "................... Call to Recalculate Procedure .................."
 
-    Private Sub OnConditionTextAltered(sender As Object) Handles ucCooler.TextAltered, SideStreamSuctionTempConverter.TextAltered, TemperatureUnit.TextAltered, DesignPressureUnit.TextAltered, PressureUnit.TextAltered, ucATMPress.TextAltered
+    Private Sub OnConditionTextAltered(sender As Object) Handles ucCooler.TextAltered, ucSSTs.TextAltered, ucTs.TextAltered, ucPd.TextAltered, ucPs.TextAltered, ucATMPress.TextAltered
         ' Text edits only set _dataChanged. Slider moves recalculate at once through
         ' OnSliderbarAdjusted.
         _dataChanged = True
     End Sub
 
-    Private Sub OnSliderbarAdjusted(sender As Object) Handles ucEstTd.SliderbarAdjusted, ucCooler.SliderbarAdjusted, SideStreamSuctionTempConverter.SliderbarAdjusted, TemperatureUnit.SliderbarAdjusted, DesignPressureUnit.SliderbarAdjusted, PressureUnit.SliderbarAdjusted, ucATMPress.SliderbarAdjusted
+    Private Sub OnSliderbarAdjusted(sender As Object) Handles ucEstTd.SliderbarAdjusted, ucCooler.SliderbarAdjusted, ucSSTs.SliderbarAdjusted, ucTs.SliderbarAdjusted, ucPd.SliderbarAdjusted, ucPs.SliderbarAdjusted, ucATMPress.SliderbarAdjusted
         Recalculate()
     End Sub
 
@@ -244,8 +244,8 @@ Partial Public Class MainForm
         Else
             ' The calculator takes pressure in atm and temperature in K, while the inputs are
             ' psig and °F.
-            Dim pressureAtm As Double = PressureUnit.Convert(pressure, UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm")
-            Dim temperatureK As Double = PressureUnit.Convert(temperature, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K")
+            Dim pressureAtm As Double = ucPs.Convert(pressure, UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm")
+            Dim temperatureK As Double = ucPs.Convert(temperature, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K")
             Dim amounts() As Double = calculator.WetCompoundAmounts
             Try
                 ' Current amounts are written back before humidity is set. An exception from
@@ -287,8 +287,8 @@ Partial Public Class MainForm
             If waterPct = 0 Then
                 Try
                     calculator.SetWetCompoundAmounts(originalAmounts)
-                    pressureAtm = PressureUnit.Convert(pressure, UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm")
-                    temperatureK = PressureUnit.Convert(temperature, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K")
+                    pressureAtm = ucPs.Convert(pressure, UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm")
+                    temperatureK = ucPs.Convert(temperature, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K")
                     calculator.SetRelativeHumidity(temperatureK, pressureAtm, relHumidity * 100)
                     result = True
                 Catch ex As Exception
@@ -313,8 +313,8 @@ Partial Public Class MainForm
                 ' settings.
                 oldPressure = calculator.CalculationPressure
                 oldTemperature = calculator.CalculationTemperature
-                pressureAtm = PressureUnit.Convert(pressure, UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm")
-                temperatureK = PressureUnit.Convert(temperature, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K")
+                pressureAtm = ucPs.Convert(pressure, UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm")
+                temperatureK = ucPs.Convert(temperature, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K")
                 calculator.CalculationPressure = pressureAtm
                 calculator.CalculationTemperature = temperatureK
                 Try
@@ -370,10 +370,10 @@ Partial Public Class MainForm
                 LoadFromPreviousProcess(_currentProcessIndex)
                 Recalculate()
             Else
-                PressureUnit.LockText = False
-                PressureUnit.TextBackColor = Color.White
-                TemperatureUnit.LockText = False
-                TemperatureUnit.TextBackColor = Color.White
+                ucPs.LockText = False
+                ucPs.TextBackColor = Color.White
+                ucTs.LockText = False
+                ucTs.TextBackColor = Color.White
                 gridGases.Columns(3).ReadOnly = False
                 For i As Integer = 0 To gridGases.Rows.Count - 1
                     gridGases(3, i).Style.BackColor = Color.White
@@ -413,26 +413,26 @@ Partial Public Class MainForm
                         Next
                     End If
                 Next
-                PressureUnit.Min = DesignPressureUnit.Min
-                PressureUnit.Max = DesignPressureUnit.Max
+                ucPs.Min = ucPd.Min
+                ucPs.Max = ucPd.Max
                 ' Row 0 takes the previous process's final mass flow from lb/hr and row 1 its
                 ' final volume flow from MMscfd, each converted into the saved display units.
-                gridFlowDropout(3, 0).Value = PressureUnit.Convert(.FinalMassFlow, UnitConversion.UnitTypeEnum.TypeFlowRate, "lb/hr", AppUtilities.MassFlowDisplayUnit)
+                gridFlowDropout(3, 0).Value = ucPs.Convert(.FinalMassFlow, UnitConversion.UnitTypeEnum.TypeFlowRate, "lb/hr", AppUtilities.MassFlowDisplayUnit)
                 gridFlowDropout(3, 0).ReadOnly = True
                 gridFlowDropout(3, 0).Style.BackColor = Color.Silver
-                gridFlowDropout(3, 1).Value = PressureUnit.Convert(.FinalVolumeFlow, UnitConversion.UnitTypeEnum.TypeFlowRate, "MMscfd", AppUtilities.VolumeFlowDisplayUnit)
+                gridFlowDropout(3, 1).Value = ucPs.Convert(.FinalVolumeFlow, UnitConversion.UnitTypeEnum.TypeFlowRate, "MMscfd", AppUtilities.VolumeFlowDisplayUnit)
                 gridFlowDropout(3, 1).ReadOnly = True
                 gridFlowDropout(3, 1).Style.BackColor = Color.Silver
                 ' Values are stored into this process's settings first and then shown and
                 ' locked, so the settings and the controls agree.
                 AppUtilities.Processes(processIndex).SuctionPressure = .DischargePressure
-                PressureUnit.ReturnValue = AppUtilities.Processes(processIndex).SuctionPressure
-                PressureUnit.LockText = True
-                PressureUnit.TextBackColor = Color.LightGray
+                ucPs.ReturnValue = AppUtilities.Processes(processIndex).SuctionPressure
+                ucPs.LockText = True
+                ucPs.TextBackColor = Color.LightGray
                 AppUtilities.Processes(processIndex).SuctionTemperature = .CoolerTemperature
-                TemperatureUnit.ReturnValue = AppUtilities.Processes(processIndex).SuctionTemperature
-                TemperatureUnit.LockText = True
-                TemperatureUnit.TextBackColor = Color.LightGray
+                ucTs.ReturnValue = AppUtilities.Processes(processIndex).SuctionTemperature
+                ucTs.LockText = True
+                ucTs.TextBackColor = Color.LightGray
                 gridGases.Columns(3).ReadOnly = True
                 For i = 0 To gridGases.Rows.Count - 1
                     gridGases(3, i).Style.BackColor = Color.Silver

@@ -152,13 +152,13 @@ Partial Class MainForm
         Me.Label3 = New System.Windows.Forms.Label()
         Me.ucCooler = New UnitConversion.UnitConvert()
         Me.Label11 = New System.Windows.Forms.Label()
-        Me.SideStreamSuctionTempConverter = New UnitConversion.UnitConvert()
+        Me.ucSSTs = New UnitConversion.UnitConvert()
         Me.Label4 = New System.Windows.Forms.Label()
-        Me.TemperatureUnit = New UnitConversion.UnitConvert()
+        Me.ucTs = New UnitConversion.UnitConvert()
         Me.Label2 = New System.Windows.Forms.Label()
-        Me.DesignPressureUnit = New UnitConversion.UnitConvert()
+        Me.ucPd = New UnitConversion.UnitConvert()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.PressureUnit = New UnitConversion.UnitConvert()
+        Me.ucPs = New UnitConversion.UnitConvert()
         Me.Label7 = New System.Windows.Forms.Label()
         Me.ucATMPress = New UnitConversion.UnitConvert()
         Me.gridFlowDropout = New System.Windows.Forms.DataGridView()
@@ -1222,54 +1222,54 @@ Partial Class MainForm
         Me.Label11.TabIndex = 135
         Me.Label11.Text = "Side Stream Temperature:"
         '
-        'SideStreamSuctionTempConverter
+        'ucSSTs
         '
-        Me.SideStreamSuctionTempConverter.ActualText = "0.0"
-        Me.SideStreamSuctionTempConverter.AtmPressure = 14.696!
-        Me.SideStreamSuctionTempConverter.AutoAdjustMinMax = False
-        Me.SideStreamSuctionTempConverter.BackColor = System.Drawing.Color.Transparent
-        Me.SideStreamSuctionTempConverter.BasePressurePSIA = 14.696!
-        Me.SideStreamSuctionTempConverter.BaseTemperatureR = 519.67!
-        Me.SideStreamSuctionTempConverter.BaseZ = 0.9971!
-        Me.SideStreamSuctionTempConverter.ControlFont = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.SideStreamSuctionTempConverter.Density_g_cm3 = 1.0!
-        Me.SideStreamSuctionTempConverter.DisplayUnit = "° F"
-        Me.SideStreamSuctionTempConverter.DisplayUnitType = UnitConversion.UnitTypeEnum.TypeTemperature
-        Me.SideStreamSuctionTempConverter.DisplayValue = -7.459852E-06!
-        Me.SideStreamSuctionTempConverter.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.SideStreamSuctionTempConverter.ForeColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer))
-        Me.SideStreamSuctionTempConverter.FormatNumber = "######0.0"
-        Me.SideStreamSuctionTempConverter.HideRightSide = False
-        Me.SideStreamSuctionTempConverter.HideSlider = False
-        Me.SideStreamSuctionTempConverter.HideTooltipOnTextbox = False
-        Me.SideStreamSuctionTempConverter.Location = New System.Drawing.Point(889, 624)
-        Me.SideStreamSuctionTempConverter.LockedUnitBackColor = System.Drawing.Color.Empty
-        Me.SideStreamSuctionTempConverter.LockText = False
-        Me.SideStreamSuctionTempConverter.LockUnits = True
-        Me.SideStreamSuctionTempConverter.Margin = New System.Windows.Forms.Padding(0)
-        Me.SideStreamSuctionTempConverter.Max = 1000.0!
-        Me.SideStreamSuctionTempConverter.Min = -250.0!
-        Me.SideStreamSuctionTempConverter.MoleWeight = 16.94745!
-        Me.SideStreamSuctionTempConverter.Name = "ucSSTs"
-        Me.SideStreamSuctionTempConverter.Redraw = True
-        Me.SideStreamSuctionTempConverter.ReturnUnit = "° F"
-        Me.SideStreamSuctionTempConverter.ReturnValue = -7.459852E-06!
-        Me.SideStreamSuctionTempConverter.ScrollBarLargeChange = 170
-        Me.SideStreamSuctionTempConverter.ScrollBarMax = 10099
-        Me.SideStreamSuctionTempConverter.ScrollBarMin = 0
-        Me.SideStreamSuctionTempConverter.ScrollBarSmallChange = 17
-        Me.SideStreamSuctionTempConverter.ShowOnlyUnits = False
-        Me.SideStreamSuctionTempConverter.Size = New System.Drawing.Size(157, 22)
-        Me.SideStreamSuctionTempConverter.SpecificGravity = 0.585!
-        Me.SideStreamSuctionTempConverter.SuppressMsgs = True
-        Me.SideStreamSuctionTempConverter.TabIndex = 129
-        Me.SideStreamSuctionTempConverter.TextBackColor = System.Drawing.Color.White
-        Me.SideStreamSuctionTempConverter.TextBoxBorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.SideStreamSuctionTempConverter.TextBoxWidth = CType(68, Long)
-        Me.SideStreamSuctionTempConverter.TextForeColor = System.Drawing.Color.Black
-        Me.SideStreamSuctionTempConverter.TurnsPerInch = 8.0!
-        Me.SideStreamSuctionTempConverter.UnitsBackColor = System.Drawing.Color.Empty
-        Me.SideStreamSuctionTempConverter.UnitsForeColor = System.Drawing.Color.Black
+        Me.ucSSTs.ActualText = "0.0"
+        Me.ucSSTs.AtmPressure = 14.696!
+        Me.ucSSTs.AutoAdjustMinMax = False
+        Me.ucSSTs.BackColor = System.Drawing.Color.Transparent
+        Me.ucSSTs.BasePressurePSIA = 14.696!
+        Me.ucSSTs.BaseTemperatureR = 519.67!
+        Me.ucSSTs.BaseZ = 0.9971!
+        Me.ucSSTs.ControlFont = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ucSSTs.Density_g_cm3 = 1.0!
+        Me.ucSSTs.DisplayUnit = "° F"
+        Me.ucSSTs.DisplayUnitType = UnitConversion.UnitTypeEnum.TypeTemperature
+        Me.ucSSTs.DisplayValue = -7.459852E-06!
+        Me.ucSSTs.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ucSSTs.ForeColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer))
+        Me.ucSSTs.FormatNumber = "######0.0"
+        Me.ucSSTs.HideRightSide = False
+        Me.ucSSTs.HideSlider = False
+        Me.ucSSTs.HideTooltipOnTextbox = False
+        Me.ucSSTs.Location = New System.Drawing.Point(889, 624)
+        Me.ucSSTs.LockedUnitBackColor = System.Drawing.Color.Empty
+        Me.ucSSTs.LockText = False
+        Me.ucSSTs.LockUnits = True
+        Me.ucSSTs.Margin = New System.Windows.Forms.Padding(0)
+        Me.ucSSTs.Max = 1000.0!
+        Me.ucSSTs.Min = -250.0!
+        Me.ucSSTs.MoleWeight = 16.94745!
+        Me.ucSSTs.Name = "ucSSTs"
+        Me.ucSSTs.Redraw = True
+        Me.ucSSTs.ReturnUnit = "° F"
+        Me.ucSSTs.ReturnValue = -7.459852E-06!
+        Me.ucSSTs.ScrollBarLargeChange = 170
+        Me.ucSSTs.ScrollBarMax = 10099
+        Me.ucSSTs.ScrollBarMin = 0
+        Me.ucSSTs.ScrollBarSmallChange = 17
+        Me.ucSSTs.ShowOnlyUnits = False
+        Me.ucSSTs.Size = New System.Drawing.Size(157, 22)
+        Me.ucSSTs.SpecificGravity = 0.585!
+        Me.ucSSTs.SuppressMsgs = True
+        Me.ucSSTs.TabIndex = 129
+        Me.ucSSTs.TextBackColor = System.Drawing.Color.White
+        Me.ucSSTs.TextBoxBorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.ucSSTs.TextBoxWidth = CType(68, Long)
+        Me.ucSSTs.TextForeColor = System.Drawing.Color.Black
+        Me.ucSSTs.TurnsPerInch = 8.0!
+        Me.ucSSTs.UnitsBackColor = System.Drawing.Color.Empty
+        Me.ucSSTs.UnitsForeColor = System.Drawing.Color.Black
         '
         'Label4
         '
@@ -1282,54 +1282,54 @@ Partial Class MainForm
         Me.Label4.TabIndex = 133
         Me.Label4.Text = "Suction Gas Temperature:"
         '
-        'TemperatureUnit
+        'ucTs
         '
-        Me.TemperatureUnit.ActualText = "0.0"
-        Me.TemperatureUnit.AtmPressure = 14.696!
-        Me.TemperatureUnit.AutoAdjustMinMax = False
-        Me.TemperatureUnit.BackColor = System.Drawing.Color.Transparent
-        Me.TemperatureUnit.BasePressurePSIA = 14.696!
-        Me.TemperatureUnit.BaseTemperatureR = 519.67!
-        Me.TemperatureUnit.BaseZ = 0.9971!
-        Me.TemperatureUnit.ControlFont = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TemperatureUnit.Density_g_cm3 = 1.0!
-        Me.TemperatureUnit.DisplayUnit = "° F"
-        Me.TemperatureUnit.DisplayUnitType = UnitConversion.UnitTypeEnum.TypeTemperature
-        Me.TemperatureUnit.DisplayValue = -7.459852E-06!
-        Me.TemperatureUnit.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TemperatureUnit.ForeColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer))
-        Me.TemperatureUnit.FormatNumber = "######0.0"
-        Me.TemperatureUnit.HideRightSide = False
-        Me.TemperatureUnit.HideSlider = False
-        Me.TemperatureUnit.HideTooltipOnTextbox = False
-        Me.TemperatureUnit.Location = New System.Drawing.Point(889, 574)
-        Me.TemperatureUnit.LockedUnitBackColor = System.Drawing.Color.Empty
-        Me.TemperatureUnit.LockText = False
-        Me.TemperatureUnit.LockUnits = True
-        Me.TemperatureUnit.Margin = New System.Windows.Forms.Padding(0)
-        Me.TemperatureUnit.Max = 1000.0!
-        Me.TemperatureUnit.Min = -250.0!
-        Me.TemperatureUnit.MoleWeight = 16.94745!
-        Me.TemperatureUnit.Name = "ucTs"
-        Me.TemperatureUnit.Redraw = True
-        Me.TemperatureUnit.ReturnUnit = "° F"
-        Me.TemperatureUnit.ReturnValue = -7.459852E-06!
-        Me.TemperatureUnit.ScrollBarLargeChange = 170
-        Me.TemperatureUnit.ScrollBarMax = 10099
-        Me.TemperatureUnit.ScrollBarMin = 0
-        Me.TemperatureUnit.ScrollBarSmallChange = 17
-        Me.TemperatureUnit.ShowOnlyUnits = False
-        Me.TemperatureUnit.Size = New System.Drawing.Size(157, 22)
-        Me.TemperatureUnit.SpecificGravity = 0.585!
-        Me.TemperatureUnit.SuppressMsgs = True
-        Me.TemperatureUnit.TabIndex = 127
-        Me.TemperatureUnit.TextBackColor = System.Drawing.Color.White
-        Me.TemperatureUnit.TextBoxBorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.TemperatureUnit.TextBoxWidth = CType(68, Long)
-        Me.TemperatureUnit.TextForeColor = System.Drawing.Color.Black
-        Me.TemperatureUnit.TurnsPerInch = 8.0!
-        Me.TemperatureUnit.UnitsBackColor = System.Drawing.Color.Empty
-        Me.TemperatureUnit.UnitsForeColor = System.Drawing.Color.Black
+        Me.ucTs.ActualText = "0.0"
+        Me.ucTs.AtmPressure = 14.696!
+        Me.ucTs.AutoAdjustMinMax = False
+        Me.ucTs.BackColor = System.Drawing.Color.Transparent
+        Me.ucTs.BasePressurePSIA = 14.696!
+        Me.ucTs.BaseTemperatureR = 519.67!
+        Me.ucTs.BaseZ = 0.9971!
+        Me.ucTs.ControlFont = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ucTs.Density_g_cm3 = 1.0!
+        Me.ucTs.DisplayUnit = "° F"
+        Me.ucTs.DisplayUnitType = UnitConversion.UnitTypeEnum.TypeTemperature
+        Me.ucTs.DisplayValue = -7.459852E-06!
+        Me.ucTs.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ucTs.ForeColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer))
+        Me.ucTs.FormatNumber = "######0.0"
+        Me.ucTs.HideRightSide = False
+        Me.ucTs.HideSlider = False
+        Me.ucTs.HideTooltipOnTextbox = False
+        Me.ucTs.Location = New System.Drawing.Point(889, 574)
+        Me.ucTs.LockedUnitBackColor = System.Drawing.Color.Empty
+        Me.ucTs.LockText = False
+        Me.ucTs.LockUnits = True
+        Me.ucTs.Margin = New System.Windows.Forms.Padding(0)
+        Me.ucTs.Max = 1000.0!
+        Me.ucTs.Min = -250.0!
+        Me.ucTs.MoleWeight = 16.94745!
+        Me.ucTs.Name = "ucTs"
+        Me.ucTs.Redraw = True
+        Me.ucTs.ReturnUnit = "° F"
+        Me.ucTs.ReturnValue = -7.459852E-06!
+        Me.ucTs.ScrollBarLargeChange = 170
+        Me.ucTs.ScrollBarMax = 10099
+        Me.ucTs.ScrollBarMin = 0
+        Me.ucTs.ScrollBarSmallChange = 17
+        Me.ucTs.ShowOnlyUnits = False
+        Me.ucTs.Size = New System.Drawing.Size(157, 22)
+        Me.ucTs.SpecificGravity = 0.585!
+        Me.ucTs.SuppressMsgs = True
+        Me.ucTs.TabIndex = 127
+        Me.ucTs.TextBackColor = System.Drawing.Color.White
+        Me.ucTs.TextBoxBorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.ucTs.TextBoxWidth = CType(68, Long)
+        Me.ucTs.TextForeColor = System.Drawing.Color.Black
+        Me.ucTs.TurnsPerInch = 8.0!
+        Me.ucTs.UnitsBackColor = System.Drawing.Color.Empty
+        Me.ucTs.UnitsForeColor = System.Drawing.Color.Black
         '
         'Label2
         '
@@ -1342,54 +1342,54 @@ Partial Class MainForm
         Me.Label2.TabIndex = 132
         Me.Label2.Text = "Discharge Pressure:"
         '
-        'DesignPressureUnit
+        'ucPd
         '
-        Me.DesignPressureUnit.ActualText = "300.0"
-        Me.DesignPressureUnit.AtmPressure = 14.696!
-        Me.DesignPressureUnit.AutoAdjustMinMax = True
-        Me.DesignPressureUnit.BackColor = System.Drawing.Color.Transparent
-        Me.DesignPressureUnit.BasePressurePSIA = 14.696!
-        Me.DesignPressureUnit.BaseTemperatureR = 519.67!
-        Me.DesignPressureUnit.BaseZ = 0.9971!
-        Me.DesignPressureUnit.ControlFont = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.DesignPressureUnit.Density_g_cm3 = 1.0!
-        Me.DesignPressureUnit.DisplayUnit = "psiG"
-        Me.DesignPressureUnit.DisplayUnitType = UnitConversion.UnitTypeEnum.TypePressure
-        Me.DesignPressureUnit.DisplayValue = 300.0!
-        Me.DesignPressureUnit.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.DesignPressureUnit.ForeColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer))
-        Me.DesignPressureUnit.FormatNumber = "######0.0"
-        Me.DesignPressureUnit.HideRightSide = False
-        Me.DesignPressureUnit.HideSlider = False
-        Me.DesignPressureUnit.HideTooltipOnTextbox = False
-        Me.DesignPressureUnit.Location = New System.Drawing.Point(889, 524)
-        Me.DesignPressureUnit.LockedUnitBackColor = System.Drawing.Color.Empty
-        Me.DesignPressureUnit.LockText = False
-        Me.DesignPressureUnit.LockUnits = True
-        Me.DesignPressureUnit.Margin = New System.Windows.Forms.Padding(0)
-        Me.DesignPressureUnit.Max = 600.0!
-        Me.DesignPressureUnit.Min = 100.0!
-        Me.DesignPressureUnit.MoleWeight = 16.94745!
-        Me.DesignPressureUnit.Name = "ucPd"
-        Me.DesignPressureUnit.Redraw = True
-        Me.DesignPressureUnit.ReturnUnit = "psiG"
-        Me.DesignPressureUnit.ReturnValue = 300.0!
-        Me.DesignPressureUnit.ScrollBarLargeChange = 100
-        Me.DesignPressureUnit.ScrollBarMax = 10099
-        Me.DesignPressureUnit.ScrollBarMin = 0
-        Me.DesignPressureUnit.ScrollBarSmallChange = 10
-        Me.DesignPressureUnit.ShowOnlyUnits = False
-        Me.DesignPressureUnit.Size = New System.Drawing.Size(157, 22)
-        Me.DesignPressureUnit.SpecificGravity = 0.585!
-        Me.DesignPressureUnit.SuppressMsgs = False
-        Me.DesignPressureUnit.TabIndex = 126
-        Me.DesignPressureUnit.TextBackColor = System.Drawing.Color.White
-        Me.DesignPressureUnit.TextBoxBorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.DesignPressureUnit.TextBoxWidth = CType(68, Long)
-        Me.DesignPressureUnit.TextForeColor = System.Drawing.Color.Black
-        Me.DesignPressureUnit.TurnsPerInch = 8.0!
-        Me.DesignPressureUnit.UnitsBackColor = System.Drawing.Color.Empty
-        Me.DesignPressureUnit.UnitsForeColor = System.Drawing.Color.Black
+        Me.ucPd.ActualText = "300.0"
+        Me.ucPd.AtmPressure = 14.696!
+        Me.ucPd.AutoAdjustMinMax = True
+        Me.ucPd.BackColor = System.Drawing.Color.Transparent
+        Me.ucPd.BasePressurePSIA = 14.696!
+        Me.ucPd.BaseTemperatureR = 519.67!
+        Me.ucPd.BaseZ = 0.9971!
+        Me.ucPd.ControlFont = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ucPd.Density_g_cm3 = 1.0!
+        Me.ucPd.DisplayUnit = "psiG"
+        Me.ucPd.DisplayUnitType = UnitConversion.UnitTypeEnum.TypePressure
+        Me.ucPd.DisplayValue = 300.0!
+        Me.ucPd.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ucPd.ForeColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer))
+        Me.ucPd.FormatNumber = "######0.0"
+        Me.ucPd.HideRightSide = False
+        Me.ucPd.HideSlider = False
+        Me.ucPd.HideTooltipOnTextbox = False
+        Me.ucPd.Location = New System.Drawing.Point(889, 524)
+        Me.ucPd.LockedUnitBackColor = System.Drawing.Color.Empty
+        Me.ucPd.LockText = False
+        Me.ucPd.LockUnits = True
+        Me.ucPd.Margin = New System.Windows.Forms.Padding(0)
+        Me.ucPd.Max = 600.0!
+        Me.ucPd.Min = 100.0!
+        Me.ucPd.MoleWeight = 16.94745!
+        Me.ucPd.Name = "ucPd"
+        Me.ucPd.Redraw = True
+        Me.ucPd.ReturnUnit = "psiG"
+        Me.ucPd.ReturnValue = 300.0!
+        Me.ucPd.ScrollBarLargeChange = 100
+        Me.ucPd.ScrollBarMax = 10099
+        Me.ucPd.ScrollBarMin = 0
+        Me.ucPd.ScrollBarSmallChange = 10
+        Me.ucPd.ShowOnlyUnits = False
+        Me.ucPd.Size = New System.Drawing.Size(157, 22)
+        Me.ucPd.SpecificGravity = 0.585!
+        Me.ucPd.SuppressMsgs = False
+        Me.ucPd.TabIndex = 126
+        Me.ucPd.TextBackColor = System.Drawing.Color.White
+        Me.ucPd.TextBoxBorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.ucPd.TextBoxWidth = CType(68, Long)
+        Me.ucPd.TextForeColor = System.Drawing.Color.Black
+        Me.ucPd.TurnsPerInch = 8.0!
+        Me.ucPd.UnitsBackColor = System.Drawing.Color.Empty
+        Me.ucPd.UnitsForeColor = System.Drawing.Color.Black
         '
         'Label1
         '
@@ -1402,54 +1402,54 @@ Partial Class MainForm
         Me.Label1.TabIndex = 131
         Me.Label1.Text = "Suction Pressure:"
         '
-        'PressureUnit
+        'ucPs
         '
-        Me.PressureUnit.ActualText = "100.0"
-        Me.PressureUnit.AtmPressure = 14.696!
-        Me.PressureUnit.AutoAdjustMinMax = True
-        Me.PressureUnit.BackColor = System.Drawing.Color.Transparent
-        Me.PressureUnit.BasePressurePSIA = 14.696!
-        Me.PressureUnit.BaseTemperatureR = 519.67!
-        Me.PressureUnit.BaseZ = 0.9971!
-        Me.PressureUnit.ControlFont = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.PressureUnit.Density_g_cm3 = 1.0!
-        Me.PressureUnit.DisplayUnit = "psiG"
-        Me.PressureUnit.DisplayUnitType = UnitConversion.UnitTypeEnum.TypePressure
-        Me.PressureUnit.DisplayValue = 100.0!
-        Me.PressureUnit.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.PressureUnit.ForeColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer))
-        Me.PressureUnit.FormatNumber = "######0.0"
-        Me.PressureUnit.HideRightSide = False
-        Me.PressureUnit.HideSlider = False
-        Me.PressureUnit.HideTooltipOnTextbox = False
-        Me.PressureUnit.Location = New System.Drawing.Point(889, 499)
-        Me.PressureUnit.LockedUnitBackColor = System.Drawing.Color.Empty
-        Me.PressureUnit.LockText = False
-        Me.PressureUnit.LockUnits = True
-        Me.PressureUnit.Margin = New System.Windows.Forms.Padding(0)
-        Me.PressureUnit.Max = 300.0!
-        Me.PressureUnit.Min = 50.0!
-        Me.PressureUnit.MoleWeight = 16.94745!
-        Me.PressureUnit.Name = "ucPs"
-        Me.PressureUnit.Redraw = True
-        Me.PressureUnit.ReturnUnit = "psiG"
-        Me.PressureUnit.ReturnValue = 100.0!
-        Me.PressureUnit.ScrollBarLargeChange = 100
-        Me.PressureUnit.ScrollBarMax = 10099
-        Me.PressureUnit.ScrollBarMin = 0
-        Me.PressureUnit.ScrollBarSmallChange = 10
-        Me.PressureUnit.ShowOnlyUnits = False
-        Me.PressureUnit.Size = New System.Drawing.Size(157, 22)
-        Me.PressureUnit.SpecificGravity = 0.585!
-        Me.PressureUnit.SuppressMsgs = False
-        Me.PressureUnit.TabIndex = 125
-        Me.PressureUnit.TextBackColor = System.Drawing.Color.White
-        Me.PressureUnit.TextBoxBorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.PressureUnit.TextBoxWidth = CType(68, Long)
-        Me.PressureUnit.TextForeColor = System.Drawing.Color.Black
-        Me.PressureUnit.TurnsPerInch = 8.0!
-        Me.PressureUnit.UnitsBackColor = System.Drawing.Color.Empty
-        Me.PressureUnit.UnitsForeColor = System.Drawing.Color.Black
+        Me.ucPs.ActualText = "100.0"
+        Me.ucPs.AtmPressure = 14.696!
+        Me.ucPs.AutoAdjustMinMax = True
+        Me.ucPs.BackColor = System.Drawing.Color.Transparent
+        Me.ucPs.BasePressurePSIA = 14.696!
+        Me.ucPs.BaseTemperatureR = 519.67!
+        Me.ucPs.BaseZ = 0.9971!
+        Me.ucPs.ControlFont = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ucPs.Density_g_cm3 = 1.0!
+        Me.ucPs.DisplayUnit = "psiG"
+        Me.ucPs.DisplayUnitType = UnitConversion.UnitTypeEnum.TypePressure
+        Me.ucPs.DisplayValue = 100.0!
+        Me.ucPs.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ucPs.ForeColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer))
+        Me.ucPs.FormatNumber = "######0.0"
+        Me.ucPs.HideRightSide = False
+        Me.ucPs.HideSlider = False
+        Me.ucPs.HideTooltipOnTextbox = False
+        Me.ucPs.Location = New System.Drawing.Point(889, 499)
+        Me.ucPs.LockedUnitBackColor = System.Drawing.Color.Empty
+        Me.ucPs.LockText = False
+        Me.ucPs.LockUnits = True
+        Me.ucPs.Margin = New System.Windows.Forms.Padding(0)
+        Me.ucPs.Max = 300.0!
+        Me.ucPs.Min = 50.0!
+        Me.ucPs.MoleWeight = 16.94745!
+        Me.ucPs.Name = "ucPs"
+        Me.ucPs.Redraw = True
+        Me.ucPs.ReturnUnit = "psiG"
+        Me.ucPs.ReturnValue = 100.0!
+        Me.ucPs.ScrollBarLargeChange = 100
+        Me.ucPs.ScrollBarMax = 10099
+        Me.ucPs.ScrollBarMin = 0
+        Me.ucPs.ScrollBarSmallChange = 10
+        Me.ucPs.ShowOnlyUnits = False
+        Me.ucPs.Size = New System.Drawing.Size(157, 22)
+        Me.ucPs.SpecificGravity = 0.585!
+        Me.ucPs.SuppressMsgs = False
+        Me.ucPs.TabIndex = 125
+        Me.ucPs.TextBackColor = System.Drawing.Color.White
+        Me.ucPs.TextBoxBorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.ucPs.TextBoxWidth = CType(68, Long)
+        Me.ucPs.TextForeColor = System.Drawing.Color.Black
+        Me.ucPs.TurnsPerInch = 8.0!
+        Me.ucPs.UnitsBackColor = System.Drawing.Color.Empty
+        Me.ucPs.UnitsForeColor = System.Drawing.Color.Black
         '
         'Label7
         '
@@ -2110,12 +2110,12 @@ Partial Class MainForm
         Me.Controls.Add(Me.cmdLiteVsDetailed)
         Me.Controls.Add(Me.optLite)
         Me.Controls.Add(Me.optDetailed)
-        Me.Controls.Add(Me.SideStreamSuctionTempConverter)
+        Me.Controls.Add(Me.ucSSTs)
         Me.Controls.Add(Me.ucEstTd)
         Me.Controls.Add(Me.ucCooler)
-        Me.Controls.Add(Me.TemperatureUnit)
-        Me.Controls.Add(Me.DesignPressureUnit)
-        Me.Controls.Add(Me.PressureUnit)
+        Me.Controls.Add(Me.ucTs)
+        Me.Controls.Add(Me.ucPd)
+        Me.Controls.Add(Me.ucPs)
         Me.Controls.Add(Me.ucATMPress)
         Me.Controls.Add(Me.lblDemoMode)
         Me.Controls.Add(Me.txtErrors)

@@ -28,8 +28,8 @@ Public Class CalculationTests
             Assert.InRange(frm.ucEstHP.ReturnValue, 400, 650)
 
             Dim dischargeTemperature As Single = frm.ucEstTd.ReturnValue
-            Slide(frm.DesignPressureUnit, 8000)
-            Assert.True(frm.DesignPressureUnit.ReturnValue > 300)
+            Slide(frm.ucPd, 8000)
+            Assert.True(frm.ucPd.ReturnValue > 300)
             Assert.True(frm.ucEstTd.ReturnValue > dischargeTemperature)
         Finally
             CloseDiscarding(frm)
@@ -249,10 +249,10 @@ Public Class CalculationTests
             Assert.False(frm.mnuMaxAccuracy.Checked)
             Assert.True(Cell(frm.gridResults, 3, 0) > 0)
 
-            Slide(frm.PressureUnit, 9000)
+            Slide(frm.ucPs, 9000)
             frm.mnuResetPressureRanges.PerformClick()
-            Assert.Equal(100, frm.PressureUnit.ReturnValue)
-            Assert.Equal(600, frm.DesignPressureUnit.Max)
+            Assert.Equal(100, frm.ucPs.ReturnValue)
+            Assert.Equal(600, frm.ucPd.Max)
 
             frm.optDetailed.Checked = True
             Assert.True(Cell(frm.gridResults, 3, 0) > 0)

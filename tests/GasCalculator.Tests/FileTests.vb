@@ -40,7 +40,7 @@ Public Class FileTests
         Dim frm As MainForm = StartMainForm()
         Try
             NaturalGas(frm)
-            frm.PressureUnit.ReturnValue = 250
+            frm.ucPs.ReturnValue = 250
             Using New DialogAnswerer("No")
                 frm.mnuNew.PerformClick()
             End Using
@@ -52,7 +52,7 @@ Public Class FileTests
             End Using
             Assert.Equal("", frm.gridGases(3, 1).Value)
             Assert.Equal("", frm.gridResults(1, 0).Value)
-            Assert.Equal(100, frm.PressureUnit.ReturnValue)
+            Assert.Equal(100, frm.ucPs.ReturnValue)
         Finally
             CloseWithoutSaving(frm)
         End Try
@@ -70,9 +70,9 @@ Public Class FileTests
             Assert.Equal(90, AppUtilities.ParseFloatOrZero(frm.gridGases(3, 1).Value))
             Assert.Equal(8, AppUtilities.ParseFloatOrZero(frm.gridGases(3, 2).Value))
             Assert.Equal(2, AppUtilities.ParseFloatOrZero(frm.gridGases(3, 18).Value))
-            Assert.Equal(150, frm.PressureUnit.ReturnValue, 1)
-            Assert.Equal(450, frm.DesignPressureUnit.ReturnValue, 1)
-            Assert.Equal(70, frm.TemperatureUnit.ReturnValue, 1)
+            Assert.Equal(150, frm.ucPs.ReturnValue, 1)
+            Assert.Equal(450, frm.ucPd.ReturnValue, 1)
+            Assert.Equal(70, frm.ucTs.ReturnValue, 1)
             Assert.Equal("0%", frm.cmbRelHumidity.Text)
             Assert.True(frm.optDetailed.Checked)
             Assert.Equal("10.00", frm.gridFlowDropout(3, 1).Value)

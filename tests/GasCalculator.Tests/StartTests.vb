@@ -19,8 +19,8 @@ Public Class StartTests
             Assert.Equal("Water", main.gridGases(0, 0).Value)
             Assert.Equal("7732-18-5", main.gridGases(9, 0).Value)
             Assert.Equal("397", main.gridGases(10, 396).Value)
-            Assert.Equal("psiG", main.PressureUnit.DisplayUnit)
-            Assert.Equal("° F", main.TemperatureUnit.DisplayUnit)
+            Assert.Equal("psiG", main.ucPs.DisplayUnit)
+            Assert.Equal("° F", main.ucTs.DisplayUnit)
             Assert.Equal("BTU/lb", main.gridResultsUnits(0, 9).Value)
         Finally
             main.Close()
@@ -38,9 +38,9 @@ Public Class StartTests
 
         Dim second As MainForm = StartMainForm(keepSettings:=True)
         Try
-            Assert.Equal("kPaG", second.PressureUnit.DisplayUnit)
-            Assert.Equal("° C", second.TemperatureUnit.DisplayUnit)
-            Assert.Equal(689.5, second.PressureUnit.DisplayValue, 1)
+            Assert.Equal("kPaG", second.ucPs.DisplayUnit)
+            Assert.Equal("° C", second.ucTs.DisplayUnit)
+            Assert.Equal(689.5, second.ucPs.DisplayValue, 1)
         Finally
             second.Close()
             IO.File.Delete(SettingsFile)

@@ -5,7 +5,7 @@ Public Class UnitsTests
         Dim frm As MainForm = StartMainForm()
         Try
             LoadNaturalGas(frm)
-            Dim suctionPsiG As Single = frm.PressureUnit.DisplayValue
+            Dim suctionPsiG As Single = frm.ucPs.DisplayValue
             Dim densityLbFt3 As Double = CDbl(frm.gridResults(1, 7).Value)
             Dim entropyBtuLbF As Double = CDbl(frm.gridResults(1, 10).Value)
             Dim massLbHr As Double = CDbl(frm.gridFlowDropout(3, 0).Value)
@@ -14,8 +14,8 @@ Public Class UnitsTests
                 frm.mnuDefineUnits.PerformClick()
             End Using
 
-            Assert.Equal("kPaG", frm.PressureUnit.DisplayUnit)
-            Assert.Equal(suctionPsiG * 6.894757, frm.PressureUnit.DisplayValue, 0.05)
+            Assert.Equal("kPaG", frm.ucPs.DisplayUnit)
+            Assert.Equal(suctionPsiG * 6.894757, frm.ucPs.DisplayValue, 0.05)
             Assert.Equal("kg/m³", frm.gridResultsUnits(0, 7).Value)
             Assert.Equal(densityLbFt3 * 16.018463, CDbl(frm.gridResults(1, 7).Value), 0.002)
             Assert.Equal(entropyBtuLbF * 4.1868, CDbl(frm.gridResults(1, 10).Value), 0.001)
@@ -28,7 +28,7 @@ Public Class UnitsTests
 
         Dim again As MainForm = StartMainForm(keepSettings:=True)
         Try
-            Assert.Equal("kPaG", again.PressureUnit.DisplayUnit)
+            Assert.Equal("kPaG", again.ucPs.DisplayUnit)
             Assert.Equal("kg/m³", again.gridResultsUnits(0, 7).Value)
         Finally
             CloseDiscarding(again)
@@ -41,15 +41,15 @@ Public Class UnitsTests
         Dim frm As MainForm = StartMainForm()
         Try
             LoadNaturalGas(frm)
-            Dim suction As String = frm.PressureUnit.ActualText
+            Dim suction As String = frm.ucPs.ActualText
             Dim density As String = CStr(frm.gridResults(1, 7).Value)
 
             Using New DialogUser(Of UnitsOfMeasureForm)(AddressOf ChooseSIUnits, "Cancel")
                 frm.mnuDefineUnits.PerformClick()
             End Using
 
-            Assert.Equal("psiG", frm.PressureUnit.DisplayUnit)
-            Assert.Equal(suction, frm.PressureUnit.ActualText)
+            Assert.Equal("psiG", frm.ucPs.DisplayUnit)
+            Assert.Equal(suction, frm.ucPs.ActualText)
             Assert.Equal("lb/ft³", frm.gridResultsUnits(0, 7).Value)
             Assert.Equal(density, CStr(frm.gridResults(1, 7).Value))
         Finally
@@ -98,7 +98,7 @@ Public Class UnitsTests
             Assert.True(frm.mnuBaseCustom.Checked)
             Assert.False(frm.mnuBase3.Checked)
             Assert.Equal("Custom: Base Temperature: 50.00 ° F, Base Pressure: 14.50 psiA", frm.mnuBaseCustom.Text)
-            Assert.Equal(509.67, frm.PressureUnit.BaseTemperatureR, 0.01)
+            Assert.Equal(509.67, frm.ucPs.BaseTemperatureR, 0.01)
         Finally
             CloseDiscarding(frm)
         End Try
@@ -106,8 +106,8 @@ Public Class UnitsTests
         Dim again As MainForm = StartMainForm(keepSettings:=True)
         Try
             Assert.True(again.mnuBaseCustom.Checked)
-            Assert.Equal(509.67, again.PressureUnit.BaseTemperatureR, 0.01)
-            Assert.Equal(14.5, again.PressureUnit.BasePressurePSIA, 0.001)
+            Assert.Equal(509.67, again.ucPs.BaseTemperatureR, 0.01)
+            Assert.Equal(14.5, again.ucPs.BasePressurePSIA, 0.001)
         Finally
             CloseDiscarding(again)
             IO.File.Delete(SettingsFile)
