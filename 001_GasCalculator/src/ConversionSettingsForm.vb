@@ -151,11 +151,11 @@ Partial Public Class ConversionSettingsForm
         For iCurTable = 1 To 9
                     ' Compounds are reset from the main feed before every table, so each centre
                     ' point starts from the full mixture and not from the last grid gas.
-                    Call cnCalc.SetDryCompoundIDs(AppUtilities.PrimaryLabels)
+                    Call cnCalc.SetDryCompoundIDs(AppUtilities.MainGasCAS)
                     If AppUtilities.IsWetGas Then
-                        Call cnCalc.SetWetCompoundAmounts(AppUtilities.PrimaryValues)
+                        Call cnCalc.SetWetCompoundAmounts(AppUtilities.MainGasAmounts)
                     Else
-                        Call cnCalc.SetDryCompoundAmounts(AppUtilities.PrimaryValues)
+                        Call cnCalc.SetDryCompoundAmounts(AppUtilities.MainGasAmounts)
                     End If
                     ' Table inputs are taken as psiG and deg F, and the flash runs in atm and K.
                     sCenterPres = CDbl(ucStg1PsMax.Convert(.CenterPressures(iCurTable), UnitConversion.UnitTypeEnum.TypePressure, "psiG", "atm"))

@@ -152,13 +152,13 @@ Partial Public Class MainForm
         End If
         If Not AppUtilities.IsMainGasValid Then Exit Sub
 
-        AppUtilities.PrimaryLabels = labels.ToArray()
-        AppUtilities.TertiaryLabels = labels.ToArray()
+        AppUtilities.MainGasCAS = labels.ToArray()
+        AppUtilities.SideStreamCAS = labels.ToArray()
         AppUtilities.IsWetGas = mainWater > 0
         If AppUtilities.IsWetGas Then mainAmounts.Insert(0, mainWater)
-        AppUtilities.PrimaryValues = mainAmounts.ToArray()
+        AppUtilities.MainGasAmounts = mainAmounts.ToArray()
         sideAmounts.Insert(0, sideWater)
-        AppUtilities.TertiaryValues = sideAmounts.ToArray()
+        AppUtilities.SideStreamAmounts = sideAmounts.ToArray()
 
         ' The calculators take psiG through the main screen's atmospheric pressure.
         ucPs.AtmPressure = ucATMPress.ReturnValue
@@ -169,11 +169,11 @@ Partial Public Class MainForm
         Try
             ' Suction scrubber: the inlet gas, humidified as chosen, flashed at suction conditions.
             Dim suction As SFAStreamCalculator.SFAStreamCalculator = AppUtilities.QuaternaryStreamCalculator
-            suction.SetDryCompoundIDs(AppUtilities.PrimaryLabels)
+            suction.SetDryCompoundIDs(AppUtilities.MainGasCAS)
             If AppUtilities.IsWetGas Then
-                suction.SetWetCompoundAmounts(AppUtilities.PrimaryValues)
+                suction.SetWetCompoundAmounts(AppUtilities.MainGasAmounts)
             Else
-                suction.SetDryCompoundAmounts(AppUtilities.PrimaryValues)
+                suction.SetDryCompoundAmounts(AppUtilities.MainGasAmounts)
             End If
             suction.CalculationTemperature = ucPs.Convert(ucTs.ReturnValue, UnitTypeEnum.TypeTemperature, "deg F", "K")
             suction.CalculationPressure = suctionAtm
@@ -210,8 +210,8 @@ Partial Public Class MainForm
             End If
 
             ' Flows, side stream mixing and the final scrubber.
-            AppUtilities.PrimaryStreamCalculator.SetDryCompoundIDs(AppUtilities.PrimaryLabels)
-            AppUtilities.SecondaryStreamCalculator.SetDryCompoundIDs(AppUtilities.TertiaryLabels)
+            AppUtilities.PrimaryStreamCalculator.SetDryCompoundIDs(AppUtilities.MainGasCAS)
+            AppUtilities.SecondaryStreamCalculator.SetDryCompoundIDs(AppUtilities.SideStreamCAS)
             Dim finalOK As Boolean = CalculateFlowDropout(ucPs.ReturnValue, ucPd.ReturnValue)
 
             Dim compressorLbHr As Double = ucPs.Convert(AppUtilities.ParseFloatOrZero(gridFlowDropout.Item(3, 0).Value), UnitTypeEnum.TypeFlowRate, AppUtilities.MassFlowDisplayUnit, "lb/hr")
@@ -222,8 +222,8 @@ Partial Public Class MainForm
             ShowDropout(2, compressorKmol / suctionVaporRatio * feedMW - compressorKmol * suctionGasMW, compressorKmol / suctionVaporRatio - compressorKmol)
 
             ' Discharge: the compressor gas at the estimated discharge temperature and pressure.
-            suction.SetDryCompoundIDs(AppUtilities.PrimaryLabels)
-            suction.SetWetCompoundAmounts(AppUtilities.SecondaryValues)
+            suction.SetDryCompoundIDs(AppUtilities.MainGasCAS)
+            suction.SetWetCompoundAmounts(AppUtilities.CompressorGasAmounts)
             suction.CalculationTemperature = ucPs.Convert(ucEstTd.ReturnValue, UnitTypeEnum.TypeTemperature, "deg F", "K")
             suction.CalculationPressure = dischargeAtm
             suction.TPFlash()
@@ -249,10 +249,10 @@ Partial Public Class MainForm
             ShowEntropyExponents(3, final, dischargeAtm)
 
             ' The final gas, labelled as the compressor gas is.
-            AppUtilities.QuaternaryValues = final.GasAmounts
-            AppUtilities.QuaternaryLabels = New String(final.Compounds.Count - 2) {}
+            AppUtilities.FinalGasAmounts = final.GasAmounts
+            AppUtilities.FinalGasCAS = New String(final.Compounds.Count - 2) {}
             For i = 1 To final.Compounds.Count - 1
-                AppUtilities.QuaternaryLabels(i - 1) = final.Compounds(i).CASRegistryNumber
+                AppUtilities.FinalGasCAS(i - 1) = final.Compounds(i).CASRegistryNumber
             Next
         Catch ex As Exception
             ShowError("[ERROR] " & ex.Message & vbCrLf)

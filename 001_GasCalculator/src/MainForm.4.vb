@@ -18,9 +18,9 @@ Partial Public Class MainForm
         If AppUtilities.IsSideStreamValid Then isBothStage = True
         ' Dry amounts are loaded when the gas holds no water, and wet amounts otherwise.
         If Not AppUtilities.IsWetGas Then
-            AppUtilities.PrimaryStreamCalculator.SetDryCompoundAmounts(AppUtilities.PrimaryValues)
+            AppUtilities.PrimaryStreamCalculator.SetDryCompoundAmounts(AppUtilities.MainGasAmounts)
         Else
-            AppUtilities.PrimaryStreamCalculator.SetWetCompoundAmounts(AppUtilities.PrimaryValues)
+            AppUtilities.PrimaryStreamCalculator.SetWetCompoundAmounts(AppUtilities.MainGasAmounts)
         End If
 
         AppUtilities.PrimaryStreamCalculator.CalculationTemperature = ucPs.Convert(ucTs.ReturnValue, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K")
@@ -73,17 +73,17 @@ Partial Public Class MainForm
             End Try
 
             If errorCount = 0 Then
-                AppUtilities.SecondaryValues = New Double(gasAmounts.Length - 1) {}
-                AppUtilities.SecondaryLabels = New String(compoundCasNumbers.Length - 1) {}
-                Array.Copy(gasAmounts, AppUtilities.SecondaryValues, gasAmounts.Length)
-                Array.Copy(compoundCasNumbers, AppUtilities.SecondaryLabels, compoundCasNumbers.Length)
+                AppUtilities.CompressorGasAmounts = New Double(gasAmounts.Length - 1) {}
+                AppUtilities.CompressorGasCAS = New String(compoundCasNumbers.Length - 1) {}
+                Array.Copy(gasAmounts, AppUtilities.CompressorGasAmounts, gasAmounts.Length)
+                Array.Copy(compoundCasNumbers, AppUtilities.CompressorGasCAS, compoundCasNumbers.Length)
 
                 ' Water is dropped from the labels only when its CAS number is first in the list.
-                If AppUtilities.SecondaryLabels(0) = WaterCAS Then 'remove water
-                    For index As Integer = 1 To AppUtilities.SecondaryLabels.Count - 1
-                        AppUtilities.SecondaryLabels(index - 1) = AppUtilities.SecondaryLabels(index)
+                If AppUtilities.CompressorGasCAS(0) = WaterCAS Then 'remove water
+                    For index As Integer = 1 To AppUtilities.CompressorGasCAS.Count - 1
+                        AppUtilities.CompressorGasCAS(index - 1) = AppUtilities.CompressorGasCAS(index)
                     Next
-                    ReDim Preserve AppUtilities.SecondaryLabels(AppUtilities.SecondaryLabels.Length - 2)
+                    ReDim Preserve AppUtilities.CompressorGasCAS(AppUtilities.CompressorGasCAS.Length - 2)
                 End If
             End If
             ucPs.BaseZ = 1
@@ -121,7 +121,7 @@ Partial Public Class MainForm
             Try
                 ' The discharge flash is fed with the vapour amounts copied from the suction
                 ' flash, so liquid knocked out at suction does not reach the discharge.
-                AppUtilities.PrimaryStreamCalculator.SetWetCompoundAmounts(AppUtilities.SecondaryValues)
+                AppUtilities.PrimaryStreamCalculator.SetWetCompoundAmounts(AppUtilities.CompressorGasAmounts)
                 AppUtilities.PrimaryStreamCalculator.TPFlash()
             Catch ex As Exception
                 Return False
@@ -135,7 +135,7 @@ Partial Public Class MainForm
             If (isBothStage) And AppUtilities.IsSideStreamValid Then
 
                 'CASE Both Stage Dropout
-                AppUtilities.SecondaryStreamCalculator.SetWetCompoundAmounts(AppUtilities.TertiaryValues)
+                AppUtilities.SecondaryStreamCalculator.SetWetCompoundAmounts(AppUtilities.SideStreamAmounts)
                 ' The side stream is flashed at the first stage's discharge pressure.
                 AppUtilities.SecondaryStreamCalculator.CalculationPressure = Math.Max(AppUtilities.PrimaryStreamCalculator.CalculationPressure, 0.1)
                 AppUtilities.SecondaryStreamCalculator.CalculationTemperature = ucPs.Convert(ucSSTs.ReturnValue, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", "K")
@@ -162,7 +162,7 @@ Partial Public Class MainForm
                 If AppUtilities.SecondaryStreamCalculator.VaporRatio <= 0 Then
                     Return False
                 End If
-                AppUtilities.SecondaryStreamCalculator.SetWetCompoundAmounts(AppUtilities.TertiaryValues)
+                AppUtilities.SecondaryStreamCalculator.SetWetCompoundAmounts(AppUtilities.SideStreamAmounts)
 
                 ' The side stream uses the whole-stream molecular weight, not the gas-phase value.
                 ucPs.MoleWeight = AppUtilities.SecondaryStreamCalculator.GlobalMolecularWeight

@@ -1,8 +1,8 @@
 Imports UnitConversion
 
 ''' <summary>
-''' Draws the bubble and dew point curves of the main gas (AppUtilities.PrimaryLabels and
-''' PrimaryValues, as the main calculation left them) in the saved temperature and absolute
+''' Draws the bubble and dew point curves of the main gas (AppUtilities.MainGasCAS and
+''' MainGasAmounts, as the main calculation left them) in the saved temperature and absolute
 ''' pressure units. The menu opens it only when the main gas is valid (AppUtilities.IsMainGasValid).
 ''' </summary>
 Public Class PhaseEnvelopeForm
@@ -39,11 +39,11 @@ Public Class PhaseEnvelopeForm
     Private Sub CalculateCurves()
         Dim calculator As New SFAStreamCalculator.SFAStreamCalculator
         Dim bubbleK() As Double = Nothing, bubbleAtm() As Double = Nothing, dewK() As Double = Nothing, dewAtm() As Double = Nothing
-        calculator.SetDryCompoundIDs(AppUtilities.PrimaryLabels)
+        calculator.SetDryCompoundIDs(AppUtilities.MainGasCAS)
         If AppUtilities.IsWetGas Then
-            calculator.SetWetCompoundAmounts(AppUtilities.PrimaryValues)
+            calculator.SetWetCompoundAmounts(AppUtilities.MainGasAmounts)
         Else
-            calculator.SetDryCompoundAmounts(AppUtilities.PrimaryValues)
+            calculator.SetDryCompoundAmounts(AppUtilities.MainGasAmounts)
         End If
         calculator.PhaseEnvelope(bubbleK, bubbleAtm, dewK, dewAtm)
 

@@ -175,10 +175,10 @@ Public Class ThermoTableForm
 
             count = 0
             Select Case AppUtilities.ThermoTableStream
-                Case 0 : SFAThermoCalcTPEP1.SetDryCompoundIDs(AppUtilities.PrimaryLabels)
-                Case 1 : SFAThermoCalcTPEP1.SetDryCompoundIDs(AppUtilities.SecondaryLabels)
-                Case 2 : SFAThermoCalcTPEP1.SetDryCompoundIDs(AppUtilities.TertiaryLabels)
-                Case 3 : SFAThermoCalcTPEP1.SetDryCompoundIDs(AppUtilities.QuaternaryLabels)
+                Case 0 : SFAThermoCalcTPEP1.SetDryCompoundIDs(AppUtilities.MainGasCAS)
+                Case 1 : SFAThermoCalcTPEP1.SetDryCompoundIDs(AppUtilities.CompressorGasCAS)
+                Case 2 : SFAThermoCalcTPEP1.SetDryCompoundIDs(AppUtilities.SideStreamCAS)
+                Case 3 : SFAThermoCalcTPEP1.SetDryCompoundIDs(AppUtilities.FinalGasCAS)
             End Select
             cancelRequested = False
             For x = 0 To CInt(Me.ucNumCols.ReturnValue - 1)
@@ -187,15 +187,15 @@ Public Class ThermoTableForm
                     Select Case AppUtilities.ThermoTableStream
                         Case 0
                             If AppUtilities.IsWetGas Then
-                                SFAThermoCalcTPEP1.SetWetCompoundAmounts(AppUtilities.PrimaryValues)
+                                SFAThermoCalcTPEP1.SetWetCompoundAmounts(AppUtilities.MainGasAmounts)
                             Else
-                                SFAThermoCalcTPEP1.SetDryCompoundAmounts(AppUtilities.PrimaryValues)
+                                SFAThermoCalcTPEP1.SetDryCompoundAmounts(AppUtilities.MainGasAmounts)
                             End If
-                        Case 1 : SFAThermoCalcTPEP1.SetWetCompoundAmounts(AppUtilities.SecondaryValues)
-                        Case 2 : SFAThermoCalcTPEP1.SetWetCompoundAmounts(AppUtilities.TertiaryValues)
+                        Case 1 : SFAThermoCalcTPEP1.SetWetCompoundAmounts(AppUtilities.CompressorGasAmounts)
+                        Case 2 : SFAThermoCalcTPEP1.SetWetCompoundAmounts(AppUtilities.SideStreamAmounts)
                         Case 3
-                            SFAThermoCalcTPEP1.SetDryCompoundIDs(AppUtilities.QuaternaryLabels)
-                            SFAThermoCalcTPEP1.SetWetCompoundAmounts(AppUtilities.QuaternaryValues)
+                            SFAThermoCalcTPEP1.SetDryCompoundIDs(AppUtilities.FinalGasCAS)
+                            SFAThermoCalcTPEP1.SetWetCompoundAmounts(AppUtilities.FinalGasAmounts)
                     End Select
                     PIter = .PressureMin + .PressureStep * y
                     ' Grid values are in the controls' return units (°F and psiG) and are

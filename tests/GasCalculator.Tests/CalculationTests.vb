@@ -161,7 +161,7 @@ Public Class CalculationTests
             TypeInto(frm.gridGases, 3, 1, "93.89")
             TypeInto(frm.gridGases, 3, 0, "1")
             Assert.True(AppUtilities.IsWetGas)
-            Assert.Equal(1, AppUtilities.PrimaryValues(0), 3)
+            Assert.Equal(1, AppUtilities.MainGasAmounts(0), 3)
             Assert.True(Cell(frm.gridGases, 5, 0) > 0)
         Finally
             CloseDiscarding(frm)
