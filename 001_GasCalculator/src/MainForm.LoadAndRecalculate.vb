@@ -74,6 +74,7 @@ Partial Public Class MainForm
         Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(AppUtilities.RegistryKeyPath)
             If CStr(key.GetValue("LicenseAccept", "")) <> "1" Then
                 Dim dlgLicense As New LicenseForm
+                dlgLicense.TopMost = True
                 dlgLicense.ShowDialog(Me)
             End If
             For i = 0 To 8
